@@ -1,0 +1,176 @@
+''' <summary>
+''' Dialog that adds the items selected in another window to a saved playlist file, then rewrites
+''' that file.
+''' </summary>
+Public NotInheritable Class ATAP
+    Public SourceMode As Integer = 0
+    Private Const CS_DROPSHADOW As Integer = &H20000
+
+    Protected Overrides ReadOnly Property CreateParams() As CreateParams
+        Get
+            Dim cp As CreateParams = MyBase.CreateParams
+            ' Adds the drop-shadow class style to the borderless window.
+            cp.ClassStyle = cp.ClassStyle Or CS_DROPSHADOW
+            Return cp
+        End Get
+    End Property
+    Private Jaz As Boolean = False
+    Private menup As Boolean = False
+    Private Const colH As Integer = 22
+    Private k2 As New Pen(Color.FromArgb(150, 50, 50))
+    Private RI As New ListBox
+    Private RI2 As New ListBox
+    Private r As Integer = 0
+    Private asd As Brush
+
+    Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+        ' Remembers a minimize so the title box's window mode can be restored when the form
+        ' returns to Normal.
+        If Me.WindowState = FormWindowState.Minimized Then Jaz = True
+        If Jaz = True And Me.WindowState = FormWindowState.Normal Then
+            Jaz = False
+            Me.TitleControlBox1.WindowST = Me.TitleControlBox1.PreviousWindowMode
+        End If
+    End Sub
+    Private Sub AboutBox4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        asd = New SolidBrush(Me.ListBox1.BackColor)
+        Me.TitleControlBox1.Button14.Enabled = False
+        Me.TitleControlBox1.Button15.Enabled = False
+        Me.TitleControlBox1.IsDoubleClickToggleEnabled = False
+
+        Dim files() As String
+        files = System.IO.Directory.GetFiles(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) + "\Playlists")
+        Dim file As String
+        Dim i As Integer
+        For i = 0 To files.Length - 1
+            file = files(i)
+            ' The extension compare is case-sensitive, so only files ending exactly in ".PLXD" are
+            ' listed.
+            If FileIO.FileSystem.GetFileInfo(file).Extension = ".PLXD" Then ListBox1.Items.Add(FileIO.FileSystem.GetName(file).Replace(FileIO.FileSystem.GetFileInfo(file).Extension, ""))
+        Next
+        ' The Playlists folder must hold at least one .PLXD file, because an empty list has no
+        ' index 0.
+        ListBox1.SelectedIndex = 0
+    End Sub
+    Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
+        ' Each case matches one exact state combination. Any state not listed draws nothing, and
+        ' each row is 15 pixels high (index 3 starts at y 45).
+        Select Case e.State
+            Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
+                e.Graphics.FillRectangle(Me.asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Focus
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected + DrawItemState.Focus
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator + DrawItemState.Selected + DrawItemState.Focus
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator + DrawItemState.Selected
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.None + DrawItemState.NoAccelerator
+                e.Graphics.FillRectangle(Me.asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+        End Select
+    End Sub
+
+    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
+    End Sub
+    Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+        ' SourceMode 1 reads from CDS and 2 from TIFS. Any other value adds no new items, and r
+        ' stays 0.
+        If SourceMode = 1 Then
+            Dim xx As ListViewItem
+            ' New items are added before the existing entries are read, so they end up at the top
+            ' of the rewritten playlist.
+            For Each xx In CDS.ListView1.SelectedItems
+                r += 1
+                ' RI (names) and RI2 (paths) are parallel lists, so index v in one must match
+                ' index v in the other.
+                RI2.Items.Add(xx.SubItems(4).Text)
+                RI.Items.Add(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Name.Replace(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Extension, ""))
+            Next
+        End If
+        If SourceMode = 2 Then
+            Dim xx As ListViewItem
+            For Each xx In TIFS.ListView1.SelectedItems
+                r += 1
+                RI2.Items.Add(xx.SubItems(4).Text)
+                RI.Items.Add(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Name.Replace(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Extension, ""))
+            Next
+        End If
+
+        Dim s As String = My.Application.Info.DirectoryPath
+        Dim d As String = (FileIO.FileSystem.GetParentPath(s) + "\Playlists\") + Me.ListBox1.SelectedItem + ".PLXD"
+
+
+        Dim sR As New IO.StreamReader(d)
+
+        ' The first line holds the entry count. Val gives 0 for a non-numeric line, which skips
+        ' the loop.
+        Dim miktar As Integer = Val(sR.ReadLine)
+        If miktar.ToString <> "" Then
+            Dim a As Integer
+            For a = 1 To miktar
+                Dim RC As New RichTextBox
+                RC.Text = sR.ReadLine
+                ' Each entry reads "name \ path". For "Intro \ C:\a.swf", the name is "Intro" and
+                ' the path starts 3 characters after the match.
+                RC.Find(" \")
+                Dim hck As Integer = RC.SelectionStart
+                RC.SelectionStart = 0
+                RC.SelectionLength = hck
+                RI.Items.Add(RC.SelectedText)
+                RC.SelectionStart = hck + 3
+                RC.SelectionLength = RC.TextLength
+                RI2.Items.Add(RC.SelectedText)
+            Next
+        End If
+        ' The reader must be closed before Kill, or the file is still open.
+        sR.Close()
+        Try
+            Kill((FileIO.FileSystem.GetParentPath(s) + "\Playlists\") + ListBox1.SelectedItem + ".PLXD")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Flash Manager")
+        End Try
+        Dim veri As String = ""
+        ' The header count is old plus new entries, and it must match the number of lines written
+        ' below it.
+        veri = RI.Items.Count.ToString
+        For v As Integer = 0 To RI.Items.Count - 1
+            veri += vbCrLf + CStr(RI.Items(v)) + " \ " + CStr(RI2.Items(v))
+        Next
+        Dim file As String = (FileIO.FileSystem.GetParentPath(s) + "\Playlists\") + Me.ListBox1.SelectedItem + ".PLXD"
+        ' The file is written as UTF-16.
+        System.IO.File.WriteAllText(file, veri, System.Text.Encoding.Unicode)
+        Form1.ZOA(CStr(ListBox1.SelectedItem))
+        RI.Items.Clear()
+        RI2.Items.Clear()
+        ' r counts only newly added items, so no message is shown when it is 0.
+        If r = 1 Then
+            MsgBox(r.ToString + " Item is added.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
+        End If
+        If r > 1 Then
+            MsgBox(r.ToString + " Items are added.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
+        End If
+        Me.Close()
+    End Sub
+
+    Private Sub Fbutton3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton3.Load
+
+    End Sub
+
+    Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cancel.Load
+
+    End Sub
+End Class

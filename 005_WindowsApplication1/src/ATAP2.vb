@@ -1,0 +1,110 @@
+Imports System.Drawing
+Imports System.Drawing.Drawing2D
+Public NotInheritable Class ATAP2
+
+    Dim asd As Brush
+    Private Const CS_DROPSHADOW As Integer = &H20000
+    Private Sub Button1_Click(ByVal sender As System.Object, _
+    ByVal e As System.EventArgs) _
+    Handles Cancel.ClickZ
+
+        Me.Close()
+
+
+    End Sub
+    Dim Jaz As Boolean = False
+    Private Sub AboutBox4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' This brush matches the list background, so unselected rows paint over any earlier
+        ' highlight.
+        asd = New SolidBrush(ListBox1.BackColor)
+        TitleControlBox1.Button14.Enabled = False
+        TitleControlBox1.Button15.Enabled = False
+        TitleControlBox1.IsDoubleClickToggleEnabled = False
+        Dim Filen As String
+        ' Playlists is a folder beside the application folder, under its parent. GetFiles throws
+        ' if that folder is missing.
+        For Each Filen In System.IO.Directory.GetFiles(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists")
+            ' The comparison is case-sensitive, so only files whose extension is exactly ".PLXD"
+            ' are listed.
+            If FileIO.FileSystem.GetFileInfo(Filen).Extension = ".PLXD" Then
+                ' The shown name is the file name with the extension text removed; for example,
+                ' "Rock.PLXD" becomes "Rock".
+                ListBox1.Items.Add(FileIO.FileSystem.GetName(Filen).Replace(FileIO.FileSystem.GetFileInfo(Filen).Extension, ""))
+            End If
+        Next
+
+        ' The first playlist is preselected so Select has an item. An empty folder leaves no
+        ' selection.
+        If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, _
+   ByVal e As System.EventArgs) _
+   Handles Fbutton3.ClickZ
+
+        Me.Close()
+        ' SelectedItem holds the file name without its extension, or Nothing when no .PLXD file
+        ' was found.
+        FFD.Heehaa(ListBox1.SelectedItem)
+    End Sub
+
+    Private Const colH = 22
+    Dim k2 As New Pen(Color.FromArgb(150, 50, 50))
+    Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
+        If e.Index < 0 Then Exit Sub
+        ' Select Case matches exact flag sums, so any other combination of states draws nothing
+        ' for that row. Rows sit at 15 * Index, 15 pixels high; for example, index 3 is drawn at y
+        ' = 45.
+        Select Case e.State
+            Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
+                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.Selected
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator + DrawItemState.Selected
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator
+                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+
+        End Select
+
+    End Sub
+
+    Protected Overrides ReadOnly Property CreateParams() As CreateParams
+        Get
+            Dim cp As CreateParams = MyBase.CreateParams
+            ' CS_DROPSHADOW gives the borderless window a shadow when its handle is created.
+            cp.ClassStyle = cp.ClassStyle Or CS_DROPSHADOW
+            Return cp
+        End Get
+    End Property
+    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+
+        ' Jaz records a minimize, so the title control's previous window mode is restored only
+        ' once on return to Normal.
+        If Me.WindowState = FormWindowState.Minimized Then Jaz = True
+        If Jaz And Me.WindowState = FormWindowState.Normal Then
+            Jaz = False
+            TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
+        End If
+
+    End Sub
+
+    Private menup As Boolean = False
+    Private Sub Fbutton3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.Load
+
+    End Sub
+End Class

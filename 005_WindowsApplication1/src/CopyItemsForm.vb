@@ -1,0 +1,151 @@
+Imports System.ComponentModel
+Imports System.IO
+Imports Microsoft.VisualBasic.FileIO.FileSystem
+Public NotInheritable Class CopyItemsForm
+    Const CS_DROPSHADOW As Integer = &H20000
+    Dim Jaz As Boolean = False
+    Dim menup As Boolean = False
+    Const colH As Integer = 22
+    Dim k2 As New Pen(Color.FromArgb(150, 50, 50))
+    Dim asd As Brush
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+        Me.Close()
+    End Sub
+    Protected Overloads Overrides ReadOnly Property CreateParams() As CreateParams
+        Get
+            Dim param As CreateParams = MyBase.CreateParams
+            ' Adds a drop shadow to the borderless window.
+            param.ClassStyle = param.ClassStyle Or CS_DROPSHADOW
+            Return param
+        End Get
+    End Property
+    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        If Me.WindowState = FormWindowState.Minimized Then
+            Jaz = True
+        End If
+        ' Restores the title box's window mode after returning from minimized.
+        If Jaz = True And Me.WindowState = FormWindowState.Normal Then
+            Jaz = False
+            TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode 'SET WINDOW STATE PREV STATE
+        End If
+    End Sub
+    Private Sub ListBox1_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
+        ' Only these exact state combinations are painted; any other state draws nothing. Each
+        ' row is 15 px high at 15 * e.Index.
+        Select Case e.State
+            Case DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Selected
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect
+                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Selected
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.Selected
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator Or DrawItemState.Selected
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case DrawItemState.NoAccelerator
+                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+        End Select
+    End Sub
+    Private Sub AboutBox4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Created before any row is drawn, since unselected rows fill with it.
+        asd = New SolidBrush(ListBox1.BackColor)
+        TitleControlBox1.Button14.Enabled = False
+        TitleControlBox1.Button15.Enabled = False
+        TitleControlBox1.IsDoubleClickToggleEnabled = False
+        Dim pla As String
+        For Each pla In Directory.GetFiles(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists")
+            ' The playlist open in Form1 and any file without the .PLXD extension are left
+            ' out.
+            If GetName(pla).Replace(GetFileInfo(pla).Extension, "") <> My.Forms.Form1.Plas.Text And GetFileInfo(pla).Extension = ".PLXD" Then
+                ListBox1.Items.Add(GetName(pla).Replace(GetFileInfo(pla).Extension, ""))
+            End If
+        Next
+        ' With no other playlist listed, index 0 is out of range.
+        ListBox1.SelectedIndex = 0
+    End Sub
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+        Dim row, oldPlay As String
+        Dim ListToDele, i As Integer
+        Dim reader As StreamReader
+        Dim item
+        Dim k As Integer
+        Dim cur As System.Windows.Forms.RichTextBox
+        Dim po As Integer
+        ' Selected items are queued before the playlist's existing entries, so in the
+        ' rewritten file they come first.
+        For Each item In My.Forms.Form1.ListView1.SelectedIndices
+            r += 1
+            RI2.Items.Add(My.Forms.Form1.ListView1.Items().Item(item).tag)
+            RI.Items.Add(My.Forms.Form1.ListView1.Items.Item(item).text)
+        Next
+        oldPlay = FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) + "\Playlists\" + ListBox1.SelectedItem + ".PLXD"
+
+        ' A playlist file is a count line followed by that many "name \ tag" lines.
+        reader = New StreamReader(oldPlay)
+        ' Val yields 0 for a non-numeric first line, so no entries are read.
+        ListToDele = Val(reader.ReadLine)
+        If ListToDele.ToString = "" Then GoTo l
+        For k = 1 To ListToDele
+            cur = New System.Windows.Forms.RichTextBox
+            cur.Text = reader.ReadLine
+            cur.Find(" \")
+            po = cur.SelectionStart
+            cur.SelectionStart = 0
+            cur.SelectionLength = po
+            RI.Items.Add(cur.SelectedText)
+            ' Skips the three-character " \ " separator. For "Song \ C:\a.mp3", Find gives 4,
+            ' so the name is "Song" and the tag starts at index 7.
+            cur.SelectionStart = po + 3
+            cur.SelectionLength = cur.TextLength
+            RI2.Items.Add(cur.SelectedText)
+        Next
+l:
+        reader.Close()
+        Try
+            ' If deleting fails, the message is shown and WriteAllText still runs and
+            ' overwrites the file.
+            Kill(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) + "\Playlists\" + ListBox1.SelectedItem + ".PLXD")
+        Catch exx As Exception
+            MsgBox(exx.Message, MsgBoxStyle.Critical, "Flash Manager")
+        End Try
+        row = ""
+        ' The count header is written first so the file can be read back in the same format.
+        row = RI.Items.Count.ToString
+        For i = 0 To RI.Items.Count() - 1
+
+            row = row + (vbNewLine + RI.Items(i) + " \ " + RI2.Items(i))
+        Next
+        ' The file is written as UTF-16; StreamReader detects the byte order mark when it is
+        ' read again.
+        File.WriteAllText(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) + "\Playlists\" + ListBox1.SelectedItem + ".PLXD", row, System.Text.Encoding.Unicode)
+        ' r counts only the selected items. With none selected no message is shown, but the
+        ' file is still rewritten.
+        If r = 1 Then
+            MsgBox(r.ToString() & " Item is copied.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
+        End If
+        If r > 1 Then
+            MsgBox(r.ToString() & " Items are copied.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
+        End If
+        Close()
+    End Sub
+    Private Sub Fbutton3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.Load
+
+    End Sub
+    ''' <summary>
+    ''' RI and RI2 are parallel lists: index i in both belongs to the same playlist entry, name
+    ''' in RI and tag in RI2.
+    ''' </summary>
+    Private RI As New ListBox
+    Private RI2 As New ListBox
+    Dim r As Integer = 0
+End Class

@@ -1,0 +1,236 @@
+Imports System.IO
+
+Public NotInheritable Class SelectFilesForm2
+
+#Region "Button Clicks"
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+        Me.Close()
+    End Sub
+#End Region
+
+#Region "Drop Shadow"
+    Private Const CS_DROPSHADOW As Integer = &H20000
+
+    ''' <summary>
+    ''' The form has no border, so the window class drop-shadow style adds a shadow around it.
+    ''' </summary>
+    Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
+        Get
+            Dim cp As System.Windows.Forms.CreateParams = MyBase.CreateParams
+            cp.ClassStyle = cp.ClassStyle Or CS_DROPSHADOW
+            Return cp
+        End Get
+    End Property
+#End Region
+
+#Region "Draw listview header"
+    Private Const colH As Integer = 22
+
+    ''' <summary>
+    ''' Column 1 is placed at column 0's width, so this drawing assumes exactly these two columns.
+    ''' </summary>
+    Private Sub ListView1_DrawColumnHeader(sender As System.Object, e As System.Windows.Forms.DrawListViewColumnHeaderEventArgs) Handles ListView1.DrawColumnHeader
+        Select Case e.ColumnIndex
+            Case 0
+                e.Graphics.DrawImage(My.Resources.v51, New Rectangle(0, 0, e.Header.Width + 5, 24))
+                e.Graphics.DrawString(e.Header.Text, Font, Brushes.White, 2, 5)
+                e.Graphics.DrawLine(k2, New Point(e.Header.Width - 1, 1), New Point(e.Header.Width - 1, colH))
+            Case 1
+                e.Graphics.DrawImage(My.Resources.v51, New Rectangle(ListView1.Columns(0).Width, 0, e.Header.Width + 5, 24))
+                e.Graphics.DrawString(e.Header.Text, Font, Brushes.White, ListView1.Columns(0).Width + 3, 5)
+                e.Graphics.DrawLine(k2, New Point(ListView1.Columns(0).Width + e.Header.Width - 1, 1), New Point(ListView1.Columns(0).Width + e.Header.Width - 1, colH))
+        End Select
+    End Sub
+    Dim k2 As New Pen(Color.FromArgb(150, 50, 50))
+
+    Private Sub ListView1_SizeChanged(sender As Object, e As System.EventArgs) Handles ListView1.SizeChanged
+        ' Gives column 1 the rest of the width minus 4 pixels. For example, width 360 with columns
+        ' 196 and 81 gives 81 + (360 - 277 - 4) = 160.
+        ListView1.Columns(1).Width += ListView1.Width - (ListView1.Columns(0).Width + ListView1.Columns(1).Width) - 4
+    End Sub
+
+
+    ''' <summary>
+    ''' OwnerDraw is on only for the custom header, so rows are left to default drawing.
+    ''' </summary>
+    Private Sub ListView1_DrawSubItem(sender As System.Object, e As System.Windows.Forms.DrawListViewSubItemEventArgs) Handles ListView1.DrawSubItem
+        e.DrawDefault = True
+    End Sub
+#End Region
+
+#Region "ListBox1 Item Draw"
+    Dim asd As Brush
+    ''' <summary>
+    ''' Rows are 15 pixels tall and drawn at 15 * index. e.State is matched against exact flag sums,
+    ''' so a state combination not listed draws nothing.
+    ''' </summary>
+    Private Sub ListBox1_DrawItem(sender As System.Object, e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
+        If e.Index < 0 Then
+            Exit Sub
+        End If
+        Select Case e.State
+            ' Selected or focused rows get the x2 image with white text; plain rows get the list
+            ' back colour with dark red text.
+            Case = DrawItemState.Selected + DrawItemState.NoFocusRect + DrawItemState.NoAccelerator
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case = DrawItemState.NoFocusRect + DrawItemState.NoAccelerator
+                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case = DrawItemState.Focus + DrawItemState.NoFocusRect + DrawItemState.NoAccelerator
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case = DrawItemState.Selected + DrawItemState.Focus + DrawItemState.NoFocusRect + DrawItemState.NoAccelerator
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case = DrawItemState.Selected + DrawItemState.Focus + DrawItemState.NoAccelerator
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case = DrawItemState.Selected + DrawItemState.NoAccelerator
+                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+            Case = DrawItemState.NoAccelerator
+                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+        End Select
+    End Sub
+#End Region
+
+#Region "Form Load"
+    Private Sub AboutBox4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Focus()
+        ' The brush for unselected rows must exist before items are added below and painted.
+        asd = New SolidBrush(ListBox1.BackColor)
+        TitleControlBox1.Button14.Enabled = False
+        TitleControlBox1.Button15.Enabled = False
+        TitleControlBox1.IsDoubleClickToggleEnabled = False
+        ' Playlists are read from a Playlists folder in the parent of the application directory.
+        ' The extension test is case-sensitive, so only ".PLXD" files are listed.
+        For Each g In IO.Directory.GetFiles(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists")
+            If FileIO.FileSystem.GetFileInfo(g).Extension = ".PLXD" Then
+                ListBox1.Items.Add(FileIO.FileSystem.GetName(g).Replace(FileIO.FileSystem.GetFileInfo(g).Extension, ""))
+            End If
+        Next
+        ' With no playlists, Items(0) throws and the Catch leaves the file list empty.
+        Try
+            ListView1.Items.Clear()
+            If FileIO.FileSystem.FileExists(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.Items(0).ToString & ".PLXD") Then
+                Dim reader As New StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.Items(0).ToString & ".PLXD")
+                ' Playlist format: the first line holds the entry count, then one "name \ path"
+                ' line per entry. Val of a non-numeric first line is 0, so no rows are read.
+                For i = 0 To Val(reader.ReadLine) - 1
+                    Dim asd As New RichTextBox
+                    asd.Text = reader.ReadLine
+                    Dim fjk As Integer = 0
+                    ' The text before " \ " becomes the displayed name, and the text after it,
+                    ' skipping the three separator characters, is the full path kept in Tag for
+                    ' the Add button.
+                    asd.Find(" \ ")
+                    fjk = asd.SelectionStart
+                    asd.SelectionStart = 0
+                    asd.SelectionLength = fjk
+                    Dim sdf As New ListViewItem
+                    sdf.Text = asd.SelectedText
+                    asd.SelectionStart = fjk + 3
+                    asd.SelectionLength = asd.TextLength
+                    sdf.Tag = asd.SelectedText
+                    sdf.SubItems.Add(FileIO.FileSystem.GetFileInfo(asd.SelectedText).Extension)
+                    Me.ListView1.Items.Add(sdf)
+                Next
+                reader.Close()
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+#End Region
+
+#Region "Add To SSM's listview"
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+        Try
+            If ListView1.SelectedIndices.Count = 0 Then
+                MsgBox("No file(s) selected in the playlist.", MsgBoxStyle.Information)
+            Else
+                For Each it In ListView1.SelectedIndices
+                    Dim Filename As String = ListView1.Items.Item(it).Tag
+                    ' FileLen returns a Long, so a file above Integer.MaxValue bytes throws
+                    ' OverflowException here; the Catch shows its message, and rows already added
+                    ' for earlier selections stay in the main list.
+                    Dim FileSizeBytes As Integer = FileLen(Filename)
+                    Dim sz As String = FileSizeBytes.ToString
+                    Dim SizeString As String = ""
+                    If FileSizeBytes < 1024 Then
+                        SizeString = FileSizeBytes.ToString & " Bytes"
+                    ElseIf FileSizeBytes >= 1024 And FileSizeBytes < 1048576 Then
+                        ' Keeps at most two decimals by cutting the text three characters past the
+                        ' dot. For example, 1500 bytes gives 1.46484375, which becomes "1.46 KB".
+                        ' Files of 1073741824 bytes or more match no branch and get an empty size
+                        ' text.
+                        sz = Val(sz) / 1024
+                        Dim gf As New RichTextBox
+                        gf.Text = sz
+                        gf.Find(".")
+                        gf.SelectionStart += 3
+                        gf.SelectionLength = gf.TextLength
+                        gf.SelectedText = ""
+                        SizeString = gf.Text & " KB"
+                    ElseIf FileSizeBytes >= 1048576 And FileSizeBytes < 1073741824 Then
+                        sz = Val(sz) / 1048576
+                        Dim gf As New RichTextBox
+                        gf.Text = sz
+                        gf.Find(".")
+                        gf.SelectionStart += 3
+                        gf.SelectionLength = gf.TextLength
+                        gf.SelectedText = ""
+                        SizeString = gf.Text & " MB"
+                    End If
+2:                  Dim row As String() = {My.Computer.FileSystem.GetFileInfo(Filename).Extension, SizeString, My.Computer.FileSystem.GetFileInfo(Filename).CreationTime, Filename}
+                    ' Columns after the name are extension, size text, creation time and full
+                    ' path. The same file can be added more than once.
+                    SSM.ListView1.Items.Add(My.Computer.FileSystem.GetName(Filename)).SubItems.AddRange(row)
+                Next
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
+        Try
+            ListView1.Items.Clear()
+            ' When the selection is cleared, SelectedItem is Nothing; the resulting exception is
+            ' caught and the list stays empty.
+            If FileIO.FileSystem.FileExists(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD") Then
+                Dim reader As New StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD")
+                For i = 0 To Val(reader.ReadLine) - 1
+                    Dim asd As New RichTextBox
+                    asd.Text = reader.ReadLine
+                    Dim fjk As Integer = 0
+                    asd.Find(" \ ")
+                    fjk = asd.SelectionStart
+                    asd.SelectionStart = 0
+                    asd.SelectionLength = fjk
+                    Dim sdf As New ListViewItem
+                    sdf.Text = asd.SelectedText
+                    asd.SelectionStart = fjk + 3
+                    asd.SelectionLength = asd.TextLength
+                    sdf.Tag = asd.SelectedText
+                    sdf.SubItems.Add(FileIO.FileSystem.GetFileInfo(asd.SelectedText).Extension)
+                    Me.ListView1.Items.Add(sdf)
+                Next
+                reader.Close()
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub TitleControlBox1_Load(sender As System.Object, e As System.EventArgs) Handles TitleControlBox1.Load
+
+    End Sub
+
+    Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged
+
+    End Sub
+End Class
