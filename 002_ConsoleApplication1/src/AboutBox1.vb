@@ -149,7 +149,7 @@ Public NotInheritable Class AboutBox1
                         richtextbox2.SelectionLength = 1
                         If richtextbox2.SelectedText = "/" Then
                             richtextbox2.SelectedText = ""
-                            richtextbox2.Text = "http://" & KDL2.Host & "/" & richtextbox2.Text
+                            richtextbox2.Text = "http://" & KDL2.Authority & "/" & richtextbox2.Text
                             GoTo KCC
                         Else
                             richtextbox2.SelectionLength = 7
@@ -183,7 +183,7 @@ Public NotInheritable Class AboutBox1
                     Try
                         ' Probes the root-based address. bstream(20) has 21 elements, and at most
                         ' 20 bytes are read into it.
-                        Dim astream As Stream = WebClient1.OpenRead("http://" & KDL2.Host & "/" & jh.Text)
+                        Dim astream As Stream = WebClient1.OpenRead("http://" & KDL2.Authority & "/" & jh.Text)
                         Dim bstream(20) As Byte
                         astream.Read(bstream, 0, 20)
                         astream.Close()
@@ -214,7 +214,7 @@ Public NotInheritable Class AboutBox1
                             richtextbox2.Text = jh.Text
                             GoTo KCC
                         Else
-                            richtextbox2.Text = "http://" & KDL2.Host & "/" & hj
+                            richtextbox2.Text = "http://" & KDL2.Authority & "/" & hj
                             GoTo KCC
                         End If
                     Catch ex As Exception
@@ -334,7 +334,7 @@ KCC:
                         richtextbox2f.SelectionLength = 1
                         If richtextbox2f.SelectedText = "/" Then
                             richtextbox2f.SelectedText = ""
-                            richtextbox2f.Text = "http://" & KDL2.Host & "/" & richtextbox2f.Text
+                            richtextbox2f.Text = "http://" & KDL2.Authority & "/" & richtextbox2f.Text
                             GoTo KCCf
                         Else
                             richtextbox2f.SelectionLength = 7
@@ -366,7 +366,7 @@ KCC:
                     Dim hjf As String = jhf.Text
                     TextBox1.Text = ""
                     Try
-                        Dim astreamf As Stream = WebClient1.OpenRead("http://" & KDL2.Host & "/" & jhf.Text)
+                        Dim astreamf As Stream = WebClient1.OpenRead("http://" & KDL2.Authority & "/" & jhf.Text)
                         Dim bstreamf(20) As Byte
                         astreamf.Read(bstreamf, 0, 20)
                         astreamf.Close()
@@ -392,7 +392,7 @@ KCC:
                             richtextbox2f.Text = jhf.Text
                             GoTo KCCf
                         Else
-                            richtextbox2f.Text = "http://" & KDL2.Host & "/" & hjf
+                            richtextbox2f.Text = "http://" & KDL2.Authority & "/" & hjf
                             GoTo KCCf
                         End If
                     Catch ex As Exception
@@ -505,7 +505,7 @@ KCCf:
                         richtextbox2.SelectionLength = 1
                         If richtextbox2.SelectedText = "/" Then
                             richtextbox2.SelectedText = ""
-                            richtextbox2.Text = "http://" & KDL2.Host & "/" & richtextbox2.Text
+                            richtextbox2.Text = "http://" & KDL2.Authority & "/" & richtextbox2.Text
                             GoTo KCCh
                         Else
                             richtextbox2.SelectionLength = 7
@@ -537,7 +537,7 @@ KCCf:
                     Dim hj As String = jh.Text
                     TextBox1.Text = ""
                     Try
-                        Dim astream As Stream = WebClient1.OpenRead("http://" & KDL2.Host & "/" & jh.Text)
+                        Dim astream As Stream = WebClient1.OpenRead("http://" & KDL2.Authority & "/" & jh.Text)
                         Dim bstream(20) As Byte
                         astream.Read(bstream, 0, 20)
                         astream.Close()
@@ -563,7 +563,7 @@ KCCf:
                             richtextbox2.Text = jh.Text
                             GoTo KCCh
                         Else
-                            richtextbox2.Text = "http://" & KDL2.Host & "/" & hj
+                            richtextbox2.Text = "http://" & KDL2.Authority & "/" & hj
                             GoTo KCCh
                         End If
                     Catch ex As Exception

@@ -1,0 +1,22 @@
+#!/usr/bin/env bash
+# Builds everything and runs all tests under Mono, in Xvfb when no display is set.
+set -e
+cd "$(dirname "$0")"
+./build.sh
+dotnet build tests/Tests.vbproj -nologo -v q
+if [ -z "$DISPLAY" ]; then
+    Xvfb :97 -screen 0 1280x800x24 >/dev/null 2>&1 &
+    trap 'kill $!' EXIT
+    export DISPLAY=:97
+    sleep 2
+fi
+export MONO_IOMAP=all
+set +e
+mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    tests/bin/Debug/net48/Tests.dll -noshadow | tee out/test.log
+set -e
+summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' out/test.log | tail -1)
+read -r total errors failed skipped <<<"$(echo "$summary" | tr -dc '0-9 ' | tr -s ' ')"
+[ -n "$total" ] || { echo "the tests did not run"; exit 1; }
+echo "$((total - failed - errors - skipped)) passed, $((failed + errors)) failed"
+[ "$failed" -eq 0 ] && [ "$errors" -eq 0 ]
