@@ -6,7 +6,7 @@ cd "$(dirname "$0")"
 dotnet build tests/Tests.vbproj -nologo -v q
 if [ -z "$DISPLAY" ]; then
     Xvfb :97 -screen 0 1280x800x24 >/dev/null 2>&1 &
-    trap 'kill $!' EXIT
+    trap 'kill $! 2>/dev/null || true' EXIT
     export DISPLAY=:97
     sleep 2
 fi
