@@ -7,7 +7,8 @@ for project in \
     001_ConsoleApplication1/src/ConsoleApplication1.csproj \
     002_ConsoleApplication1/src/ConsoleApplication1.vbproj \
     003_My/src/App.vbproj \
-    004_Runner/src/Runner.vbproj; do
+    004_Runner/src/Runner.vbproj \
+    005_WindowsApplication1/src/WindowsApplication1.vbproj; do
     dotnet build "$project" -nologo -v q
 done
 mkdir -p out/Playlists

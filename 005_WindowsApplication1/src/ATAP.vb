@@ -83,13 +83,13 @@ Public NotInheritable Class ATAP
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
     End Sub
     Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
-        ' SourceMode 1 reads from CDS and 2 from TIFS. Any other value adds no new items, and r
+        ' SourceMode 1 reads from DriveSearchForm and 2 from TIFS. Any other value adds no new items, and r
         ' stays 0.
         If SourceMode = 1 Then
             Dim xx As ListViewItem
             ' New items are added before the existing entries are read, so they end up at the top
             ' of the rewritten playlist.
-            For Each xx In CDS.ListView1.SelectedItems
+            For Each xx In DriveSearchForm.ListView1.SelectedItems
                 r += 1
                 ' RI (names) and RI2 (paths) are parallel lists, so index v in one must match
                 ' index v in the other.
@@ -149,7 +149,7 @@ Public NotInheritable Class ATAP
         Dim file As String = (FileIO.FileSystem.GetParentPath(s) + "\Playlists\") + Me.ListBox1.SelectedItem + ".PLXD"
         ' The file is written as UTF-16.
         System.IO.File.WriteAllText(file, veri, System.Text.Encoding.Unicode)
-        Form1.ZOA(CStr(ListBox1.SelectedItem))
+        Form1.LoadPlaylistByName(CStr(ListBox1.SelectedItem))
         RI.Items.Clear()
         RI2.Items.Clear()
         ' r counts only newly added items, so no message is shown when it is 0.

@@ -80,12 +80,12 @@ Public NotInheritable Class AssignFilesForm
         DialogResult = Windows.Forms.DialogResult.OK
         ' Only main-window items whose type sub-item is ".swf" get the list. Each item's Tag is
         ' the key of a control in FGM whose items are replaced by the full paths.
-        For Each i As ListViewItem In FGM.ListView1.SelectedItems
+        For Each i As ListViewItem In FlashGalleryMakerForm.ListView1.SelectedItems
             ' ToLower makes ".SWF" and ".swf" match alike.
             If i.SubItems(1).Text.ToLower = ".swf" Then
-                FGM.Controls.Item(i.Tag).items.clear()
+                FlashGalleryMakerForm.Controls.Item(i.Tag).items.clear()
                 For Each k As ListViewItem In ListView1.Items
-                    FGM.Controls.Item(i.Tag).items.add(k.SubItems.Item(3).Text)
+                    FlashGalleryMakerForm.Controls.Item(i.Tag).items.add(k.SubItems.Item(3).Text)
                 Next
             End If
         Next
@@ -155,11 +155,11 @@ Public NotInheritable Class AssignFilesForm
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False
         TitleControlBox1.IsDoubleClickToggleEnabled = False
-        ' Needs at least one selected item in FGM.ListView1, or Item(0) throws.
-        Label2.Text = " " & FGM.ListView1.SelectedItems.Item(0).Text & "  :"
+        ' Needs at least one selected item in FlashGalleryMakerForm.ListView1, or Item(0) throws.
+        Label2.Text = " " & FlashGalleryMakerForm.ListView1.SelectedItems.Item(0).Text & "  :"
         ' Every stored entry must be a path to an existing file, since FileLen throws for a
         ' missing one.
-        For Each u In FGM.Controls.Item(FGM.ListView1.SelectedItems.Item(0).Tag).items
+        For Each u In FlashGalleryMakerForm.Controls.Item(FlashGalleryMakerForm.ListView1.SelectedItems.Item(0).Tag).items
             Dim r As String = u
             Dim xl As Integer = FileLen(r)
             Dim zez As String = xl.ToString

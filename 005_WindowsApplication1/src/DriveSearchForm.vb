@@ -149,9 +149,9 @@ Public Class DriveSearchForm
 
     Private Sub MenuItem7_Click() Handles MenuItem7.Click
         If ListView1.SelectedIndices.Count <> 0 Then
-            ' Any open ATAP instance is closed before HH is set and ATAP is shown again.
+            ' Any open ATAP instance is closed before SourceMode is set and ATAP is shown again.
             ATAP.Close()
-            ATAP.HH = 1
+            ATAP.SourceMode = If(TypeOf Me Is TIFS, 2, 1)
             ATAP.Show()
         Else
             MsgBox("No file(s) is selected.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
@@ -357,6 +357,30 @@ Public Class DriveSearchForm
     Private Sub b3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomResizeBar.MouseMove
         If (e.Button = Windows.Forms.MouseButtons.Left) Then
             Me.Height = (MousePosition.Y - Me.Top)
+            Me.Refresh()
+        End If
+    End Sub
+
+    Private Sub b1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If (e.Button = Windows.Forms.MouseButtons.Left) Then
+            ' The top edge follows the mouse while the bottom edge stays where it is.
+            Me.SetBounds(Me.Left, MousePosition.Y, Me.Width, (Me.Bottom - MousePosition.Y))
+            Me.Refresh()
+        End If
+    End Sub
+
+    Private Sub b4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If (e.Button = Windows.Forms.MouseButtons.Left) Then
+            ' The left edge follows the mouse while the right edge stays where it is.
+            Me.SetBounds(MousePosition.X, Me.Top, (Me.Right - MousePosition.X), Me.Height)
+            Me.Refresh()
+        End If
+    End Sub
+
+    Private Sub s2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If (e.Button = Windows.Forms.MouseButtons.Left) Then
+            ' The bottom-left corner follows the mouse while the top-right corner stays.
+            Me.SetBounds(MousePosition.X, Me.Top, (Me.Right - MousePosition.X), (MousePosition.Y - Me.Top))
             Me.Refresh()
         End If
     End Sub

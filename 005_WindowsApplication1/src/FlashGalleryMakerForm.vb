@@ -144,6 +144,27 @@ Public Class FlashGalleryMakerForm
             Me.Refresh()
         End If
     End Sub
+    Private Sub b1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            ' The top edge follows the mouse while the bottom edge stays where it is.
+            Me.SetBounds(Me.Left, MousePosition.Y, Me.Width, Me.Bottom - MousePosition.Y)
+            Me.Refresh()
+        End If
+    End Sub
+    Private Sub b4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            ' The left edge follows the mouse while the right edge stays where it is.
+            Me.SetBounds(MousePosition.X, Me.Top, Me.Right - MousePosition.X, Me.Height)
+            Me.Refresh()
+        End If
+    End Sub
+    Private Sub s2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            ' The bottom-left corner follows the mouse while the top-right corner stays.
+            Me.SetBounds(MousePosition.X, Me.Top, Me.Right - MousePosition.X, MousePosition.Y - Me.Top)
+            Me.Refresh()
+        End If
+    End Sub
     Dim menup As Boolean = False
     Dim cup As Point
     Dim sup As Point
@@ -369,15 +390,15 @@ Public Class FlashGalleryMakerForm
     Private Sub Fbutton5_ClickZ() Handles Fbutton5.ClickZ
         ' Closing first resets the default form instance before it is shown again; the same is
         ' done in 765 and 845.
-        AAF3.Close()
+        AssignFilesForm.Close()
         ListView1.Focus()
         If (ListView1.SelectedItems.Count <> 0) Then
             If (ListView1.SelectedItems.Count = 1) Then
                 ' Additional files are allowed only for one .swf row; the extension is compared
                 ' case-insensitively.
                 If (ListView1.SelectedItems.Item(0).SubItems(1).Text.ToLower = ".swf") Then
-                    AAF3.Close()
-                    If AAF3.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    AssignFilesForm.Close()
+                    If AssignFilesForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                     End If
                 Else
@@ -394,8 +415,8 @@ Public Class FlashGalleryMakerForm
     End Sub
 
     Private Sub Fbutton6_ClickZ() Handles Fbutton6.ClickZ
-        SFFP3.Close()
-        If SFFP3.ShowDialog = Windows.Forms.DialogResult.OK Then
+        PlaylistFileSelectorForm.Close()
+        If PlaylistFileSelectorForm.ShowDialog = Windows.Forms.DialogResult.OK Then
 
         End If
     End Sub
@@ -487,8 +508,9 @@ Public Class FlashGalleryMakerForm
     End Sub
 
     Private Sub Fbutton8_ClickZ() Handles Fbutton8.ClickZ
-        aas6.Close()
-        If aas6.ShowDialog = Windows.Forms.DialogResult.OK Then
+        OutputSettingsForm3.Close()
+        OutputSettingsForm3.SettingsHolder = TextBox1
+        If OutputSettingsForm3.ShowDialog = Windows.Forms.DialogResult.OK Then
 
         End If
     End Sub

@@ -4,7 +4,7 @@ Imports System.Threading
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Panel27_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Panel27_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel27.MouseUp
         ' MousePosition is in screen coordinates, so the form's Left is subtracted, and the knob
         ' lands about 10 pixels left of the pointer.
         PictureBox3.Left = MousePosition.X - Me.Left - 10
@@ -42,7 +42,7 @@ Partial Public Class Form1
     ''' Same body as Panel27_MouseUp and Panel26_MouseUp, so a change to the slider must be made in
     ''' all three.
     ''' </summary>
-    Private Sub Panel25_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Panel25_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel25.MouseUp
         PictureBox3.Left = MousePosition.X - Me.Left - 10
 
         If PictureBox3.Left < VolumeTrackStart.Left Then PictureBox3.Left = VolumeTrackStart.Left
@@ -66,7 +66,7 @@ Partial Public Class Form1
         VolumeLabel.Text += "%"
     End Sub
 
-    Private Sub Panel26_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Panel26_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel26.MouseUp
         PictureBox3.Left = MousePosition.X - Me.Left - 10
 
         If PictureBox3.Left < VolumeTrackStart.Left Then PictureBox3.Left = VolumeTrackStart.Left
@@ -91,7 +91,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub toos5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub toos5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toos5.Click
 
     End Sub
 
@@ -99,27 +99,27 @@ Partial Public Class Form1
     ''' <summary>
     ''' Passes only the clicked item's text.
     ''' </summary>
-    Private Sub toos5_ItemClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub toos5_ItemClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles toos5.ItemClicked
         plbb_DropDownItemClicked(e.ClickedItem.Text)
     End Sub
 
-    Private Sub to1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub to1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles to1.Click, cap.Click
         ' Closing first keeps ShowDialog from being called on a form that is already open.
-        PAP.Close()
-        If PAP.ShowDialog = DialogResult.OK Then
+        AddPlaylistForm.Close()
+        If AddPlaylistForm.ShowDialog = DialogResult.OK Then
 
         End If
     End Sub
 
-    Private Sub to2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub to2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles to2.Click, dap.Click
 
-        PDP.Close()
-        If PDP.ShowDialog = DialogResult.OK Then
+        PlaylistDeleteForm.Close()
+        If PlaylistDeleteForm.ShowDialog = DialogResult.OK Then
 
         End If
     End Sub
 
-    Private Sub OpenFilesLocationsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenFilesLocationsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l0.Click
         If ListView1.SelectedItems.Count = 0 Then
             MsgBox("Please select an item.", MsgBoxStyle.Information, "Flash Manager")
             Exit Sub
@@ -131,7 +131,7 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub ArrangeThePlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ArrangeThePlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l5.Click
 
         PARP.Close()
         ' Reopens the window instead of bringing an open one forward.
@@ -140,7 +140,7 @@ Partial Public Class Form1
 
 
 #Region "CopyToolStripMenuItem_Click"
-    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l2.Click
         ' Any failure ends the loop silently, and later items are not copied.
         Try
 
@@ -177,32 +177,32 @@ Partial Public Class Form1
 #End Region
 
 
-    Private Sub CopyToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopyToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l3.Click
 
         If ListView1.SelectedItems.Count = 0 Then
             MsgBox("Please select an item.", MsgBoxStyle.Information, "Flash Manager")
             Exit Sub
         End If
 
-        PCI.Close()
-        If PCI.ShowDialog = DialogResult.OK Then
+        CopyItemsForm.Close()
+        If CopyItemsForm.ShowDialog = DialogResult.OK Then
 
         End If
     End Sub
 
-    Private Sub MoveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MoveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l4.Click
         If ListView1.SelectedItems.Count = 0 Then
             MsgBox("Please select an item.", MsgBoxStyle.Information, "Flash Manager")
             Exit Sub
         End If
 
-        PMI.Close()
-        If PMI.ShowDialog = DialogResult.OK Then
+        MoveItemsForm.Close()
+        If MoveItemsForm.ShowDialog = DialogResult.OK Then
 
         End If
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         ' Movement shows the controls and starts the one-shot hide timer. Setting Enabled when it
         ' is already True does not restart its countdown.
         If _lastMousePosition <> MousePosition() Then
@@ -223,7 +223,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         ' The controls stay shown while the pointer is at or below their top edge.
         If MousePosition.Y < Panel10.Top Then
             Panel10.Visible = False
@@ -232,10 +232,10 @@ Partial Public Class Form1
         Timer3.Enabled = False
     End Sub
 
-    Private Sub SeekLn_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub SeekLn_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles SeekLn.Paint
 
     End Sub
-    Private Sub ListView1_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListView1_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SizeChanged
 
     End Sub
 End Class

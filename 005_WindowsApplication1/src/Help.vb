@@ -269,6 +269,36 @@ Public Class HELP
         End If
     End Sub
 
+    Private Sub b1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            With Me
+                ' Only the top edge follows the cursor; the bottom stays fixed.
+                .SetBounds(.Left, MousePosition.Y, .Width, .Bottom - MousePosition.Y)
+                Me.Refresh()
+            End With
+        End If
+    End Sub
+
+    Private Sub b4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            With Me
+                ' Only the left edge follows the cursor; the right stays fixed.
+                .SetBounds(MousePosition.X, .Top, .Right - MousePosition.X, .Height)
+                Me.Refresh()
+            End With
+        End If
+    End Sub
+
+    Private Sub s2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            With Me
+                ' The bottom-left corner follows the cursor; the top-right corner stays fixed.
+                .SetBounds(MousePosition.X, .Top, .Right - MousePosition.X, MousePosition.Y - .Top)
+                Me.Refresh()
+            End With
+        End If
+    End Sub
+
     ''' <summary>
     ''' Releasing the mouse on any border or resize handle clears menup.
     ''' </summary>

@@ -27,6 +27,23 @@ Public NotInheritable Class OutputSettingsForm3
 
     Dim menup As Boolean = 0
 
+    ''' <summary>
+    ''' Where the opener keeps the settings this dialog reads and writes: FlashGalleryMakerForm's
+    ''' hidden TextBox1 (its Text), or the hidden ListBox of SFE's selected row (its Tag). The
+    ''' opener sets it before ShowDialog.
+    ''' </summary>
+    Public SettingsHolder As Control
+
+    Private Property Settings() As String
+        Get
+            If TypeOf SettingsHolder Is ListBox Then Return CStr(SettingsHolder.Tag)
+            Return SettingsHolder.Text
+        End Get
+        Set(ByVal value As String)
+            If TypeOf SettingsHolder Is ListBox Then SettingsHolder.Tag = value Else SettingsHolder.Text = value
+        End Set
+    End Property
+
     Private Sub AboutBox12_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
@@ -40,13 +57,13 @@ Public NotInheritable Class OutputSettingsForm3
             Me.TitleControlBox1.Button15.Enabled = False
             Me.TitleControlBox1.IsDoubleClickToggleEnabled = False
 
-            If SSM.TextBox1.Text = "" Then
+            If Settings = "" Then
                 Exit Sub
             End If
             Dim leftX As Integer
             Dim rightX As Integer
             Dim rtb As New RichTextBox
-            rtb.Text = SSM.TextBox1.Text
+            rtb.Text = Settings
             rtb.Find("quality:")
             ' 8 is the length of "quality:", so the value starts just after the key and runs up to
             ' the next "|".
@@ -180,7 +197,7 @@ Public NotInheritable Class OutputSettingsForm3
         X = "quality:" & Me.ComboBox1.Text & "|scale:" & scal & "|align:" & Z.ToString() & "|smooth:" & Int(Me.CheckBox1.Checked).ToString()
         ' This replaces the whole settings text, so any content other than these four fields is
         ' dropped.
-        SSM.TextBox1.Text = X
+        Settings = X
         Me.Close()
     End Sub
 

@@ -367,15 +367,15 @@ Public Class SFE
         End If
     End Sub
     Private Sub FFbutton3_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
-        AAF.Close()
+        AddFilesForm.Close()
         ListView1.Focus()
         If ListView1.SelectedItems.Count Then
             If ListView1.SelectedItems.Count = 1 Then
                 ' SubItems(1) is the Type column, which holds the extension with its dot. Only
                 ' .swf takes extra files.
                 If ListView1.SelectedItems.Item(0).SubItems.Item(1).Text.ToLower = ".swf" Then
-                    AAF.Close()
-                    If AAF.ShowDialog = DialogResult.OK Then
+                    AddFilesForm.Close()
+                    If AddFilesForm.ShowDialog = DialogResult.OK Then
 
                     End If
                 Else
@@ -389,8 +389,8 @@ Public Class SFE
         End If
     End Sub
     Private Sub FFbutton4_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton4.ClickZ
-        SFFP.Close()
-        If SFFP.ShowDialog = DialogResult.OK Then
+        SelectFilesForm.Close()
+        If SelectFilesForm.ShowDialog = DialogResult.OK Then
 
         End If
 
@@ -449,12 +449,13 @@ Public Class SFE
     End Sub
 
     Private Sub Fbutton6_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton6.ClickZ
-        AAS5.Close()
+        OutputSettingsForm3.Close()
         ListView1.Focus()
         If ListView1.SelectedItems.Count Then
             If ListView1.SelectedItems.Count = 1 Then
-                AAS5.Close()
-                If AAS5.ShowDialog = DialogResult.OK Then
+                OutputSettingsForm3.Close()
+                OutputSettingsForm3.SettingsHolder = Me.Controls.Item(ListView1.SelectedItems(0).Tag)
+                If OutputSettingsForm3.ShowDialog = DialogResult.OK Then
 
                 End If
 

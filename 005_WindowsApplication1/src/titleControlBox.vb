@@ -143,6 +143,24 @@ Public Class titleControlBox
         menup = False
     End Sub
 
+    ''' <summary>
+    ''' Drags the parent form while the left button is held: the first move keeps the pointer's
+    ''' offset from the form in cup, and MouseUp ends the drag by clearing menup.
+    ''' </summary>
+    Private Sub titleControlBox_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            If menup = False Then
+                menup = True
+                cup = New Point(MousePosition.X - ParentForm.Left, MousePosition.Y - ParentForm.Top)
+            End If
+            ParentForm.Location = New Point(MousePosition.X - cup.X, MousePosition.Y - cup.Y)
+        End If
+    End Sub
+
+    Private Sub title_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        titleControlBox_MouseMove(sender, e)
+    End Sub
+
     
 
     Private Sub title_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles title.DoubleClick

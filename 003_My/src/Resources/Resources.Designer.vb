@@ -44,6 +44,13 @@ Namespace My.Resources
             End Set
         End Property
 
+        Friend ReadOnly Property bacl51() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("bacl51", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
         Friend ReadOnly Property close() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("close", resourceCulture)
@@ -247,6 +254,20 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property siZe2() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("siZe2", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property siZe2___Copy() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("siZe2___Copy", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
         Friend ReadOnly Property stop1() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("stop1", resourceCulture)
@@ -264,6 +285,13 @@ Namespace My.Resources
         Friend ReadOnly Property stopover1() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("stopover1", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property v51() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("v51", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
@@ -320,6 +348,13 @@ Namespace My.Resources
         Friend ReadOnly Property VSoffO() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("VSoffO", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property x2() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("x2", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Header
+Partial Class FBUTTON
     Inherits System.Windows.Forms.UserControl
 
     'UserControl overrides dispose to clean up the component list.
@@ -52,12 +52,12 @@ Partial Class Header
         Me.Label3.Text = "Name"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Header
+        'FBUTTON
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.Panel11)
-        Me.Name = "Header"
+        Me.Name = "FBUTTON"
         Me.Size = New System.Drawing.Size(89, 24)
         Me.Panel11.ResumeLayout(False)
         Me.Panel11.PerformLayout()
