@@ -546,9 +546,9 @@ Public Class DriveSearchForm
             End If
 
         Else
-            ' In folder mode, a single leading quote character is prepended to the folder path. No
-            ' closing quote is added.
-            f.StartInfo.Arguments = Chr(34) & TextBox1.Text
+            ' In folder mode, the folder path is passed in quotes, so a path with spaces stays one
+            ' argument.
+            f.StartInfo.Arguments = Chr(34) & TextBox1.Text & Chr(34)
             f.Start()
             Timer1.Enabled = True
         End If

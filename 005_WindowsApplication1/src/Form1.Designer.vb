@@ -688,7 +688,6 @@ Partial Class Form1
         Me.Button8.Location = New System.Drawing.Point(4, 2)
         Me.Button8.Size = New System.Drawing.Size(58, 24)
         Me.Button8.TabIndex = 0
-        Me.Button8.Tag = "toos"
         Me.Button8.Text = "File"
         Me.Button8.UseVisualStyleBackColor = False
         Me.Button8.Name = "Button8"
@@ -702,7 +701,6 @@ Partial Class Form1
         Me.Button11.Location = New System.Drawing.Point(184, 2)
         Me.Button11.Size = New System.Drawing.Size(58, 24)
         Me.Button11.TabIndex = 3
-        Me.Button11.Tag = "toos4"
         Me.Button11.Text = "More"
         Me.Button11.UseVisualStyleBackColor = False
         Me.Button11.Name = "Button11"
@@ -716,7 +714,6 @@ Partial Class Form1
         Me.Button10.Location = New System.Drawing.Point(124, 2)
         Me.Button10.Size = New System.Drawing.Size(58, 24)
         Me.Button10.TabIndex = 2
-        Me.Button10.Tag = "toos3"
         Me.Button10.Text = "Tools"
         Me.Button10.UseVisualStyleBackColor = False
         Me.Button10.Name = "Button10"
@@ -730,7 +727,6 @@ Partial Class Form1
         Me.Button9.Location = New System.Drawing.Point(64, 2)
         Me.Button9.Size = New System.Drawing.Size(58, 24)
         Me.Button9.TabIndex = 1
-        Me.Button9.Tag = "toos2"
         Me.Button9.Text = "View"
         Me.Button9.UseVisualStyleBackColor = False
         Me.Button9.Name = "Button9"
@@ -923,6 +919,8 @@ Partial Class Form1
         'v1
         '
         Me.v1.Text = "High"
+        Me.v1.Checked = True
+        Me.v1.CheckState = System.Windows.Forms.CheckState.Checked
         Me.v1.Name = "v1"
         '
         'v2
@@ -950,6 +948,8 @@ Partial Class Form1
         'k1
         '
         Me.k1.Text = "Auto"
+        Me.k1.Checked = True
+        Me.k1.CheckState = System.Windows.Forms.CheckState.Checked
         Me.k1.Name = "k1"
         '
         'k2
@@ -975,6 +975,8 @@ Partial Class Form1
         'g0
         '
         Me.g0.Text = "Auto"
+        Me.g0.Checked = True
+        Me.g0.CheckState = System.Windows.Forms.CheckState.Checked
         Me.g0.Name = "g0"
         '
         'g1
