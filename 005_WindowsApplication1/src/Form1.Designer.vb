@@ -1294,8 +1294,8 @@ Partial Class Form1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(225, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(225, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(900, 560)
-        Me.Controls.Add(Me.FlashOCX)
         Me.Controls.Add(Me.Button12)
+        Me.Controls.Add(Me.FlashOCX)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.RightP)
         Me.Controls.Add(Me.Panel10)

@@ -21,6 +21,11 @@ Namespace AxShockwaveFlashObjects
 
         Private _movie As String = ""
 
+        Public Sub New()
+            ' The player takes the keyboard focus, as the ActiveX control does.
+            SetStyle(ControlStyles.Selectable, True)
+        End Sub
+
         Public Event FSCommand(ByVal sender As Object, ByVal e As _IShockwaveFlashEvents_FSCommandEvent)
 
         Public Property FlashVars As String = ""

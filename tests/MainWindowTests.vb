@@ -1,0 +1,213 @@
+Imports System.ComponentModel
+
+''' <summary>The main window's jobs, run through its menus, buttons and list.</summary>
+Public Class MainWindowTests
+
+    Private Shared Function Texts(ByVal menu As Menu) As String()
+        Return menu.MenuItems.Cast(Of MenuItem)().Select(Function(m) m.Text).ToArray()
+    End Function
+
+    Private Shared Sub Choose(ByVal main As Form1, ByVal playlist As String)
+        main.Pl.MenuItems.Cast(Of MenuItem)().First(Function(m) m.Text = playlist).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Listed(ByVal main As Form1) As String()
+        Return main.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & " \ " & CStr(i.Tag)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub LoadListsThePlaylistsAndChoosingOneFillsTheList()
+        Dim files As String() = MediaFiles("one.swf", "two.flv")
+        Dim main As Form1 = Start("Rock", "Jazz")
+        WritePlaylist("Rock", files)
+
+        Assert.Equal({"Jazz", "Rock"}, Texts(main.Pl).Take(2).OrderBy(Function(t) t))
+        Assert.Equal({"-", "New Playlist...", "-", "Delete Playlist..."}, Texts(main.Pl).Skip(2))
+        Assert.Equal("Select A Playlist", main.Plas.Text)
+        Assert.Equal("100%", main.VolumeLabel.Text)
+        Raise(main.toos5, "OnOpening", New CancelEventArgs())
+        Assert.Equal({"Jazz", "Rock"}, main.toos5.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
+
+        Choose(main, "Rock")
+        Assert.Equal("Rock", main.Plas.Text)
+        Assert.Equal({"one \ " & files(0), "two \ " & files(1)}, Listed(main))
+        Dim jazz As ToolStripItem = main.toos5.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Jazz")
+        Raise(main.toos5, "OnItemClicked", New ToolStripItemClickedEventArgs(jazz))
+        Assert.Equal("Jazz", main.Plas.Text)
+        Assert.Empty(main.ListView1.Items)
+    End Sub
+
+    <Fact>
+    Public Sub PlaylistsAreCreatedAndDeletedFromThePlaylistMenus()
+        Dim main As Form1 = Start("Old")
+        WhileModal(Sub()
+                       Forms().AddPlaylistForm.TextBox1.Text = "New one"
+                       Click(Forms().AddPlaylistForm.Fbutton3)
+                   End Sub, Sub() main.cap.PerformClick())
+        Assert.True(IO.File.Exists(Path.Combine(PlaylistFolder, "New one.PLXD")))
+        Assert.Contains("New one", Texts(main.Pl))
+
+        WhileModal(Sub()
+                       Dim dialog As PlaylistDeleteForm = Forms().PlaylistDeleteForm
+                       dialog.ListBox1.SelectedItem = "Old"
+                       WhileModal(Sub() Answer("Yes"), Sub() Click(dialog.Fbutton3))
+                       dialog.Close()
+                   End Sub, Sub() main.to2.PerformClick())
+        Assert.False(IO.File.Exists(Path.Combine(PlaylistFolder, "Old.PLXD")))
+        Assert.Equal({"New one", "-", "New Playlist...", "-", "Delete Playlist..."}, Texts(main.Pl))
+    End Sub
+
+    <Fact>
+    Public Sub ItemsAreAddedRemovedAndArrangedInStepWithThePlaylistFile()
+        Dim files As String() = MediaFiles("a.swf", "b.swf", "c.flv")
+        Dim main As Form1 = Start("List")
+        WritePlaylist("List", files(0), files(1))
+        Choose(main, "List")
+
+        main.PlayFile(files(2))
+        main.AddNowPlayingFileToolStripMenuItem.PerformClick()
+        Assert.Equal({"3", "a \ " & files(0), "b \ " & files(1), "c \ " & files(2)}, ReadPlaylist("List"))
+
+        main.ListView1.Items(1).Selected = True
+        main.Button5.PerformClick()
+        Assert.Equal({"a \ " & files(0), "c \ " & files(2)}, Listed(main))
+        Assert.Equal({"2", "a \ " & files(0), "c \ " & files(2)}, ReadPlaylist("List"))
+
+        WhileModal(Sub()
+                       Dim arrange As PARP = Forms().PARP
+                       arrange.ListView1.Items(1).Selected = True
+                       Click(arrange.Fbutton3)
+                       Click(arrange.Fbutton2)
+                   End Sub, Sub() main.l6.PerformClick())
+        Assert.Equal({"c \ " & files(2), "a \ " & files(0)}, Listed(main))
+        Assert.Equal({"2", "c \ " & files(2), "a \ " & files(0)}, ReadPlaylist("List"))
+    End Sub
+
+    <Fact>
+    Public Sub ItemsAreCopiedAndMovedToAnotherPlaylist()
+        Dim files As String() = MediaFiles("a.swf", "b.swf")
+        Dim main As Form1 = Start("From", "To")
+        WritePlaylist("From", files)
+        WritePlaylist("To")
+        Choose(main, "From")
+
+        main.ListView1.Items(0).Selected = True
+        WhileModal(Sub() WhileModal(Sub() Answer("OK"), Sub() Click(Forms().CopyItemsForm.Fbutton3)),
+                   Sub() main.l3.PerformClick())
+        Assert.Equal({"1", "a \ " & files(0)}, ReadPlaylist("To"))
+        Assert.Equal(2, main.ListView1.Items.Count)
+
+        main.ListView1.SelectedItems.Clear()
+        main.ListView1.Items(1).Selected = True
+        WhileModal(Sub() WhileModal(Sub() Answer("OK"), Sub() Click(Forms().MoveItemsForm.Fbutton3)),
+                   Sub() main.l4.PerformClick())
+        Assert.Equal({"2", "b \ " & files(1), "a \ " & files(0)}, ReadPlaylist("To"))
+        Assert.Equal({"1", "a \ " & files(0)}, ReadPlaylist("From"))
+        Assert.Equal({"a \ " & files(0)}, Listed(main))
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAnItemPlaysItAndTheKeysStepThroughTheList()
+        Dim files As String() = MediaFiles("a.swf", "b.flv")
+        Dim main As Form1 = Start("P")
+        WritePlaylist("P", files)
+        Choose(main, "P")
+
+        main.ListView1.Items(0).Selected = True
+        Assert.Equal(files(0), main.FlashOCX.Movie)
+        Raise(main.FlashOCX, "OnPreviewKeyDown", New PreviewKeyDownEventArgs(Keys.Down))
+        Assert.Equal(DataFolder & "\hih.swf", main.FlashOCX.Movie)
+        Assert.Equal("vp=file:///" & files(1) & "&s=0&p=-2&sm=0&v=1", main.FlashOCX.FlashVars)
+        Raise(main.FlashOCX, "OnPreviewKeyDown", New PreviewKeyDownEventArgs(Keys.Down))
+        Assert.Equal(files(0), main.FlashOCX.Movie)
+
+        ' The movie reports its length (xX0caxs1) and position (xX0caxs2) in seconds.
+        main.FlashOCX.RaiseFSCommand("xX0caxs1", "125")
+        main.FlashOCX.RaiseFSCommand("xX0caxs2", "25")
+        Assert.Equal("0:25 - 2:05", main.Label5.Text)
+        Assert.Equal(main.TrimB.Left + (main.SeekLn.Width - main.Seeker.Width) \ 5, main.Seeker.Left)
+    End Sub
+
+    <Fact>
+    Public Sub TheViewMenusAndTheVolumeTrackSetThePlayer()
+        Dim main As Form1 = Start()
+        main.v2.PerformClick()
+        Assert.Equal("Medium", main.FlashOCX.Quality2)
+        Raise(main.ToolStripMenuItem7, "OnDropDownShow", EventArgs.Empty)
+        Assert.True(main.v2.Checked And Not main.v1.Checked)
+        main.k3.PerformClick()
+        Assert.Equal("ExactFit", main.FlashOCX.CtlScale)
+        main.g6.PerformClick()
+        Assert.Equal(5, main.FlashOCX.AlignMode)
+
+        ' The knob lands 10 pixels left of the pointer; half of the 30-pixel track is 50%.
+        Cursor.Position = New Point(main.Left + main.VolumeTrackStart.Left + 15 + 10, main.Top + 5)
+        Raise(main.Panel26, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.Equal("50%", main.VolumeLabel.Text)
+        Assert.Equal("v=0.5", main.FlashOCX.FlashVars)
+
+        main.c1.PerformClick()
+        Assert.False(main.RightP.Visible)
+        Raise(main.FlashOCX, "OnPreviewKeyDown", New PreviewKeyDownEventArgs(Keys.Escape))
+        Assert.True(main.RightP.Visible)
+        Assert.False(main.Button12.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ScreenshotsAreNumberedInTheChosenFormatAndTheCounterOutlivesARestart()
+        IO.File.WriteAllText(Path.Combine(DataFolder, "SCH4.PXD"), "0")
+        IO.File.WriteAllText(Path.Combine(DataFolder, "ScrSet.PXD"), "Jpeg")
+        Dim shots As String = TASS.ScreenshotsFolder.Replace("\", "/")
+        Dim main As Form1 = Start()
+        Try
+            main.TakingAScreenshotTojpegToolStripMenuItem.PerformClick()
+            Assert.Equal(main.FlashOCX.Size, Image.FromFile(shots & "0.jpeg").Size)
+            IO.File.WriteAllText(Path.Combine(DataFolder, "ScrSet.PXD"), "Png")
+            main.TakingAScreenshotTojpegToolStripMenuItem.PerformClick()
+            Assert.True(IO.File.Exists(shots & "1.png"))
+
+            main = Start()
+            main.TakingAScreenshotTojpegToolStripMenuItem.PerformClick()
+            Assert.True(IO.File.Exists(shots & "2.png"))
+            Assert.Equal("3", IO.File.ReadAllText(Path.Combine(DataFolder, "SCH4.PXD")))
+
+            WhileModal(Sub()
+                           WhileModal(Sub() Answer("Yes"), Sub() Click(Forms().TASS.Fbutton1))
+                           Forms().TASS.Close()
+                       End Sub, Sub() main.ToolStripMenuItem4.PerformClick())
+            Assert.Equal("0", IO.File.ReadAllText(Path.Combine(DataFolder, "SCH4.PXD")))
+            Assert.Equal(0, main.SC)
+        Finally
+            For Each shot As String In {"0.jpeg", "1.png", "2.png"}
+                IO.File.Delete(shots & shot)
+            Next
+            IO.File.WriteAllText(Path.Combine(DataFolder, "ScrSet.PXD"), "Jpeg")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheToolAndHelpMenusOpenTheirWindows()
+        Dim main As Form1 = Start()
+        main.ComputerDrivesSearcherToolStripMenuItem.PerformClick()
+        Assert.Equal("Computer Drives Searcher", Forms().DriveSearchForm.Text)
+        main.TemporaryInternetFilesSearcherToolStripMenuItem.PerformClick()
+        Assert.True(Forms().TIFS.Visible)
+        main.FlashGalleryMakerToexeToolStripMenuItem.PerformClick()
+        Assert.True(Forms().FlashGalleryMakerForm.Visible)
+        main.ToolStripMenuItem9.PerformClick()
+        Assert.True(Forms().SFE.Visible)
+
+        main.ToolStripMenuItem10.PerformClick()
+        Dim help As WindowsApplication1.HELP = Forms().HELP
+        Raise(help.LinkLabel6, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(help.LinkLabel6.Links(0)))
+        Assert.True(help.Textbox5.Visible)
+        Assert.Contains("Flash Files Downloader :", help.Textbox5.Text)
+        Dim aboutShown As Boolean = False
+        WhileModal(Sub()
+                       aboutShown = Forms().ABOUTME.Visible
+                       Forms().ABOUTME.Close()
+                   End Sub, Sub() main.ToolStripMenuItem11.PerformClick())
+        Assert.True(aboutShown)
+    End Sub
+End Class
