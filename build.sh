@@ -8,7 +8,10 @@ for project in \
     002_ConsoleApplication1/src/ConsoleApplication1.vbproj \
     003_My/src/App.vbproj \
     004_Runner/src/Runner.vbproj \
-    005_WindowsApplication1/src/WindowsApplication1.vbproj; do
+    005_WindowsApplication1/src/WindowsApplication1.vbproj \
+    stubs/Packager/Packager.vbproj; do
     dotnet build "$project" -nologo -v q
 done
 mkdir -p out/Playlists
+# The player templates and hih.swf: blank placeholders for the Flash player art (stubs/Data).
+cp -r stubs/Data/. out/Data/

@@ -17,6 +17,28 @@ Public Class FlashGalleryMakerForm
     Dim F As New Process()
     Dim Isok As Boolean = False
     Private Const CS_DROPSHADOW As Integer = &H20000
+    ''' <summary>
+    ''' What Make builds with: the folder of the player templates, the builder program, the file
+    ''' the settings go to and the kind of file made. SSM, the Screen Saver Maker, is this window
+    ''' with its own.
+    ''' </summary>
+    Protected Templates As String = "\FPEP3\", Builder As String = "\FGE.exe", SettingsFile As String = "\SetFGM.txt", MadeFile As String = "Executable file (*.exe)|*.exe"
+
+    ''' <summary>The dialog for the selected row's additional files.</summary>
+    Protected Overridable Function AssignDialog() As Form
+        Return AssignFilesForm
+    End Function
+
+    ''' <summary>The dialog that adds rows from a playlist.</summary>
+    Protected Overridable Function PlaylistDialog() As Form
+        Return PlaylistFileSelectorForm
+    End Function
+
+    ''' <summary>The dialog for the settings kept in TextBox1.</summary>
+    Protected Overridable Function SettingsDialog() As Form
+        OutputSettingsForm3.SettingsHolder = TextBox1
+        Return OutputSettingsForm3
+    End Function
 
     Public Sub New()
         InitializeComponent()
@@ -55,9 +77,9 @@ Public Class FlashGalleryMakerForm
                     ' Kill here deletes files. Within one Try, a missing file skips the deletes
                     ' after it, so the groups are kept apart to stop one missing file from
                     ' blocking the others.
-                    Kill(My.Application.Info.DirectoryPath & "\FPEP3\FPEE.exe")
-                    Kill(My.Application.Info.DirectoryPath & "\FPEP3\FPEP.exe")
-                    Kill(My.Application.Info.DirectoryPath & "\SetFGM.txt")
+                    Kill(My.Application.Info.DirectoryPath & Templates & "FPEE.exe")
+                    Kill(My.Application.Info.DirectoryPath & Templates & "FPEP.exe")
+                    Kill(My.Application.Info.DirectoryPath & SettingsFile)
                 Catch ex As Exception
                 End Try
                 Try
@@ -390,15 +412,15 @@ Public Class FlashGalleryMakerForm
     Private Sub Fbutton5_ClickZ() Handles Fbutton5.ClickZ
         ' Closing first resets the default form instance before it is shown again; the same is
         ' done in 765 and 845.
-        AssignFilesForm.Close()
+        AssignDialog.Close()
         ListView1.Focus()
         If (ListView1.SelectedItems.Count <> 0) Then
             If (ListView1.SelectedItems.Count = 1) Then
                 ' Additional files are allowed only for one .swf row; the extension is compared
                 ' case-insensitively.
                 If (ListView1.SelectedItems.Item(0).SubItems(1).Text.ToLower = ".swf") Then
-                    AssignFilesForm.Close()
-                    If AssignFilesForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    AssignDialog.Close()
+                    If AssignDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                     End If
                 Else
@@ -415,8 +437,8 @@ Public Class FlashGalleryMakerForm
     End Sub
 
     Private Sub Fbutton6_ClickZ() Handles Fbutton6.ClickZ
-        PlaylistFileSelectorForm.Close()
-        If PlaylistFileSelectorForm.ShowDialog = Windows.Forms.DialogResult.OK Then
+        PlaylistDialog.Close()
+        If PlaylistDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
         End If
     End Sub
@@ -437,7 +459,7 @@ Public Class FlashGalleryMakerForm
         Fbutton2.Enabled = False
         If (ListView1.Items.Count <> 0) Then
             Dim S As New SaveFileDialog
-            S.Filter = "Executable file (*.exe)|*.exe"
+            S.Filter = MadeFile
             If S.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Label9.Visible = True
                 ' The wait label is painted now, before the blocking file copies.
@@ -448,20 +470,20 @@ Public Class FlashGalleryMakerForm
                 Label9.Refresh()
                 ' Working copies of the builder executables are made here; Timer1 deletes them
                 ' afterwards.
-                FileCopy(My.Application.Info.DirectoryPath & "\FPEP3\FPEE.PHXD", My.Application.Info.DirectoryPath & "\FPEP3\FPEE.exe")
-                FileCopy(My.Application.Info.DirectoryPath & "\FPEP3\FPEP.PHXD", My.Application.Info.DirectoryPath & "\FPEP3\FPEP.exe")
+                FileCopy(My.Application.Info.DirectoryPath & Templates & "FPEE.PHXD", My.Application.Info.DirectoryPath & Templates & "FPEE.exe")
+                FileCopy(My.Application.Info.DirectoryPath & Templates & "FPEP.PHXD", My.Application.Info.DirectoryPath & Templates & "FPEP.exe")
                 F = New Process()
                 F.StartInfo.CreateNoWindow = True
                 F.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-                F.StartInfo.FileName = My.Application.Info.DirectoryPath & "\FGE.exe"
-                ' The arguments are a leading quote, then for each row: path ">" each additional
+                F.StartInfo.FileName = My.Application.Info.DirectoryPath & Builder
+                ' The arguments are one quoted string: for each row, path ">" each additional
                 ' file followed by "?" then "|", and finally the output path. For example:
-                ' "C:\a.swf>x.txt?|C:\b.flv>|C:\out.exe. These separators cannot occur in Windows
+                ' "C:\a.swf>x.txt?|C:\b.flv>|C:\out.exe". These separators cannot occur in Windows
                 ' file names.
                 F.StartInfo.Arguments = """"
                 ' This overwrites the previous SetFGM.txt before the builder starts; Timer1
                 ' deletes it afterwards.
-                FileIO.FileSystem.WriteAllText(My.Application.Info.DirectoryPath & "\SetFGM.txt", TextBox1.Text, False)
+                FileIO.FileSystem.WriteAllText(My.Application.Info.DirectoryPath & SettingsFile, TextBox1.Text, False)
                 Dim i2 As ListViewItem
                 For Each i2 In ListView1.Items
                     F.StartInfo.Arguments &= i2.SubItems(4).Text & ">"
@@ -471,7 +493,7 @@ Public Class FlashGalleryMakerForm
                     Next
                     F.StartInfo.Arguments += "|"
                 Next
-                F.StartInfo.Arguments += S.FileName
+                F.StartInfo.Arguments += S.FileName & """"
                 ' Start returns at once; Timer1 polls for the exit so the window stays responsive.
                 F.Start()
                 Timer1.Enabled = True
@@ -508,9 +530,8 @@ Public Class FlashGalleryMakerForm
     End Sub
 
     Private Sub Fbutton8_ClickZ() Handles Fbutton8.ClickZ
-        OutputSettingsForm3.Close()
-        OutputSettingsForm3.SettingsHolder = TextBox1
-        If OutputSettingsForm3.ShowDialog = Windows.Forms.DialogResult.OK Then
+        SettingsDialog.Close()
+        If SettingsDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
         End If
     End Sub

@@ -57,7 +57,7 @@ Public Class SFE
                         ' "intro.swf" becomes "intro.exe".
                         name = name.Substring(0, name.Length - 4) & ".exe"
                         ' Arguments are joined with "|" in this order: output name, source path,
-                        ' each attached file, then the target folder last.
+                        ' each attached file, then the target folder last, all in one quoted string.
                         F.StartInfo.Arguments = Chr(34) & name & "|"
                         F.StartInfo.Arguments &= ListView1.Items.Item(l).SubItems.Item(4).Text & "|"
                         ' The item's Tag holds the name of its hidden ListBox. That box's Tag
@@ -68,7 +68,7 @@ Public Class SFE
                         For Each ss1 In Me.Controls.Item(ListView1.Items.Item(l).Tag).items
                             F.StartInfo.Arguments += ss1 + "|"
                         Next
-                        F.StartInfo.Arguments &= Ld
+                        F.StartInfo.Arguments &= Ld & Chr(34)
                         F.Start()
                         ' Advanced here so the next start uses the next item; from here on the
                         ' running item is l - 1.
@@ -88,7 +88,7 @@ Public Class SFE
                         For Each ss1 In Me.Controls.Item(ListView1.Items.Item(l).Tag).items
                             F.StartInfo.Arguments += ss1 + "|"
                         Next
-                        F.StartInfo.Arguments &= Ld
+                        F.StartInfo.Arguments &= Ld & Chr(34)
                         F.Start()
                         l += 1
                         Timer2.Enabled = True

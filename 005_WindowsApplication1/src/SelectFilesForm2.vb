@@ -186,8 +186,16 @@ Public NotInheritable Class SelectFilesForm2
                     End If
 2:                  Dim row As String() = {My.Computer.FileSystem.GetFileInfo(Filename).Extension, SizeString, My.Computer.FileSystem.GetFileInfo(Filename).CreationTime, Filename}
                     ' Columns after the name are extension, size text, creation time and full
-                    ' path. The same file can be added more than once.
+                    ' path. The same file can be added more than once. Like the rows SSM adds
+                    ' itself, each row gets a hidden ListBox for its additional files, named in
+                    ' its Tag.
+                    Dim files As New ListBox
+                    files.Name = "list" & SSM.Znams.ToString
+                    files.Visible = False
+                    SSM.Controls.Add(files)
                     SSM.ListView1.Items.Add(My.Computer.FileSystem.GetName(Filename)).SubItems.AddRange(row)
+                    SSM.ListView1.Items(SSM.ListView1.Items.Count - 1).Tag = files.Name
+                    SSM.Znams += 1
                 Next
             End If
         Catch ex As Exception
