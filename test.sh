@@ -8,7 +8,7 @@ if [ -z "$DISPLAY" ]; then
     Xvfb :97 -screen 0 1280x800x24 >/dev/null 2>&1 &
     trap 'kill $! 2>/dev/null || true' EXIT
     export DISPLAY=:97
-    sleep 2
+    for i in $(seq 50); do [ -e /tmp/.X11-unix/X97 ] && break; sleep 0.2; done
 fi
 export MONO_IOMAP=all
 set +e
