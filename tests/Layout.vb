@@ -13,7 +13,8 @@ Public Module Layout
     End Function
 
     Public Function NewFolder() As String
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "fm-tests", Guid.NewGuid().ToString("N"))
+        ' Under the home folder, where Mono's folder dialog can select it.
+        Dim dir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "fm-tests", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         Return dir
     End Function

@@ -7,7 +7,7 @@ Public Class MainWindowTests
         Return menu.MenuItems.Cast(Of MenuItem)().Select(Function(m) m.Text).ToArray()
     End Function
 
-    Private Shared Sub Choose(ByVal main As Form1, ByVal playlist As String)
+    Private Shared Sub ChoosePlaylist(ByVal main As Form1, ByVal playlist As String)
         main.Pl.MenuItems.Cast(Of MenuItem)().First(Function(m) m.Text = playlist).PerformClick()
         Application.DoEvents()
     End Sub
@@ -29,7 +29,7 @@ Public Class MainWindowTests
         Raise(main.toos5, "OnOpening", New CancelEventArgs())
         Assert.Equal({"Jazz", "Rock"}, main.toos5.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
 
-        Choose(main, "Rock")
+        ChoosePlaylist(main, "Rock")
         Assert.Equal("Rock", main.Plas.Text)
         Assert.Equal({"one \ " & files(0), "two \ " & files(1)}, Listed(main))
         Dim jazz As ToolStripItem = main.toos5.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Jazz")
@@ -56,14 +56,23 @@ Public Class MainWindowTests
                    End Sub, Sub() main.to2.PerformClick())
         Assert.False(IO.File.Exists(Path.Combine(PlaylistFolder, "Old.PLXD")))
         Assert.Equal({"New one", "-", "New Playlist...", "-", "Delete Playlist..."}, Texts(main.Pl))
+
+        Dim target As String = NewFolder()
+        WhileModal(Sub()
+                       Answering("OK", Sub() WhileModal(Sub() Choose(target), Sub() Click(Forms().ExportPlaylistsForm.Fbutton3)))
+                       Forms().ExportPlaylistsForm.Close()
+                   End Sub, Sub() main.ToolStripMenuItem5.PerformClick())
+        Assert.True(IO.File.Exists(Path.Combine(target, "New one.PLXD")))
     End Sub
 
     <Fact>
     Public Sub ItemsAreAddedRemovedAndArrangedInStepWithThePlaylistFile()
         Dim files As String() = MediaFiles("a.swf", "b.swf", "c.flv")
         Dim main As Form1 = Start("List")
-        WritePlaylist("List", files(0), files(1))
-        Choose(main, "List")
+        WritePlaylist("List", files(0))
+        ChoosePlaylist(main, "List")
+        WhileModal(Sub() Choose(files(1)), Sub() main.Button4.PerformClick())
+        Assert.Equal({"2", "a \ " & files(0), "b \ " & files(1)}, ReadPlaylist("List"))
 
         main.PlayFile(files(2))
         main.AddNowPlayingFileToolStripMenuItem.PerformClick()
@@ -90,7 +99,7 @@ Public Class MainWindowTests
         Dim main As Form1 = Start("From", "To")
         WritePlaylist("From", files)
         WritePlaylist("To")
-        Choose(main, "From")
+        ChoosePlaylist(main, "From")
 
         main.ListView1.Items(0).Selected = True
         WhileModal(Sub() WhileModal(Sub() Answer("OK"), Sub() Click(Forms().CopyItemsForm.Fbutton3)),
@@ -105,6 +114,14 @@ Public Class MainWindowTests
         Assert.Equal({"2", "b \ " & files(1), "a \ " & files(0)}, ReadPlaylist("To"))
         Assert.Equal({"1", "a \ " & files(0)}, ReadPlaylist("From"))
         Assert.Equal({"a \ " & files(0)}, Listed(main))
+
+        ' The files themselves: copied to a folder, and their folder opened on the desktop.
+        main.ListView1.Items(0).Selected = True
+        Dim target As String = NewFolder()
+        WhileModal(Sub() Choose(target), Sub() main.l2.PerformClick())
+        Assert.True(IO.File.Exists(Path.Combine(target, "a.swf")))
+        main.l0.PerformClick()
+        Assert.Equal({Path.GetDirectoryName(files(0))}, Opened())
     End Sub
 
     <Fact>
@@ -112,7 +129,7 @@ Public Class MainWindowTests
         Dim files As String() = MediaFiles("a.swf", "b.flv")
         Dim main As Form1 = Start("P")
         WritePlaylist("P", files)
-        Choose(main, "P")
+        ChoosePlaylist(main, "P")
 
         main.ListView1.Items(0).Selected = True
         Assert.Equal(files(0), main.FlashOCX.Movie)

@@ -11,8 +11,18 @@ Friend Module Ui
     End Function
 
     ''' <summary>Closes every window, empties the Playlists folder, writes the given playlists
-    ''' and opens a new main window.</summary>
+    ''' and opens a new main window. The helper programs and templates of out/Data are copied
+    ''' beside FM30 here, and xdg-open's stand-in logs to a new file.</summary>
     Public Function Start(ByVal ParamArray playlists As String()) As Form1
+        Dim built As String = Path.Combine(BuiltRoot(), "Data")
+        For Each file As String In Directory.GetFiles(built, "*", SearchOption.AllDirectories)
+            Dim target As String = Path.Combine(DataFolder, file.Substring(built.Length + 1))
+            If Not IO.File.Exists(target) Then
+                Directory.CreateDirectory(Path.GetDirectoryName(target))
+                IO.File.Copy(file, target)
+            End If
+        Next
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", Path.Combine(NewFolder(), "opened.log"))
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             open.Dispose()
         Next
@@ -67,6 +77,57 @@ Friend Module Ui
                                End Sub
         timer.Start()
         open()
+    End Sub
+
+    ''' <summary>What xdg-open's stand-in, a process of its own, was asked to open since Start.</summary>
+    Public Function Opened() As String()
+        Dim log As String = Environment.GetEnvironmentVariable("XDG_OPEN_LOG")
+        Dim limit As Date = Date.Now.AddSeconds(10)
+        Do Until IO.File.Exists(log) Or Date.Now > limit
+            Threading.Thread.Sleep(50)
+        Loop
+        Threading.Thread.Sleep(100)
+        Return If(IO.File.Exists(log), IO.File.ReadAllLines(log), New String() {})
+    End Function
+
+    ''' <summary>Answers the open file, save file or folder dialog that is up with path.</summary>
+    Public Sub Choose(ByVal path As String)
+        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().Last()
+        For Each control As Object In dialog.Controls
+            If control.GetType().Name = "FolderBrowserTreeView" Then
+                control.SelectedPath = path
+                Answer("OK")
+                Return
+            End If
+            If TypeOf control Is ComboBox AndAlso control.DropDownStyle = ComboBoxStyle.DropDown Then control.Text = path
+        Next
+        Answer("Open")
+        Answer("Save")
+    End Sub
+
+    ''' <summary>Does action while every message box that comes up is answered with answer.</summary>
+    Public Sub Answering(ByVal answer As String, ByVal action As Action)
+        Dim answerer As New Timer With {.Interval = 200}
+        AddHandler answerer.Tick, Sub()
+                                      If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name.Contains("MessageBox")) Then Ui.Answer(answer)
+                                  End Sub
+        answerer.Start()
+        Try
+            action()
+        Finally
+            answerer.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>Lets the windows run until done, answering each message box with answer.</summary>
+    Public Sub WaitUntil(ByVal done As Func(Of Boolean), Optional ByVal answer As String = "OK")
+        Dim limit As Date = Date.Now.AddSeconds(60)
+        Answering(answer, Sub()
+                              Do Until done() Or Date.Now > limit
+                                  Application.DoEvents()
+                                  Threading.Thread.Sleep(20)
+                              Loop
+                          End Sub)
     End Sub
 
     ''' <summary>Clicks the button with this text in the newest open window that has one, such as

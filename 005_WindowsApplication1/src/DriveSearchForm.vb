@@ -112,7 +112,7 @@ Public Class DriveSearchForm
             ' Opens one folder window per selected row, so several files from the same folder open
             ' that folder several times.
             For Each b In ListView1.SelectedIndices
-                Process.Start(My.Computer.FileSystem.GetFileInfo(ListView1.Items.Item(b).SubItems(4).Text).Directory.FullName)
+                OpenFolder(My.Computer.FileSystem.GetFileInfo(ListView1.Items.Item(b).SubItems(4).Text).Directory.FullName)
             Next
         Else
             MsgBox("No file(s) is selected.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")

@@ -127,7 +127,7 @@ Partial Public Class Form1
         For Each selectedIndex In ListView1.SelectedIndices
             ' Tag holds the file path, and one folder window opens per selected item, even when
             ' items share a folder.
-            Process.Start(My.Computer.FileSystem.GetParentPath(ListView1.Items(selectedIndex).Tag))
+            OpenFolder(My.Computer.FileSystem.GetParentPath(ListView1.Items(selectedIndex).Tag))
         Next
     End Sub
 

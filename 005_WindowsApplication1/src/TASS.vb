@@ -37,7 +37,7 @@ Public NotInheritable Class TASS
     End Sub
 
     Private Sub Fbutton2_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton2.ClickZ
-        Process.Start(ScreenshotsFolder) 'Opens the screenshots folder
+        OpenFolder(ScreenshotsFolder) 'Opens the screenshots folder
     End Sub
 
     Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
