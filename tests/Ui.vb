@@ -68,16 +68,32 @@ Friend Module Ui
     End Sub
 
     ''' <summary>Opens a modal window with open and, once it is up, does act in it: a Windows Forms
-    ''' timer ticks inside the window's own message loop.</summary>
+    ''' timer ticks inside the window's own message loop. If act fails, the modal windows are
+    ''' closed so that open returns, and the failure is thrown.</summary>
     Public Sub WhileModal(ByVal act As Action, ByVal open As Action)
         Dim timer As New Timer With {.Interval = 300}
+        Dim failure As Exception = Nothing
         AddHandler timer.Tick, Sub()
                                    timer.Stop()
-                                   act()
+                                   Try
+                                       act()
+                                   Catch ex As Exception
+                                       failure = ex
+                                       For Each modal As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                           modal.Close()
+                                       Next
+                                   End Try
                                End Sub
         timer.Start()
         open()
+        If failure IsNot Nothing Then Throw New InvalidOperationException("In the modal window: " & failure.Message, failure)
     End Sub
+
+    ''' <summary>A control of a window by its name, for the windows whose controls have the same
+    ''' names but whose classes differ.</summary>
+    Public Function Part(ByVal window As Form, ByVal name As String) As Object
+        Return window.GetType().GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(window, Nothing)
+    End Function
 
     ''' <summary>What xdg-open's stand-in, a process of its own, was asked to open since Start.</summary>
     Public Function Opened() As String()
@@ -105,11 +121,12 @@ Friend Module Ui
         Answer("Save")
     End Sub
 
-    ''' <summary>Does action while every message box that comes up is answered with answer.</summary>
+    ''' <summary>Does action while every message box that comes up is answered with answer, or
+    ''' with OK where it has no such button.</summary>
     Public Sub Answering(ByVal answer As String, ByVal action As Action)
         Dim answerer As New Timer With {.Interval = 200}
         AddHandler answerer.Tick, Sub()
-                                      If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name.Contains("MessageBox")) Then Ui.Answer(answer)
+                                      If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name.Contains("MessageBox")) AndAlso Not Ui.Answer(answer) Then Ui.Answer("OK")
                                   End Sub
         answerer.Start()
         Try
@@ -132,14 +149,15 @@ Friend Module Ui
 
     ''' <summary>Clicks the button with this text in the newest open window that has one, such as
     ''' a message box's "OK" or "Yes".</summary>
-    Public Sub Answer(ByVal text As String)
+    Public Function Answer(ByVal text As String) As Boolean
         For Each open As Form In Application.OpenForms.Cast(Of Form)().Reverse()
             For Each button As Button In open.Controls.OfType(Of Button)()
                 If button.Text.Replace("&", "") = text Then
                     button.PerformClick()
-                    Return
+                    Return True
                 End If
             Next
         Next
-    End Sub
+        Return False
+    End Function
 End Module
