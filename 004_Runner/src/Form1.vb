@@ -60,7 +60,9 @@ Public Class Form1
             End Try
 
             p = New System.Diagnostics.Process()
-            p.StartInfo.FileName = AP & "\Data\FM30.exe"
+            ' Joined with the system's separator: Mono takes a program started as "...\Data\FM30.exe"
+            ' to live in the folder above, where it does not find the assemblies beside it.
+            p.StartInfo.FileName = IO.Path.Combine(AP, "Data", "FM30.exe")
             p.StartInfo.Arguments = "|x"
             p.Start()
 
