@@ -1,6 +1,3 @@
-Imports System.Net
-Imports System.Text
-
 ''' <summary>The helper programs CLZA2 and FDTZ and the Runner launcher, run as the user runs them.</summary>
 Public Class HelperProgramTests
 
@@ -42,66 +39,31 @@ Public Class HelperProgramTests
     <Fact>
     Public Sub FdtzWritesEachFlashAddressOfAPageOnce()
         Dim data As String = Path.Combine(Install(), "Data")
-        Dim listener As New HttpListener()
-        Dim port As Integer = New Random().Next(20000, 40000)
-        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
-        listener.Start()
-        Dim site As String = "http://127.0.0.1:" & port
-        Dim page As String = "<html><body><embed src=""" & site & "/m/abs.swf"" />" & vbCrLf &
-            "<a href=""//127.0.0.1:" & port & "/m/proto.flv"">p</a> <a href='/m/root.f4v'>r</a>" & vbCrLf &
-            "<a href=""" & site & "/m/abs.swf"">again</a> <a href=""rel.swf"">rel</a>" & vbCrLf &
-            "<code>&lt;embed src=&quot;" & site & "/m/code.swf&quot;&gt;</code></body></html>"
-        Dim serving As Threading.Tasks.Task = Threading.Tasks.Task.Run(
-            Sub()
-                While listener.IsListening
-                    Try
-                        Dim context As HttpListenerContext = listener.GetContext()
-                        Dim body As Byte() = Encoding.UTF8.GetBytes(If(context.Request.Url.AbsolutePath = "/page.html", page, ""))
-                        context.Response.StatusCode = If(body.Length > 0, 200, 404)
-                        context.Response.OutputStream.Write(body, 0, body.Length)
-                        context.Response.Close()
-                    Catch ex As Exception
-                    End Try
-                End While
-            End Sub)
-        Try
-            Run(Path.Combine(data, "FDTZ.exe"), """" & site & "/page.html|0""")
-        Finally
-            listener.Stop()
-        End Try
+        Using site As New Site(Function(root) New Dictionary(Of String, String) From {{"/page.html",
+            "<html><body><embed src=""" & root & "/m/abs.swf"" />" & vbCrLf &
+            "<a href=""//" & root.Substring(7) & "/m/proto.flv"">p</a> <a href='/m/root.f4v'>r</a>" & vbCrLf &
+            "<a href=""" & root & "/m/abs.swf"">again</a> <a href=""rel.swf"">rel</a>" & vbCrLf &
+            "<code>&lt;embed src=&quot;" & root & "/m/code.swf&quot;&gt;</code></body></html>"}})
+            Run(Path.Combine(data, "FDTZ.exe"), """" & site.Address & "/page.html|0""")
 
-        Assert.Equal({site & "/m/abs.swf", site & "/m/code.swf", site & "/m/proto.flv", site & "/m/root.f4v", site & "/rel.swf"},
-                     IO.File.ReadAllLines(Path.Combine(data, "FDTZ2.PXD")).OrderBy(Function(s) s))
+            Assert.Equal({"/m/abs.swf", "/m/code.swf", "/m/proto.flv", "/m/root.f4v", "/rel.swf"}.Select(Function(p) site.Address & p),
+                         IO.File.ReadAllLines(Path.Combine(data, "FDTZ2.PXD")).OrderBy(Function(l) l))
+        End Using
     End Sub
 
-    ''' <summary>
-    ''' A value of the HKCU key that holds Runner's "loc" and "net". Every key is closed after the
-    ''' read: Mono keeps an open key's values as first read and sees another program's writes only
-    ''' once all its handles to that key are closed.
-    ''' </summary>
+    ''' <summary>A value of the HKCU key that holds Runner's "loc" and "net"; the key is closed after
+    ''' the read, since Mono sees another program's writes to a key only once its handles to it are
+    ''' closed.</summary>
     Private Shared Function RunnerValue(ByVal name As String) As Object
-        Using software As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software")
-            For Each maker As String In software.GetSubKeyNames()
-                Using makerKey As Microsoft.Win32.RegistryKey = software.OpenSubKey(maker)
-                    For Each program As String In makerKey.GetSubKeyNames()
-                        Using key As Microsoft.Win32.RegistryKey = makerKey.OpenSubKey(program)
-                            If key.GetValueNames().Contains("loc") Then Return key.GetValue(name)
-                        End Using
-                    Next
-                End Using
-            Next
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Form1.RunnerKey)
+            Return key.GetValue(name)
         End Using
-        Return Nothing
     End Function
 
     <Fact>
     Public Sub RunnerStoresItsArgumentAndStartsTheMainProgram()
-        Dim root As String = Install()
+        Dim root As String = InstallWithRecorder()
         Dim started As String = Path.Combine(root, "Data", "started.txt")
-        ' A script in FM30.exe's place records the arguments it is started with.
-        IO.File.WriteAllText(Path.Combine(root, "Data", "FM30.exe"), "#!/bin/sh" & vbLf & "echo ""$@"" > """ & started & """" & vbLf)
-        Run("chmod", "+x """ & Path.Combine(root, "Data", "FM30.exe") & """")
-        Run("bash", """" & Path.Combine(BuiltRoot(), "..", "stubs", "browser-menuext.sh") & """")
 
         Run(Path.Combine(root, "Runner.exe"), """/tmp/movie one.swf""")
         Assert.Equal("/tmp/movie one.swf ", RunnerValue("loc"))
@@ -112,5 +74,8 @@ Public Class HelperProgramTests
         Run(Path.Combine(root, "Runner.exe"), """|http://127.0.0.1/page.html""")
         Assert.Equal("|http://127.0.0.1/page.html ", RunnerValue("net"))
         Assert.Equal("", RunnerValue("loc"))
+        ' Without an argument both values are left blank, for the main program started later.
+        Run(Path.Combine(root, "Runner.exe"), "")
+        Assert.Equal("", RunnerValue("net"))
     End Sub
 End Class

@@ -32,6 +32,18 @@ Public Module Layout
         Return root
     End Function
 
+    ''' <summary>An install (see Install) whose Data\FM30.exe is a script that records the
+    ''' arguments it is started with in Data\started.txt, so Runner can run without starting the
+    ''' main program; the browser's key that Runner opens is made first.</summary>
+    Public Function InstallWithRecorder() As String
+        Dim root As String = Install()
+        Dim started As String = Path.Combine(root, "Data", "started.txt")
+        IO.File.WriteAllText(Path.Combine(root, "Data", "FM30.exe"), "#!/bin/sh" & vbLf & "echo ""$@"" > """ & started & """" & vbLf)
+        Run("chmod", "+x """ & Path.Combine(root, "Data", "FM30.exe") & """")
+        Run("bash", """" & Path.Combine(BuiltRoot(), "..", "stubs", "browser-menuext.sh") & """")
+        Return root
+    End Function
+
     ''' <summary>Runs a program (Mono starts a managed one with itself) and waits at most a minute.</summary>
     Public Sub Run(ByVal program As String, ByVal arguments As String, Optional ByVal workingDirectory As String = Nothing)
         Dim info As New ProcessStartInfo(program, arguments)
@@ -44,4 +56,36 @@ Public Module Layout
             End If
         End Using
     End Sub
+
+    ''' <summary>Serves pages on 127.0.0.1 (path -> content) until disposed; Address is its root.</summary>
+    Public Class Site
+        Implements IDisposable
+        Private ReadOnly listener As New Net.HttpListener()
+        Public ReadOnly Address As String = "http://127.0.0.1:" & New Random().Next(20000, 40000)
+
+        Public Sub New(ByVal pages As Func(Of String, Dictionary(Of String, String)))
+            Dim content As Dictionary(Of String, String) = pages(Address)
+            listener.Prefixes.Add(Address & "/")
+            listener.Start()
+            Threading.Tasks.Task.Run(
+                Sub()
+                    While listener.IsListening
+                        Try
+                            Dim context As Net.HttpListenerContext = listener.GetContext()
+                            Dim page As String = Nothing
+                            content.TryGetValue(context.Request.Url.AbsolutePath, page)
+                            Dim body As Byte() = Text.Encoding.UTF8.GetBytes(If(page, ""))
+                            context.Response.StatusCode = If(page Is Nothing, 404, 200)
+                            context.Response.OutputStream.Write(body, 0, body.Length)
+                            context.Response.Close()
+                        Catch ex As Exception
+                        End Try
+                    End While
+                End Sub)
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            listener.Stop()
+        End Sub
+    End Class
 End Module
