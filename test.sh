@@ -10,7 +10,7 @@ if [ -z "$DISPLAY" ]; then
     export DISPLAY=:97
     for i in $(seq 50); do [ -e /tmp/.X11-unix/X97 ] && break; sleep 0.2; done
 fi
-export MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH"
+export MONO_IOMAP=all PATH="$PWD/stubs/desktop:$PATH"
 set +e
 mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
     tests/bin/Debug/net48/Tests.dll -noshadow -parallel none | tee out/test.log

@@ -55,7 +55,7 @@ Public NotInheritable Class ATAP
     Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
         ' Each case matches one exact state combination. Any state not listed draws nothing, and
         ' each row is 15 pixels high (index 3 starts at y 45).
-        Select Case e.State
+        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected
                 e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
                 e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))

@@ -56,7 +56,7 @@ Public NotInheritable Class ATAP2
         ' Select Case matches exact flag sums, so any other combination of states draws nothing
         ' for that row. Rows sit at 15 * Index, 15 pixels high; for example, index 3 is drawn at y
         ' = 45.
-        Select Case e.State
+        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected
                 e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))

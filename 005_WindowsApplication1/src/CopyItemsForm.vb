@@ -32,7 +32,7 @@ Public NotInheritable Class CopyItemsForm
     Private Sub ListBox1_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
         ' Only these exact state combinations are painted; any other state draws nothing. Each
         ' row is 15 px high at 15 * e.Index.
-        Select Case e.State
+        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
             Case DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Selected
                 e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))

@@ -580,7 +580,7 @@ Public Class DriveSearchForm
     End Sub
 
     Private Sub ComboBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ComboBox1.DrawItem
-        Select Case e.State
+        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
             ' Only these two exact state combinations are painted. Any other state value draws
             ' nothing for that item. The y position 15 * e.Index matches ItemHeight = 15.
             Case Windows.Forms.DrawItemState.NoAccelerator Or Windows.Forms.DrawItemState.NoFocusRect Or Windows.Forms.DrawItemState.Selected

@@ -73,7 +73,7 @@ Public NotInheritable Class ExportPlaylistsForm
         End If
     End Sub
     Private Sub ListBox1_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
-        Dim gh As DrawItemState = e.State
+        Dim gh As DrawItemState = e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
         Select Case gh
             Case (DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Selected)
                 ' Each row is drawn 15 pixels high at y = 15 * index, so index 3 starts at y = 45.

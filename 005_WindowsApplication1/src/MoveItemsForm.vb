@@ -36,7 +36,7 @@ Public NotInheritable Class MoveItemsForm
     ''' combinations are not drawn.
     ''' </summary>
     Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
-        Select Case e.State
+        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
             Case (DrawItemState.Selected Or DrawItemState.NoFocusRect Or DrawItemState.NoAccelerator)
                 e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))

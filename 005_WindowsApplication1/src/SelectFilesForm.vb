@@ -48,7 +48,7 @@ Public NotInheritable Class SelectFilesForm
 	End Sub
 
 	Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
-		Select Case e.State
+		Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
 			' Only these exact state combinations are drawn, and any other state paints nothing.
 			' Rows are 15 pixels high at 15 * Index. Selected or focused rows use the image, and
 			' the rest are cleared with the list's back colour.

@@ -68,7 +68,7 @@ Public NotInheritable Class SelectFilesForm2
         If e.Index < 0 Then
             Exit Sub
         End If
-        Select Case e.State
+        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
             ' Selected or focused rows get the x2 image with white text; plain rows get the list
             ' back colour with dark red text.
             Case = DrawItemState.Selected + DrawItemState.NoFocusRect + DrawItemState.NoAccelerator

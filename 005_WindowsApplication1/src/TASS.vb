@@ -56,7 +56,7 @@ Public NotInheritable Class TASS
     End Sub
 
     Private Sub ComboBox1_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ComboBox1.DrawItem 'This sub draws the Combobox items
-        Select Case e.State
+        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
             ' e.State must equal the whole flag combination; any other state draws nothing. Rows
             ' are 15 pixels tall at y = 15 * index, so Png, index 2, is drawn at y 30.
             Case DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Selected
