@@ -12,8 +12,11 @@ if [ -z "$DISPLAY" ]; then
 fi
 export MONO_IOMAP=all PATH="$PWD/stubs/desktop:$PATH"
 set +e
-mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-    tests/bin/Debug/net48/Tests.dll -noshadow -parallel none | tee out/test.log
+# The console runner runs from the tests' folder without an AppDomain of its own, so that the
+# main program's My.Application.Info points at that folder (the runner's own assembly is the entry).
+# A run that does not end by itself is stopped; its summary is already printed.
+cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/* tests/bin/Debug/net48/
+timeout 1800 mono tests/bin/Debug/net48/xunit.console.exe tests/bin/Debug/net48/Tests.dll -noshadow -noappdomain -parallel none | tee out/test.log
 set -e
 summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' out/test.log | tail -1)
 read -r total errors failed skipped <<<"$(echo "$summary" | tr -dc '0-9 ' | tr -s ' ')"

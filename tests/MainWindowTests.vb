@@ -227,4 +227,15 @@ Public Class MainWindowTests
                    End Sub, Sub() main.ToolStripMenuItem11.PerformClick())
         Assert.True(aboutShown)
     End Sub
+
+    <Fact>
+    Public Sub AnFButtonIsClickedThroughItsPanelAndItsLabelToo()
+        Dim button As New FBUTTON()
+        Dim clicks As Integer = 0
+        AddHandler button.ClickZ, Sub() clicks += 1
+        Click(button)
+        Click(button.Panel11)
+        Click(button.Label3)
+        Assert.Equal(3, clicks)
+    End Sub
 End Class
