@@ -7,12 +7,6 @@ Public Class DownloaderTests
             {"/m/one.swf", "one"}, {"/m/two.flv", "two"}, {"/rel.f4v", "three"}})
     End Function
 
-    Private Shared Function RunnerValue(ByVal name As String) As Object
-        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Form1.RunnerKey)
-            Return key.GetValue(name)
-        End Using
-    End Function
-
     <Fact>
     Public Sub TheDownloaderListsAPageDownloadsTheChosenFilesAndAppendsThemToAPlaylist()
         Dim earlier As String() = MediaFiles("old.swf")

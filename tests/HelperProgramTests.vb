@@ -51,15 +51,6 @@ Public Class HelperProgramTests
         End Using
     End Sub
 
-    ''' <summary>A value of the HKCU key that holds Runner's "loc" and "net"; the key is closed after
-    ''' the read, since Mono sees another program's writes to a key only once its handles to it are
-    ''' closed.</summary>
-    Private Shared Function RunnerValue(ByVal name As String) As Object
-        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Form1.RunnerKey)
-            Return key.GetValue(name)
-        End Using
-    End Function
-
     <Fact>
     Public Sub RunnerStoresItsArgumentAndStartsTheMainProgram()
         Dim root As String = InstallWithRecorder()

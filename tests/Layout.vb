@@ -44,6 +44,15 @@ Public Module Layout
         Return root
     End Function
 
+    ''' <summary>A value of the HKCU key that holds Runner's "loc" and "net"; the key is closed after
+    ''' the read, since Mono sees another program's writes to a key only once its handles to it are
+    ''' closed.</summary>
+    Public Function RunnerValue(ByVal name As String) As Object
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Form1.RunnerKey)
+            Return key.GetValue(name)
+        End Using
+    End Function
+
     ''' <summary>Runs a program (Mono starts a managed one with itself) and waits at most a minute.</summary>
     Public Sub Run(ByVal program As String, ByVal arguments As String, Optional ByVal workingDirectory As String = Nothing)
         Dim info As New ProcessStartInfo(program, arguments)
