@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 ''' <summary>The main window's jobs, run through its menus, buttons and list.</summary>
 Public Class MainWindowTests
 
@@ -26,14 +24,18 @@ Public Class MainWindowTests
         Assert.Equal({"-", "New Playlist...", "-", "Delete Playlist..."}, Texts(main.Pl).Skip(2))
         Assert.Equal("Select A Playlist", main.Plas.Text)
         Assert.Equal("100%", main.VolumeLabel.Text)
-        Raise(main.toos5, "OnOpening", New CancelEventArgs())
-        Assert.Equal({"Jazz", "Rock"}, main.toos5.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
 
         ChoosePlaylist(main, "Rock")
         Assert.Equal("Rock", main.Plas.Text)
         Assert.Equal({"one \ " & files(0), "two \ " & files(1)}, Listed(main))
-        Dim jazz As ToolStripItem = main.toos5.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Jazz")
-        Raise(main.toos5, "OnItemClicked", New ToolStripItemClickedEventArgs(jazz))
+
+        ' File > Playlists > Jazz.
+        main.Button8.PerformClick()
+        main.t1.ShowDropDown()
+        Application.DoEvents()
+        Assert.True(main.toos5.Visible)
+        Assert.Equal({"Jazz", "Rock"}, main.toos5.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
+        ClickItem(main.toos5.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Jazz"))
         Assert.Equal("Jazz", main.Plas.Text)
         Assert.Empty(main.ListView1.Items)
     End Sub
@@ -95,23 +97,24 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub ItemsAreCopiedAndMovedToAnotherPlaylist()
-        Dim files As String() = MediaFiles("a.swf", "b.swf")
+        Dim files As String() = MediaFiles("a.swf", "b.swf", "old.flv")
         Dim main As Form1 = Start("From", "To")
-        WritePlaylist("From", files)
-        WritePlaylist("To")
+        WritePlaylist("From", files(0), files(1))
+        WritePlaylist("To", files(2))
         ChoosePlaylist(main, "From")
 
         main.ListView1.Items(0).Selected = True
-        WhileModal(Sub() WhileModal(Sub() Answer("OK"), Sub() Click(Forms().CopyItemsForm.Fbutton3)),
+        ' A click on a button lands on its label or, beside the label, on its panel.
+        WhileModal(Sub() WhileModal(Sub() Answer("OK"), Sub() Click(Forms().CopyItemsForm.Fbutton3.Label3)),
                    Sub() main.l3.PerformClick())
-        Assert.Equal({"1", "a \ " & files(0)}, ReadPlaylist("To"))
+        Assert.Equal({"2", "a \ " & files(0), "old \ " & files(2)}, ReadPlaylist("To"))
         Assert.Equal(2, main.ListView1.Items.Count)
 
         main.ListView1.SelectedItems.Clear()
         main.ListView1.Items(1).Selected = True
-        WhileModal(Sub() WhileModal(Sub() Answer("OK"), Sub() Click(Forms().MoveItemsForm.Fbutton3)),
+        WhileModal(Sub() WhileModal(Sub() Answer("OK"), Sub() Click(Forms().MoveItemsForm.Fbutton3.Panel11)),
                    Sub() main.l4.PerformClick())
-        Assert.Equal({"2", "b \ " & files(1), "a \ " & files(0)}, ReadPlaylist("To"))
+        Assert.Equal({"3", "b \ " & files(1), "a \ " & files(0), "old \ " & files(2)}, ReadPlaylist("To"))
         Assert.Equal({"1", "a \ " & files(0)}, ReadPlaylist("From"))
         Assert.Equal({"a \ " & files(0)}, Listed(main))
 
@@ -144,6 +147,16 @@ Public Class MainWindowTests
         main.FlashOCX.RaiseFSCommand("xX0caxs2", "25")
         Assert.Equal("0:25 - 2:05", main.Label5.Text)
         Assert.Equal(main.TrimB.Left + (main.SeekLn.Width - main.Seeker.Width) \ 5, main.Seeker.Left)
+
+        ' View > Play As Sequence and Smooth Video: at a movie's end (xX0caxCom) the next item
+        ' plays, smoothed, and after the last the first.
+        main.c2.PerformClick()
+        main.c4.PerformClick()
+        main.FlashOCX.RaiseFSCommand("xX0caxCom", "")
+        Assert.Equal(DataFolder & "\hih.swf", main.FlashOCX.Movie)
+        Assert.Equal("vp=file:///" & files(1) & "&s=0&p=-2&sm=1&v=1", main.FlashOCX.FlashVars)
+        main.FlashOCX.RaiseFSCommand("xX0caxCom", "")
+        Assert.Equal(files(0), main.FlashOCX.Movie)
     End Sub
 
     <Fact>
@@ -151,8 +164,12 @@ Public Class MainWindowTests
         Dim main As Form1 = Start()
         main.v2.PerformClick()
         Assert.Equal("Medium", main.FlashOCX.Quality2)
-        Raise(main.ToolStripMenuItem7, "OnDropDownShow", EventArgs.Empty)
-        Assert.True(main.v2.Checked And Not main.v1.Checked)
+        ' View > Quality checks the player's own quality.
+        main.FlashOCX.Quality2 = "Low"
+        main.Button9.PerformClick()
+        main.ToolStripMenuItem7.ShowDropDown()
+        Assert.True(main.v3.Checked And Not main.v2.Checked)
+        main.toos2.Close()
         main.k3.PerformClick()
         Assert.Equal("ExactFit", main.FlashOCX.CtlScale)
         main.g6.PerformClick()
@@ -163,6 +180,10 @@ Public Class MainWindowTests
         Raise(main.Panel26, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.Equal("50%", main.VolumeLabel.Text)
         Assert.Equal("v=0.5", main.FlashOCX.FlashVars)
+        ' Released past the track's right end, the knob stops at the end.
+        Cursor.Position = New Point(main.Left + main.VolumeTrackEnd.Left + 40, main.Top + 5)
+        Raise(main.Panel27, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.Equal("100%", main.VolumeLabel.Text)
 
         main.c1.PerformClick()
         Assert.False(main.RightP.Visible)
@@ -181,7 +202,8 @@ Public Class MainWindowTests
             main.TakingAScreenshotTojpegToolStripMenuItem.PerformClick()
             Assert.Equal(main.FlashOCX.Size, Image.FromFile(shots & "0.jpeg").Size)
             IO.File.WriteAllText(Path.Combine(DataFolder, "ScrSet.PXD"), "Png")
-            main.TakingAScreenshotTojpegToolStripMenuItem.PerformClick()
+            PressKey(main, "F2")
+            WaitUntil(Function() IO.File.Exists(shots & "1.png"))
             Assert.True(IO.File.Exists(shots & "1.png"))
 
             main = Start()
@@ -226,16 +248,5 @@ Public Class MainWindowTests
                        Forms().ABOUTME.Close()
                    End Sub, Sub() main.ToolStripMenuItem11.PerformClick())
         Assert.True(aboutShown)
-    End Sub
-
-    <Fact>
-    Public Sub AnFButtonIsClickedThroughItsPanelAndItsLabelToo()
-        Dim button As New FBUTTON()
-        Dim clicks As Integer = 0
-        AddHandler button.ClickZ, Sub() clicks += 1
-        Click(button)
-        Click(button.Panel11)
-        Click(button.Label3)
-        Assert.Equal(3, clicks)
     End Sub
 End Class

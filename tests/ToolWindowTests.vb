@@ -22,9 +22,11 @@ Public Class ToolWindowTests
         WaitUntil(Function() searcher.Fbutton3.Enabled)
     End Sub
 
+    ''' <summary>What the program handed over into a package: the movies, their files and the
+    ''' settings, without the player template that the packager's stand-in picks.</summary>
     Private Shared Function Entries(ByVal zip As String) As String()
         Using archive As ZipArchive = ZipFile.OpenRead(zip)
-            Return archive.Entries.Select(Function(e) e.FullName).ToArray()
+            Return archive.Entries.Select(Function(e) e.FullName).Where(Function(name) Not name.EndsWith(".exe")).ToArray()
         End Using
     End Function
 
@@ -120,9 +122,9 @@ Public Class ToolWindowTests
         WaitUntil(Function() packager.Fbutton1.Enabled)
         Assert.Equal({"Done !", "Done !"}, packager.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(3).Text))
         Dim one As String = Path.Combine(target, "one.exe"), two As String = Path.Combine(target, "two.exe")
-        Assert.Equal({"FPEP.exe", "one.swf", "extra.xml", "settings.txt"}, Entries(one))
+        Assert.Equal({"one.swf", "extra.xml", "settings.txt"}, Entries(one))
         Assert.Equal("quality:Low|scale:-1|align:5|smooth:1", Settings(one).Trim(ChrW(&HFEFF)))
-        Assert.Equal({"FPEE.exe", "two.flv", "settings.txt"}, Entries(two))
+        Assert.Equal({"two.flv", "settings.txt"}, Entries(two))
 
         ' Packaging again, the "already exists" question answered No leaves the files as they are.
         Dim written As Date = IO.File.GetLastWriteTime(one)
@@ -169,7 +171,7 @@ Public Class ToolWindowTests
         Make(gallery, Function() Forms().PlaylistFileSelectorForm, Function() Forms().AssignFilesForm,
              Sub(dialog) Part(dialog, "ComboBox1").Text = "Medium", Function() Forms().OutputSettingsForm3, files(2), output)
         Assert.Equal("quality:Medium|scale:-1|align:-1|smooth:1", gallery.TextBox1.Text)
-        Assert.Equal({"FPEP.exe", "one.swf", "extra.xml", "two.flv", "settings.txt"}, Entries(output))
+        Assert.Equal({"one.swf", "extra.xml", "two.flv", "settings.txt"}, Entries(output))
         Assert.Equal(gallery.TextBox1.Text, Settings(output).Trim(ChrW(&HFEFF)))
 
         gallery.ListView1.SelectedItems.Clear()
@@ -190,7 +192,7 @@ Public Class ToolWindowTests
         Make(saver, Function() Forms().SelectFilesForm2, Function() Forms().AssignFilesForm2,
              Sub(dialog) Part(dialog, "ComboBox2").Text = "Slow", Function() Forms().SaverSettingsForm, files(2), output)
         Assert.Equal("quality:Slow|scale:-1|", saver.TextBox1.Text)
-        Assert.Equal({"FPEP.exe", "one.swf", "extra.xml", "two.flv", "settings.txt"}, Entries(output))
+        Assert.Equal({"one.swf", "extra.xml", "two.flv", "settings.txt"}, Entries(output))
         Assert.Equal(saver.TextBox1.Text, Settings(output).Trim(ChrW(&HFEFF)))
         Assert.False(IO.File.Exists(Path.Combine(DataFolder, "FPEP2", "FPEP.exe")))
     End Sub

@@ -67,6 +67,21 @@ Friend Module Ui
         Raise(target, "OnClick", EventArgs.Empty)
     End Sub
 
+    ''' <summary>Clicks an item of a drop-down that is up as the mouse does, which moves over the
+    ''' item and is released there; Mono's PerformClick leaves out the drop-down's ItemClicked.</summary>
+    Public Sub ClickItem(ByVal item As ToolStripItem)
+        Dim pointer As New MouseEventArgs(MouseButtons.Left, 1, item.Bounds.X + 5, item.Bounds.Y + 5, 0)
+        Raise(item.Owner, "OnMouseMove", pointer)
+        Raise(item.Owner, "OnMouseUp", pointer)
+    End Sub
+
+    ''' <summary>Presses a key on the keyboard with the window focused, through xdotool; Mono's
+    ''' SendKeys sends no function keys.</summary>
+    Public Sub PressKey(ByVal window As Form, ByVal key As String)
+        Run("xdotool", "windowfocus " & window.Handle.ToString())
+        Run("xdotool", "key " & key)
+    End Sub
+
     ''' <summary>Opens a modal window with open and, once it is up, does act in it: a Windows Forms
     ''' timer ticks inside the window's own message loop. If act fails, the modal windows are
     ''' closed so that open returns, and the failure is thrown.</summary>

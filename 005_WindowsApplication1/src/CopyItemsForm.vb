@@ -79,7 +79,7 @@ Public NotInheritable Class CopyItemsForm
         Dim reader As StreamReader
         Dim item
         Dim k As Integer
-        Dim cur As System.Windows.Forms.RichTextBox
+        Dim cur As RichTextBox
         Dim po As Integer
         ' Selected items are queued before the playlist's existing entries, so in the
         ' rewritten file they come first.
@@ -96,7 +96,7 @@ Public NotInheritable Class CopyItemsForm
         ListToDele = Val(reader.ReadLine)
         If ListToDele.ToString = "" Then GoTo l
         For k = 1 To ListToDele
-            cur = New System.Windows.Forms.RichTextBox
+            cur = New RichTextBox
             cur.Text = reader.ReadLine
             cur.Find(" \")
             po = cur.SelectionStart

@@ -886,7 +886,6 @@ Partial Class Form1
         'c2
         '
         Me.c2.Text = "Play As Sequence"
-        Me.c2.Visible = False
         Me.c2.Name = "c2"
         '
         'MenuItem28
@@ -913,7 +912,6 @@ Partial Class Form1
         'c4
         '
         Me.c4.Text = "Smooth Video"
-        Me.c4.Visible = False
         Me.c4.Name = "c4"
         '
         'v1
@@ -1291,7 +1289,7 @@ Partial Class Form1
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(225, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(225, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(900, 560)
         Me.Controls.Add(Me.Button12)
