@@ -34,13 +34,12 @@ Public Module Layout
 
     ''' <summary>An install (see Install) whose Data\FM30.exe is a script that records the
     ''' arguments it is started with in Data\started.txt, so Runner can run without starting the
-    ''' main program; the browser's key that Runner opens is made first.</summary>
+    ''' main program.</summary>
     Public Function InstallWithRecorder() As String
         Dim root As String = Install()
         Dim started As String = Path.Combine(root, "Data", "started.txt")
         IO.File.WriteAllText(Path.Combine(root, "Data", "FM30.exe"), "#!/bin/sh" & vbLf & "echo ""$@"" > """ & started & """" & vbLf)
         Run("chmod", "+x """ & Path.Combine(root, "Data", "FM30.exe") & """")
-        Run("bash", """" & Path.Combine(BuiltRoot(), "..", "stubs", "browser-menuext.sh") & """")
         Return root
     End Function
 

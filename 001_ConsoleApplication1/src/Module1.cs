@@ -149,7 +149,9 @@ namespace ConsoleApplication1
                     else
                     {
                         // A single list file collects the matches from every root in turn.
-                        StreamWriter writer2 = new StreamWriter(My.MyProject.Application.Info.DirectoryPath + @"\CLZA2.PXD");
+                        // Disposed when this block is left, also by an exception, so the matches
+                        // of the roots listed before a failure are kept.
+                        using StreamWriter writer2 = new StreamWriter(My.MyProject.Application.Info.DirectoryPath + @"\CLZA2.PXD");
                         // The RichTextBox is used only as an editable text buffer for cutting the
                         // root list apart.
                         RichTextBox rootText = new RichTextBox();
@@ -254,7 +256,7 @@ namespace ConsoleApplication1
                 catch (Exception ex)
                 {
                     // Any failure not caught further in is shown to the user. Matches written
-                    // before the failure may be lost.
+                    // before the failure are kept in the list.
                     ProjectData.SetProjectError(ex);
                     Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
                     ProjectData.ClearProjectError();

@@ -54,11 +54,10 @@ Public NotInheritable Class AboutBox1
                 Call Webbrowser1_DocumentCompleted(New Uri(b))
             End If
         Catch ex As Exception
-            ' Errors from the download or the parsing are reported here. The process is not ended
-            ' on this path.
+            ' Errors from the download or the parsing are reported here, and the process then ends.
             MsgBox(ex.Message)
         End Try
-        GoTo 8
+        GoTo 9
 9:
         End
 8:
@@ -153,7 +152,7 @@ Public NotInheritable Class AboutBox1
                             GoTo KCC
                         Else
                             richtextbox2.SelectionLength = 7
-                            If richtextbox2.SelectedText = "http://" Then
+                            If richtextbox2.SelectedText = "http://" Or richtextbox2.Text.StartsWith("https://") Then
                                 GoTo KCC
                             Else
                                 If richtextbox2.Text.Contains("=") Then
@@ -201,9 +200,11 @@ Public NotInheritable Class AboutBox1
                                 jh.SelectedText = ""
                                 count11 += 1
                             End While
+                            ' From the end of the page address, the last "/" ends the page's folder and
+                            ' each "../" steps one folder up.
                             jh.Text = KDL.OriginalString
-                            For yy As Integer = 1 To count11
-                                jh.Find("/", 8, RichTextBoxFinds.None)
+                            For yy As Integer = 0 To count11
+                                jh.Find("/", 8, RichTextBoxFinds.Reverse)
                                 jh.SelectedText = "'"
                             Next
                             Dim rrt4 As Integer = jh.SelectionStart
@@ -226,8 +227,8 @@ Public NotInheritable Class AboutBox1
                             count11 += 1
                         End While
                         jh.Text = KDL.OriginalString
-                        For yy As Integer = 1 To count11
-                            jh.Find("/", 8, RichTextBoxFinds.None)
+                        For yy As Integer = 0 To count11
+                            jh.Find("/", 8, RichTextBoxFinds.Reverse)
                             jh.SelectedText = "'"
                         Next
                         Dim rrt4 As Integer = jh.SelectionStart
@@ -241,14 +242,14 @@ Public NotInheritable Class AboutBox1
                     End Try
                 End If
                 Dim abx As New RichTextBox
-                abx.Text = KDL2.OriginalString
+                abx.Text = KDL2.AbsoluteUri
                 Dim count1 As Integer = 0
                 While abx.Text.Contains("/")
                     abx.Find("/")
                     abx.SelectedText = "'"
                 End While
                 count1 = abx.SelectionStart
-                abx.Text = KDL2.OriginalString
+                abx.Text = KDL2.AbsoluteUri
                 abx.SelectionStart = 0
                 abx.SelectionLength = count1
                 richtextbox2.Text = abx.SelectedText & richtextbox2.Text
@@ -338,7 +339,7 @@ KCC:
                             GoTo KCCf
                         Else
                             richtextbox2f.SelectionLength = 7
-                            If richtextbox2f.SelectedText = "http://" Then
+                            If richtextbox2f.SelectedText = "http://" Or richtextbox2f.Text.StartsWith("https://") Then
                                 GoTo KCCf
                             Else
                                 If richtextbox2f.Text.Contains("=") Then
@@ -380,8 +381,8 @@ KCC:
                                 count11 += 1
                             End While
                             jhf.Text = KDL.OriginalString
-                            For yy As Integer = 1 To count11
-                                jhf.Find("/", 8, RichTextBoxFinds.None)
+                            For yy As Integer = 0 To count11
+                                jhf.Find("/", 8, RichTextBoxFinds.Reverse)
                                 jhf.SelectedText = "'"
                             Next
                             Dim rrt4 As Integer = jhf.SelectionStart
@@ -404,8 +405,8 @@ KCC:
                             count11 += 1
                         End While
                         jhf.Text = KDL.OriginalString
-                        For yy As Integer = 1 To count11
-                            jhf.Find("/", 8, RichTextBoxFinds.None)
+                        For yy As Integer = 0 To count11
+                            jhf.Find("/", 8, RichTextBoxFinds.Reverse)
                             jhf.SelectedText = "'"
                         Next
                         Dim rrt4 As Integer = jhf.SelectionStart
@@ -418,14 +419,14 @@ KCC:
                     End Try
                 End If
                 Dim abxf As New RichTextBox
-                abxf.Text = KDL2.OriginalString
+                abxf.Text = KDL2.AbsoluteUri
                 Dim count1f As Integer = 0
                 While abxf.Text.Contains("/")
                     abxf.Find("/")
                     abxf.SelectedText = "'"
                 End While
                 count1f = abxf.SelectionStart
-                abxf.Text = KDL2.OriginalString
+                abxf.Text = KDL2.AbsoluteUri
                 abxf.SelectionStart = 0
                 abxf.SelectionLength = count1f
                 richtextbox2f.Text = abxf.SelectedText & richtextbox2f.Text
@@ -509,7 +510,7 @@ KCCf:
                             GoTo KCCh
                         Else
                             richtextbox2.SelectionLength = 7
-                            If richtextbox2.SelectedText = "http://" Then
+                            If richtextbox2.SelectedText = "http://" Or richtextbox2.Text.StartsWith("https://") Then
                                 GoTo KCCh
                             Else
                                 If richtextbox2.Text.Contains("=") Then
@@ -551,8 +552,8 @@ KCCf:
                                 count11 += 1
                             End While
                             jh.Text = KDL.OriginalString
-                            For yy As Integer = 1 To count11
-                                jh.Find("/", 8, RichTextBoxFinds.None)
+                            For yy As Integer = 0 To count11
+                                jh.Find("/", 8, RichTextBoxFinds.Reverse)
                                 jh.SelectedText = "'"
                             Next
                             Dim rrt4 As Integer = jh.SelectionStart
@@ -575,8 +576,8 @@ KCCf:
                             count11 += 1
                         End While
                         jh.Text = KDL.OriginalString
-                        For yy As Integer = 1 To count11
-                            jh.Find("/", 8, RichTextBoxFinds.None)
+                        For yy As Integer = 0 To count11
+                            jh.Find("/", 8, RichTextBoxFinds.Reverse)
                             jh.SelectedText = "'"
                         Next
                         Dim rrt4 As Integer = jh.SelectionStart
@@ -590,14 +591,14 @@ KCCf:
                     End Try
                 End If
                 Dim abx As New RichTextBox
-                abx.Text = KDL2.OriginalString
+                abx.Text = KDL2.AbsoluteUri
                 Dim count1 As Integer = 0
                 While abx.Text.Contains("/")
                     abx.Find("/")
                     abx.SelectedText = "'"
                 End While
                 count1 = abx.SelectionStart
-                abx.Text = KDL2.OriginalString
+                abx.Text = KDL2.AbsoluteUri
                 abx.SelectionStart = 0
                 abx.SelectionLength = count1
                 richtextbox2.Text = abx.SelectedText & richtextbox2.Text

@@ -4,7 +4,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim menu As Microsoft.Win32.RegistryKey
-        menu = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\MenuExt\", True)
+        menu = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Internet Explorer\MenuExt\")
         Dim menuflash As Microsoft.Win32.RegistryKey
         menuflash = menu.CreateSubKey("Download flash files with Flash Manager 3.1")
         menuflash.SetValue("", AP & "\IESCRIPT.html")
