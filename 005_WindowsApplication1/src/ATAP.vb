@@ -48,41 +48,41 @@ Public NotInheritable Class ATAP
             ' listed.
             If FileIO.FileSystem.GetFileInfo(file).Extension = ".PLXD" Then ListBox1.Items.Add(FileIO.FileSystem.GetName(file).Replace(FileIO.FileSystem.GetFileInfo(file).Extension, ""))
         Next
-        ' The Playlists folder must hold at least one .PLXD file, because an empty list has no
-        ' index 0.
-        ListBox1.SelectedIndex = 0
+        ' The first playlist is preselected; an empty list leaves no selection, and Add does nothing.
+        If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0
     End Sub
     Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
-        ' Each case matches one exact state combination. Any state not listed draws nothing, and
-        ' each row is 15 pixels high (index 3 starts at y 45).
-        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
+        If e.Index < 0 Then Exit Sub
+        ' Each case matches one combination of Selected and Focus; the row is drawn in its bounds.
+        Select Case e.State And (DrawItemState.Selected Or DrawItemState.Focus) Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Only Selected and Focus choose the look; the two flags Windows sets here are always added
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
-                e.Graphics.FillRectangle(Me.asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(Me.asd, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.DarkRed, e.Bounds)
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Focus
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected + DrawItemState.Focus
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator + DrawItemState.Selected + DrawItemState.Focus
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator + DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case DrawItemState.None + DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(Me.asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(Me.asd, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
     End Sub
     Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
         ' SourceMode 1 reads from DriveSearchForm and 2 from TIFS. Any other value adds no new items, and r
         ' stays 0.
         If SourceMode = 1 Then
@@ -130,6 +130,7 @@ Public NotInheritable Class ATAP
                 RC.SelectionStart = hck + 3
                 RC.SelectionLength = RC.TextLength
                 RI2.Items.Add(RC.SelectedText)
+                RC.Dispose()
             Next
         End If
         ' The reader must be closed before Kill, or the file is still open.

@@ -53,31 +53,29 @@ Public NotInheritable Class ATAP2
     Dim k2 As New Pen(Color.FromArgb(150, 50, 50))
     Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
         If e.Index < 0 Then Exit Sub
-        ' Select Case matches exact flag sums, so any other combination of states draws nothing
-        ' for that row. Rows sit at 15 * Index, 15 pixels high; for example, index 3 is drawn at y
-        ' = 45.
-        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
+        ' Each case matches one combination of Selected and Focus; the row is drawn in its bounds.
+        Select Case e.State And (DrawItemState.Selected Or DrawItemState.Focus) Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Only Selected and Focus choose the look; the two flags Windows sets here are always added
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
-                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, e.Bounds)
             Case DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator + DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, e.Bounds)
 
         End Select
 

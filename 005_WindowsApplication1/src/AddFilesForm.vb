@@ -88,8 +88,8 @@ Public NotInheritable Class AddFilesForm
         For Each x In SFE.Controls.Item(SFE.ListView1.SelectedItems(0).Tag).items
             Dim sFile As String = ""
             sFile = x
-            Dim info As Integer, si As String, s As String = ""
-            ' Sizes of 1024^3 bytes or more match no branch, so their Size text stays empty.
+            Dim info As Long, si As String, s As String = ""
+            ' Sizes of 1024^2 bytes or more, also those past 1024^3, are shown in MB.
             info = FileLen(sFile)
             si = info.ToString
             If info < 1024 Then
@@ -98,23 +98,27 @@ Public NotInheritable Class AddFilesForm
                 si = Val(si) / 1024
                 Dim tpp As New RichTextBox
                 tpp.Text = si
-                ' Cuts the text two digits after the '.', which truncates rather than rounds. For
-                ' example, 2000 bytes gives 1.953125 and shows "1.95 KB". Only a '.' separator is
-                ' trimmed.
-                tpp.Find(".")
+                ' Cuts the text two digits after the decimal separator, which truncates rather
+                ' than rounds. For example, 2000 bytes gives 1.953125 and shows "1.95 KB". A whole
+                ' number has no separator and is kept whole.
+                tpp.SelectionStart = tpp.TextLength
+                tpp.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 tpp.SelectionStart += 3
                 tpp.SelectionLength = tpp.TextLength
                 tpp.SelectedText = ""
                 s = tpp.Text & " KB"
-            ElseIf info >= 1024 ^ 2 And info < 1024 ^ 3 Then
+                tpp.Dispose()
+            ElseIf info >= 1024 ^ 2 Then
                 si = Val(si) / 1024 ^ 2
                 Dim tpp As New RichTextBox
                 tpp.Text = si
-                tpp.Find(".")
+                tpp.SelectionStart = tpp.TextLength
+                tpp.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 tpp.SelectionStart += 3
                 tpp.SelectionLength = tpp.TextLength
                 tpp.SelectedText = ""
                 s = tpp.Text & " MB"
+                tpp.Dispose()
             End If
             ' Sub-items are Type, Size and Location after the name. Location is the full path,
             ' read back as SubItems(3) on OK.
@@ -130,7 +134,7 @@ Public NotInheritable Class AddFilesForm
             Dim s As String
             For Each s1 As String In ofd.FileNames
                 s = s1
-                Dim info As Integer
+                Dim info As Long
                 Dim si As String
                 Dim s2 As String = ""
 
@@ -142,20 +146,24 @@ Public NotInheritable Class AddFilesForm
                     si = Val(si) / 1024
                     Dim tpp As New RichTextBox
                     tpp.Text = si
-                    tpp.Find(".")
+                    tpp.SelectionStart = tpp.TextLength
+                    tpp.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     tpp.SelectionStart += 3
                     tpp.SelectionLength = tpp.TextLength
                     tpp.SelectedText = ""
                     s2 = tpp.Text & " KB"
-                ElseIf info >= 1024 ^ 2 And info < 1024 ^ 3 Then
+                    tpp.Dispose()
+                ElseIf info >= 1024 ^ 2 Then
                     si = Val(si) / 1024 ^ 2
                     Dim tpp As New RichTextBox
                     tpp.Text = si
-                    tpp.Find(".")
+                    tpp.SelectionStart = tpp.TextLength
+                    tpp.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     tpp.SelectionStart += 3
                     tpp.SelectionLength = tpp.TextLength
                     tpp.SelectedText = ""
                     s2 = tpp.Text & " MB"
+                    tpp.Dispose()
                 End If
 
                 Dim itm() As String = {My.Computer.FileSystem.GetFileInfo(s).Extension, s2, s}

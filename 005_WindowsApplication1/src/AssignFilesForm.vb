@@ -38,11 +38,10 @@ Public NotInheritable Class AssignFilesForm
             Dim r As String
             For Each j As String In ii.FileNames
                 r = j
-                Dim xl As Integer = FileLen(r)
+                Dim xl As Long = FileLen(r)
                 Dim zez As String = xl.ToString
                 Dim qs As String = ""
-                ' Files of 1073741824 bytes or more match no branch, so their Size column stays
-                ' empty.
+                ' Files of 1048576 bytes or more, also those past 1073741824, are shown in MB.
                 If xl < 1024 Then
                     qs = xl.ToString & " Bytes"
                 ElseIf (xl >= 1024 And xl < 1048576) Then
@@ -51,21 +50,25 @@ Public NotInheritable Class AssignFilesForm
                     zez = Val(zez) / 1024
                     Dim rtr As New RichTextBox
                     rtr.Text = zez
-                    rtr.Find(".")
+                    rtr.SelectionStart = rtr.TextLength
+                    rtr.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     rtr.SelectionStart += 3
                     rtr.SelectionLength = rtr.TextLength
                     rtr.SelectedText = ""
                     qs = rtr.Text & " KB"
-                ElseIf (xl >= 1048576 And xl < 1073741824) Then
+                    rtr.Dispose()
+                ElseIf (xl >= 1048576) Then
                     ' For example, 3,000,000 bytes gives 2.86102294921875, shown as "2.86 MB".
                     zez = Val(zez) / 1048576
                     Dim rtr As New RichTextBox
                     rtr.Text = zez
-                    rtr.Find(".")
+                    rtr.SelectionStart = rtr.TextLength
+                    rtr.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     rtr.SelectionStart += 3
                     rtr.SelectionLength = rtr.TextLength
                     rtr.SelectedText = ""
                     qs = rtr.Text & " MB"
+                    rtr.Dispose()
                 End If
                 ' Sub-items follow the column order Type, Size, Location. Button3_Click reads the
                 ' full path back from sub-item 3.
@@ -161,7 +164,7 @@ Public NotInheritable Class AssignFilesForm
         ' missing one.
         For Each u In FlashGalleryMakerForm.Controls.Item(FlashGalleryMakerForm.ListView1.SelectedItems.Item(0).Tag).items
             Dim r As String = u
-            Dim xl As Integer = FileLen(r)
+            Dim xl As Long = FileLen(r)
             Dim zez As String = xl.ToString
             Dim qs As String = ""
             If xl < 1024 Then
@@ -170,20 +173,24 @@ Public NotInheritable Class AssignFilesForm
                 zez = Val(zez) / 1024
                 Dim rtr As New RichTextBox
                 rtr.Text = zez
-                rtr.Find(".")
+                rtr.SelectionStart = rtr.TextLength
+                rtr.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 rtr.SelectionStart += 3
                 rtr.SelectionLength = rtr.TextLength
                 rtr.SelectedText = ""
                 qs = rtr.Text & " KB"
-            ElseIf (xl >= 1048576 And xl < 1073741824) Then
+                rtr.Dispose()
+            ElseIf (xl >= 1048576) Then
                 zez = Val(zez) / 1048576
                 Dim rtr As New RichTextBox
                 rtr.Text = zez
-                rtr.Find(".")
+                rtr.SelectionStart = rtr.TextLength
+                rtr.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 rtr.SelectionStart += 3
                 rtr.SelectionLength = rtr.TextLength
                 rtr.SelectedText = ""
                 qs = rtr.Text & " MB"
+                rtr.Dispose()
             End If
             Dim f() As String = {My.Computer.FileSystem.GetFileInfo(r).Extension, qs, r}
             ListView1.Items.Add(My.Computer.FileSystem.GetName(r)).SubItems.AddRange(f)

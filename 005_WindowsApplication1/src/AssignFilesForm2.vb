@@ -29,19 +29,20 @@ Public NotInheritable Class AssignFilesForm2
             For Each fname As String In ofd.FileNames ' get all files
                 Dim SourceURL As String = fname
                 Dim SaveDir As String = SourceURL
-                Dim filesize As Integer = FileLen(SaveDir)
+                Dim filesize As Long = FileLen(SaveDir)
                 Dim filesizeT As String = filesize.ToString, filesizeTT As String = "" ' Variable to hold the size info
-                ' Files of 1073741824 bytes or more match no branch and show an empty size.
+                ' Files of 1048576 bytes or more, also those past 1073741824, show their size in MB.
                 If filesize < 1024 Then : filesizeTT = filesize.ToString + " Bytes"
                 ElseIf filesize >= 1024 And filesize < 1048576 Then
                     filesizeT = CStr(Val(filesizeT) / 1024)
-                    ' Trims the quotient to two decimals: the search selects the dot, the start
-                    ' moves past the dot and two digits, and the rest is deleted. For example,
+                    ' Trims the quotient to two decimals: the search selects the decimal separator
+                    ' (none in a whole number, which stays whole), the start moves past it and two
+                    ' digits, and the rest is deleted. For example,
                     ' 1500 bytes gives 1.46484375, shown as "1.46 KB".
-                    Dim RTF As New RichTextBox : RTF.Text = filesizeT : RTF.Find(".") : RTF.SelectionStart += 3 : RTF.SelectionLength = RTF.TextLength : RTF.SelectedText = "" : filesizeTT = RTF.Text + " KB"
-                ElseIf filesize >= 1048576 And filesize < 1073741824 Then
+                    Dim RTF As New RichTextBox : RTF.Text = filesizeT : RTF.SelectionStart = RTF.TextLength : RTF.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) : RTF.SelectionStart += 3 : RTF.SelectionLength = RTF.TextLength : RTF.SelectedText = "" : filesizeTT = RTF.Text + " KB" : RTF.Dispose()
+                ElseIf filesize >= 1048576 Then
                     filesizeT = CStr(Val(filesizeT) / 1048576)
-                    Dim RTF1 As New RichTextBox : RTF1.Text = filesizeT : RTF1.Find(".") : RTF1.SelectionStart += 3 : RTF1.SelectionLength = RTF1.TextLength : RTF1.SelectedText = "" : filesizeTT = RTF1.Text + " MB"
+                    Dim RTF1 As New RichTextBox : RTF1.Text = filesizeT : RTF1.SelectionStart = RTF1.TextLength : RTF1.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) : RTF1.SelectionStart += 3 : RTF1.SelectionLength = RTF1.TextLength : RTF1.SelectedText = "" : filesizeTT = RTF1.Text + " MB" : RTF1.Dispose()
                 End If
                 Dim subItems As String() = New String() {My.Computer.FileSystem.GetFileInfo(SaveDir).Extension, filesizeTT, SaveDir}
                 Me.ListView1.Items.Add(My.Computer.FileSystem.GetName(SaveDir)).SubItems.AddRange(subItems)
@@ -125,15 +126,15 @@ Public NotInheritable Class AssignFilesForm2
         ' file must still exist.
         For Each Item In SSM.Controls.Item(SSM.ListView1.SelectedItems(0).Tag).items
             Dim SaveDir As String = CStr(Item)
-            Dim filesize As Integer = FileLen(SaveDir)
+            Dim filesize As Long = FileLen(SaveDir)
             Dim filesizeT As String = filesize.ToString, filesizeTT As String = "" ' Variable to hold the size info
             If filesize < 1024 Then : filesizeTT = filesize.ToString + " Bytes"
             ElseIf filesize >= 1024 And filesize < 1048576 Then
                 filesizeT = CStr(Val(filesizeT) / 1024)
-                Dim RTF As New RichTextBox : RTF.Text = filesizeT : RTF.Find(".") : RTF.SelectionStart += 3 : RTF.SelectionLength = RTF.TextLength : RTF.SelectedText = "" : filesizeTT = RTF.Text + " KB"
-            ElseIf filesize >= 1048576 And filesize < 1073741824 Then
+                Dim RTF As New RichTextBox : RTF.Text = filesizeT : RTF.SelectionStart = RTF.TextLength : RTF.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) : RTF.SelectionStart += 3 : RTF.SelectionLength = RTF.TextLength : RTF.SelectedText = "" : filesizeTT = RTF.Text + " KB" : RTF.Dispose()
+            ElseIf filesize >= 1048576 Then
                 filesizeT = CStr(Val(filesizeT) / 1048576)
-                Dim RTF1 As New RichTextBox : RTF1.Text = filesizeT : RTF1.Find(".") : RTF1.SelectionStart += 3 : RTF1.SelectionLength = RTF1.TextLength : RTF1.SelectedText = "" : filesizeTT = RTF1.Text + " MB"
+                Dim RTF1 As New RichTextBox : RTF1.Text = filesizeT : RTF1.SelectionStart = RTF1.TextLength : RTF1.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) : RTF1.SelectionStart += 3 : RTF1.SelectionLength = RTF1.TextLength : RTF1.SelectedText = "" : filesizeTT = RTF1.Text + " MB" : RTF1.Dispose()
             End If
             Dim subItems As String() = New String() {My.Computer.FileSystem.GetFileInfo(SaveDir).Extension, filesizeTT, SaveDir}
             Me.ListView1.Items.Add(My.Computer.FileSystem.GetName(SaveDir)).SubItems.AddRange(subItems)

@@ -30,30 +30,30 @@ Public NotInheritable Class CopyItemsForm
         End If
     End Sub
     Private Sub ListBox1_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
-        ' Only these exact state combinations are painted; any other state draws nothing. Each
-        ' row is 15 px high at 15 * e.Index.
-        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
+        If e.Index < 0 Then Exit Sub
+        ' Each case matches one combination of Selected and Focus; the row is drawn in its bounds.
+        Select Case e.State And (DrawItemState.Selected Or DrawItemState.Focus) Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Only Selected and Focus choose the look; the two flags Windows sets here are always added
             Case DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect
-                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, e.Bounds)
             Case DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator Or DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
     Private Sub AboutBox4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -70,10 +70,11 @@ Public NotInheritable Class CopyItemsForm
                 ListBox1.Items.Add(GetName(pla).Replace(GetFileInfo(pla).Extension, ""))
             End If
         Next
-        ' With no other playlist listed, index 0 is out of range.
-        ListBox1.SelectedIndex = 0
+        ' With no other playlist listed, nothing is selected and Copy does nothing.
+        If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0
     End Sub
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
         Dim row, oldPlay As String
         Dim ListToDele, i As Integer
         Dim reader As StreamReader
@@ -108,6 +109,7 @@ Public NotInheritable Class CopyItemsForm
             cur.SelectionStart = po + 3
             cur.SelectionLength = cur.TextLength
             RI2.Items.Add(cur.SelectedText)
+            cur.Dispose()
         Next
 l:
         reader.Close()

@@ -84,9 +84,9 @@ Public Class DriveSearchForm
                 If AxShockwaveFlash1.Menu = True Then
                     AxShockwaveFlash1.Menu = False
                 End If
-                Dim FilePath As String = ListView1.SelectedItems(0).SubItems(4).Text
+                Dim FilePath As String = ListView1.FocusedItem.SubItems(4).Text
                 FilePath = "file:///" & FilePath.Replace("\", "/")
-                FilePath = FilePath.Replace("+", "%2B")
+                FilePath = FilePath.Replace("%", "%25").Replace("+", "%2B").Replace("&", "%26").Replace("=", "%3D")
                 AxShockwaveFlash1.FlashVars = "vp=" & FilePath & "&s=0&p=-2&sm=1&v=1"
             Else
                 ' Setting a different Movie first makes the control reload even when the same file
@@ -182,9 +182,9 @@ Public Class DriveSearchForm
                 If AxShockwaveFlash1.Menu = True Then
                     AxShockwaveFlash1.Menu = False
                 End If
-                Dim FilePath As String = ListView1.SelectedItems(0).SubItems(4).Text
+                Dim FilePath As String = ListView1.FocusedItem.SubItems(4).Text
                 FilePath = "file:///" & FilePath.Replace("\", "/")
-                FilePath = FilePath.Replace("+", "%2B")
+                FilePath = FilePath.Replace("%", "%25").Replace("+", "%2B").Replace("&", "%26").Replace("=", "%3D")
                 AxShockwaveFlash1.FlashVars = "vp=" & FilePath & "&s=0&p=-2&sm=1&v=1"
             Else
                 AxShockwaveFlash1.Movie = "X"
@@ -223,15 +223,14 @@ Public Class DriveSearchForm
                     Dim Line As String = rt.ReadLine
                     If Line = "" Then GoTo 101
                     d = Line
-                    Dim NFL As Integer
+                    Dim NFL As Long
                     NFL = FileLen(d)
                     Dim aux$ = NFL.ToString
                     Dim siz$ = ""
                     ' Sizes under 1024 are shown in bytes. KB and MB values are cut, not rounded,
                     ' to two decimals by deleting everything from the third character after the
-                    ' "." onward. For example, 2,500,000 bytes / 1048576 = 2.3841… becomes "2.38
-                    ' MB". Files of 1073741824 bytes or more match no branch, so their Size column
-                    ' is left empty.
+                    ' decimal separator onward. For example, 2,500,000 bytes / 1048576 = 2.3841…
+                    ' becomes "2.38 MB". Files of 1073741824 bytes or more are shown in MB too.
                     If NFL < 1024 Then
                         siz = NFL.ToString & " " & "Bytes"
                     ElseIf NFL >= 1024 And NFL < 1048576 Then
@@ -239,20 +238,24 @@ Public Class DriveSearchForm
                         aux = Val(aux) / 1024
                         Dim zuu As New RichTextBox
                         zuu.Text = aux
-                        zuu.Find(".")
+                        zuu.SelectionStart = zuu.TextLength
+                        zuu.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         zuu.SelectionStart = zuu.SelectionStart + 3
                         zuu.SelectionLength = zuu.TextLength
                         zuu.SelectedText = ""
                         siz = zuu.Text & " " & "KB"
-                    ElseIf NFL >= 1048576 And NFL < 1073741824 Then
+                        zuu.Dispose()
+                    ElseIf NFL >= 1048576 Then
                         aux = Val(aux) / 1048576
                         Dim zuu As New RichTextBox
                         zuu.Text = aux
-                        zuu.Find(".")
+                        zuu.SelectionStart = zuu.TextLength
+                        zuu.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         zuu.SelectionStart = zuu.SelectionStart + 3
                         zuu.SelectionLength = zuu.TextLength
                         zuu.SelectedText = ""
                         siz = zuu.Text & " " & "MB"
+                        zuu.Dispose()
                     End If
 
                     ' Sub-item order here is Type, Size, Date created, Location. Other code reads

@@ -41,6 +41,9 @@ Public NotInheritable Class ExportPlaylistsForm
                         ' only after the user answers Yes.
                         If MsgBox("Another playlist with the name ' " + t + ".PLXD" + " ' already exists." & vbNewLine & "Do you want to replace it with this one ? ", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Flash Manager") = MsgBoxResult.Yes Then
                             FileCopy(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) + "\Playlists\" + t + ".PLXD", FolderBrowserDialog1.SelectedPath + "\" + t + ".PLXD")
+                        Else
+                            ' A playlist that is not replaced is not counted as exported.
+                            p -= 1
                         End If
                     End If
                 Next
@@ -73,31 +76,31 @@ Public NotInheritable Class ExportPlaylistsForm
         End If
     End Sub
     Private Sub ListBox1_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
-        Dim gh As DrawItemState = e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
+        If e.Index < 0 Then Exit Sub
+        Dim gh As DrawItemState = e.State And (DrawItemState.Selected Or DrawItemState.Focus) Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Only Selected and Focus choose the look; the two flags Windows sets here are always added
         Select Case gh
             Case (DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Selected)
-                ' Each row is drawn 15 pixels high at y = 15 * index, so index 3 starts at y = 45.
-                ' Any state combination not listed below draws nothing.
-                e.Graphics.DrawImage(My.Resources.x2, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                ' Each row is drawn in its bounds, in the look of its Selected and Focus states.
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case (DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect)
-                e.Graphics.FillRectangle(asd, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, Brushes.DarkRed, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, Brushes.DarkRed, e.Bounds)
             Case (DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect)
-                e.Graphics.DrawImage(My.Resources.x2, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case (DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Selected)
-                e.Graphics.DrawImage(My.Resources.x2, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case (DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.Selected)
-                e.Graphics.DrawImage(My.Resources.x2, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case (DrawItemState.NoAccelerator Or DrawItemState.Selected)
-                e.Graphics.DrawImage(My.Resources.x2, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case (DrawItemState.NoAccelerator)
-                e.Graphics.FillRectangle(asd, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, Brushes.DarkRed, New System.Drawing.Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
     Private Sub AboutBox3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

@@ -333,35 +333,38 @@ Public Class FlashGalleryMakerForm
             Dim F2 As ListBox
             For Each di In F.FileNames
                 Dim d As String = di
-                ' FileLen returns a Long, so a length above Integer.MaxValue throws here. Files of
-                ' 1 GB or more match no branch and get an empty size.
-                Dim l As Integer = FileLen(d)
+                ' FileLen returns a Long. Files of 1 GB or more are shown in MB.
+                Dim l As Long = FileLen(d)
                 Dim n As String = l.ToString
                 Dim s As String = ""
                 If (l < 1024) Then
                     s = l.ToString & " Bytes"
                 Else
                     If (l >= 1024 And l < 1048576) Then
-                        ' The value is cut after the "." plus two digits, not rounded. For
+                        ' The value is cut after the decimal separator plus two digits, not rounded. For
                         ' example, 2500 bytes gives 2.44140625, shown as "2.44 KB".
                         n = CType((Val(n) / 1024), String)
                         Dim RichTxt As New RichTextBox()
                         RichTxt.Text = n
-                        RichTxt.Find(".")
+                        RichTxt.SelectionStart = RichTxt.TextLength
+                        RichTxt.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         RichTxt.SelectionStart += 3
                         RichTxt.SelectionLength = RichTxt.TextLength
                         RichTxt.SelectedText = ""
                         s = RichTxt.Text & " KB"
+                        RichTxt.Dispose()
                     End If
-                    If (l >= 1048576 And l < 1073741824) Then
+                    If (l >= 1048576) Then
                         n = CType((Val(n) / 1048576), String)
                         Dim RichTxt As New RichTextBox
                         RichTxt.Text = n
-                        RichTxt.Find(".")
+                        RichTxt.SelectionStart = RichTxt.TextLength
+                        RichTxt.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         RichTxt.SelectionStart += 3
                         RichTxt.SelectionLength = RichTxt.TextLength
                         RichTxt.SelectedText = ""
                         s = RichTxt.Text & " MB"
+                        RichTxt.Dispose()
                     End If
                 End If
                 Dim LI As New ListViewItem

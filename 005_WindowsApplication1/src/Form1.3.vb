@@ -141,7 +141,7 @@ Partial Public Class Form1
 
 #Region "CopyToolStripMenuItem_Click"
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l2.Click
-        ' Any failure ends the loop silently, and later items are not copied.
+        ' Any failure ends the loop with its message, and later items are not copied.
         Try
 
             ' Only checks that a movie is loaded. What gets copied is the selection, and nothing
@@ -171,7 +171,7 @@ Partial Public Class Form1
                 Exit Sub
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Flash Manager")
         End Try
     End Sub
 #End Region

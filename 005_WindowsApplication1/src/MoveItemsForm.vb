@@ -31,34 +31,34 @@ Public NotInheritable Class MoveItemsForm
     Dim asd As Brush
 
     ''' <summary>
-    ''' Every row is drawn at 15 * Index with height 15. Selected or focused states get the x2 image
-    ''' with white text, plain rows get the list's back colour with dark red text, and other state
-    ''' combinations are not drawn.
+    ''' Every row is drawn in its bounds. Selected or focused states get the x2 image with white
+    ''' text, and plain rows get the list's back colour with dark red text.
     ''' </summary>
     Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
-        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
+        If e.Index < 0 Then Exit Sub
+        Select Case e.State And (DrawItemState.Selected Or DrawItemState.Focus) Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Only Selected and Focus choose the look; the two flags Windows sets here are always added
             Case (DrawItemState.Selected Or DrawItemState.NoFocusRect Or DrawItemState.NoAccelerator)
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case (DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect)
-                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, e.Bounds)
             Case (DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Focus)
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case (DrawItemState.Focus Or DrawItemState.NoFocusRect Or DrawItemState.NoAccelerator Or DrawItemState.Selected)
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
 
             Case (DrawItemState.NoAccelerator Or DrawItemState.Focus Or DrawItemState.Selected)
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case (DrawItemState.Selected Or DrawItemState.NoAccelerator)
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, e.Bounds)
 
         End Select
 
@@ -126,6 +126,7 @@ Public NotInheritable Class MoveItemsForm
                 RI.SelectionStart = si + 3
                 RI.SelectionLength = RI.TextLength
                 Me.RI2.Items.Add(RI.SelectedText)
+                RI.Dispose()
 
             Next
         End If

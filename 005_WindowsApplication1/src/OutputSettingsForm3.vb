@@ -133,6 +133,7 @@ Public NotInheritable Class OutputSettingsForm3
             Else
                 Me.CheckBox1.Checked = False
             End If
+            rtb.Dispose()
         Catch ex As Exception
             ' A parse error stops at the failing field, and fields read before it keep their
             ' loaded values.

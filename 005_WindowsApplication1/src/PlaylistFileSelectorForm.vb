@@ -46,33 +46,33 @@ Public NotInheritable Class PlaylistFileSelectorForm
     End Sub
     Dim asd As Brush
     ''' <summary>
-    ''' Each Case matches one exact state combination, and any other combination draws nothing. Rows
-    ''' sit at 15 * index from the top, not at e.Bounds.
+    ''' Each Case matches one combination of Selected and Focus. Rows are drawn in their bounds.
     ''' </summary>
     Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
-        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
+        If e.Index < 0 Then Exit Sub
+        Select Case e.State And (DrawItemState.Selected Or DrawItemState.Focus) Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Only Selected and Focus choose the look; the two flags Windows sets here are always added
             Case DrawItemState.Selected Or DrawItemState.NoFocusRect Or DrawItemState.NoAccelerator
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect
-                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, e.Bounds)
             Case DrawItemState.Focus Or DrawItemState.NoFocusRect Or DrawItemState.NoAccelerator
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.Focus Or DrawItemState.NoFocusRect Or DrawItemState.NoAccelerator Or DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator Or DrawItemState.Selected
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
 
             Case DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
     Private Sub AboutBox4_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -97,33 +97,34 @@ Public NotInheritable Class PlaylistFileSelectorForm
             ' The first playlist is loaded at start-up. With no playlists, Items(0) throws and the
             ' empty Catch leaves the file list blank.
             If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\" & "Playlists\" & ListBox1.Items.Item(0).ToString & ".PLXD") Then
-                Dim sr As StreamReader = New StreamReader(My.Computer.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\" & "Playlists\" & ListBox1.Items.Item(0).ToString & ".PLXD")
-                ' Playlist format: the first line is the entry count, then one "name \ path" line
-                ' per entry. A first line that doesn't start with a number makes Val return 0, so
-                ' nothing is read.
-                For i = 0 To Val(sr.ReadLine()) - 1
-                    Dim RichTextBox1 As New RichTextBox
-                    RichTextBox1.Text = sr.ReadLine()
-                    Dim spos As Integer = 0
+                Using sr As StreamReader = New StreamReader(My.Computer.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\" & "Playlists\" & ListBox1.Items.Item(0).ToString & ".PLXD")
+                    ' Playlist format: the first line is the entry count, then one "name \ path" line
+                    ' per entry. A first line that doesn't start with a number makes Val return 0, so
+                    ' nothing is read.
+                    For i = 0 To Val(sr.ReadLine()) - 1
+                        Dim RichTextBox1 As New RichTextBox
+                        RichTextBox1.Text = sr.ReadLine()
+                        Dim spos As Integer = 0
 
-                    ' The separator is three characters, so the path starts at spos + 3. Example:
-                    ' "Beach \ C:\pics\a.jpg" gives spos 5, text "Beach" and Tag "C:\pics\a.jpg".
-                    RichTextBox1.Find(" \ ")
-                    spos = RichTextBox1.SelectionStart
-                    RichTextBox1.SelectionStart = 0
-                    RichTextBox1.SelectionLength = spos
-                    Dim lvi As New ListViewItem
-                    lvi.Text = RichTextBox1.SelectedText
-                    RichTextBox1.SelectionStart = spos + 3
-                    RichTextBox1.SelectionLength = RichTextBox1.TextLength
-                    ' Tag keeps the full path. The Add button reads it back from here.
-                    lvi.Tag = RichTextBox1.SelectedText
+                        ' The separator is three characters, so the path starts at spos + 3. Example:
+                        ' "Beach \ C:\pics\a.jpg" gives spos 5, text "Beach" and Tag "C:\pics\a.jpg".
+                        RichTextBox1.Find(" \ ")
+                        spos = RichTextBox1.SelectionStart
+                        RichTextBox1.SelectionStart = 0
+                        RichTextBox1.SelectionLength = spos
+                        Dim lvi As New ListViewItem
+                        lvi.Text = RichTextBox1.SelectedText
+                        RichTextBox1.SelectionStart = spos + 3
+                        RichTextBox1.SelectionLength = RichTextBox1.TextLength
+                        ' Tag keeps the full path. The Add button reads it back from here.
+                        lvi.Tag = RichTextBox1.SelectedText
 
-                    lvi.SubItems.Add(My.Computer.FileSystem.GetFileInfo(RichTextBox1.SelectedText).Extension)
+                        lvi.SubItems.Add(My.Computer.FileSystem.GetFileInfo(RichTextBox1.SelectedText).Extension)
 
-                    ListView1.Items.Add(lvi)
-                Next
-                sr.Close()
+                        ListView1.Items.Add(lvi)
+                        RichTextBox1.Dispose()
+                    Next
+                End Using
             End If
         Catch ex As Exception
 
@@ -135,9 +136,8 @@ Public NotInheritable Class PlaylistFileSelectorForm
                 For Each lvi In ListView1.SelectedIndices
                     Dim filename As String = ListView1.Items(lvi).tag
 
-                    ' FileLen returns a Long. A size above Integer.MaxValue overflows here, and
-                    ' the Catch shows the message; files after it in the selection are not added.
-                    Dim filelen As Integer = Microsoft.VisualBasic.FileSystem.FileLen(filename)
+                    ' FileLen returns a Long; sizes of 1024 ^ 2 bytes or more are shown in MB.
+                    Dim filelen As Long = Microsoft.VisualBasic.FileSystem.FileLen(filename)
                     Dim len As String = filelen.ToString
 
                     Dim tstr As String = ""
@@ -148,21 +148,25 @@ Public NotInheritable Class PlaylistFileSelectorForm
                         len = (Val(len) / 1024)
                         Dim r As New RichTextBox
                         r.Text = len
-                        r.Find(".")
-                        ' Deletes everything after the decimal point plus two digits.
+                        r.SelectionStart = r.TextLength
+                        r.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
+                        ' Deletes everything after the decimal separator plus two digits.
                         r.SelectionStart = r.SelectionStart + 3
                         r.SelectionLength = r.TextLength
                         r.SelectedText = ""
                         tstr = r.Text & " KB"
-                    ElseIf filelen >= 1024 ^ 2 And filelen < 1024 ^ 3 Then
+                        r.Dispose()
+                    ElseIf filelen >= 1024 ^ 2 Then
                         len = (Val(len) / 1024 ^ 2)
                         Dim r As New RichTextBox
                         r.Text = len
-                        r.Find(".")
+                        r.SelectionStart = r.TextLength
+                        r.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         r.SelectionStart = r.SelectionStart + 3
                         r.SelectionLength = r.TextLength
                         r.SelectedText = ""
                         tstr = r.Text & " MB"
+                        r.Dispose()
                     End If
 2:
                     Dim lvi2 As New ListViewItem
@@ -198,26 +202,27 @@ Public NotInheritable Class PlaylistFileSelectorForm
             ' With no selection, SelectedItem is Nothing and the Catch swallows the error, leaving
             ' the file list cleared.
             If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\" & "Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD") Then
-                Dim sr As StreamReader = New StreamReader(My.Computer.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\" & "Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD")
-                For i = 0 To Val(sr.ReadLine()) - 1
-                    Dim RichTextBox1 As New RichTextBox
-                    RichTextBox1.Text = sr.ReadLine()
-                    Dim spos As Integer = 0
+                Using sr As StreamReader = New StreamReader(My.Computer.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\" & "Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD")
+                    For i = 0 To Val(sr.ReadLine()) - 1
+                        Dim RichTextBox1 As New RichTextBox
+                        RichTextBox1.Text = sr.ReadLine()
+                        Dim spos As Integer = 0
 
-                    RichTextBox1.Find(" \ ")
-                    spos = RichTextBox1.SelectionStart
-                    RichTextBox1.SelectionStart = 0
-                    RichTextBox1.SelectionLength = spos
-                    Dim lvi As New ListViewItem
-                    lvi.Text = RichTextBox1.SelectedText
-                    RichTextBox1.SelectionStart = spos + 3
-                    RichTextBox1.SelectionLength = RichTextBox1.TextLength
-                    lvi.Tag = RichTextBox1.SelectedText
-                    lvi.SubItems.Add(My.Computer.FileSystem.GetFileInfo(RichTextBox1.SelectedText).Extension)
+                        RichTextBox1.Find(" \ ")
+                        spos = RichTextBox1.SelectionStart
+                        RichTextBox1.SelectionStart = 0
+                        RichTextBox1.SelectionLength = spos
+                        Dim lvi As New ListViewItem
+                        lvi.Text = RichTextBox1.SelectedText
+                        RichTextBox1.SelectionStart = spos + 3
+                        RichTextBox1.SelectionLength = RichTextBox1.TextLength
+                        lvi.Tag = RichTextBox1.SelectedText
+                        lvi.SubItems.Add(My.Computer.FileSystem.GetFileInfo(RichTextBox1.SelectedText).Extension)
 
-                    ListView1.Items.Add(lvi)
-                Next
-                sr.Close()
+                        ListView1.Items.Add(lvi)
+                        RichTextBox1.Dispose()
+                    Next
+                End Using
             End If
         Catch ex As Exception
         End Try

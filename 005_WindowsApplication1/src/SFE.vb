@@ -108,6 +108,7 @@ Public Class SFE
                     Fbutton2.Enabled = True
                     Fbutton3.Enabled = True
                     Fbutton4.Enabled = True
+                    Fbutton5.Enabled = True
                     Try
                         Kill(My.Application.Info.DirectoryPath & "\FPEP\FPEE.exe")
                         Kill(My.Application.Info.DirectoryPath & "\FPEP\FPEP.exe")
@@ -132,6 +133,9 @@ Public Class SFE
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            ' The item that failed to start is skipped, and the next tick goes on with the rest.
+            l += 1
+            Isok = True
         End Try
 
     End Sub
@@ -293,34 +297,37 @@ Public Class SFE
         If OPF.ShowDialog = Windows.Forms.DialogResult.OK Then
             For Each a As String In OPF.FileNames
                 Dim str As String = a
-                ' FileLen is narrowed to Integer, so a file of 2 GB or more throws here. A file
-                ' from 1 GB up to that size gets an empty Size column.
-                Dim lpath As Integer = FileLen(str)
+                ' A file of 1 GB or more gets its size in MB.
+                Dim lpath As Long = FileLen(str)
                 Dim strs As String = lpath.ToString
                 Dim str1 As String = ""
                 If lpath < 1024 Then
                     str1 = lpath.ToString & " Bytes"
                 ElseIf lpath >= 1024 And lpath < 1048576 Then
-                    ' Keeps two digits after the decimal point by cutting the text three
-                    ' characters past the dot. For example, 2000 bytes gives 1.953125 and shows
-                    ' "1.95 KB". A whole number has no dot and is left as it is.
+                    ' Keeps two digits after the decimal separator by cutting the text three
+                    ' characters past it. For example, 2000 bytes gives 1.953125 and shows
+                    ' "1.95 KB". A whole number has no separator and is left as it is.
                     strs = (Val(strs) / 1024)
                     Dim rt As RichTextBox = New RichTextBox
                     rt.Text = strs
-                    rt.Find(".")
+                    rt.SelectionStart = rt.TextLength
+                    rt.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     rt.SelectionStart += 3
                     rt.SelectionLength = rt.TextLength
                     rt.SelectedText = ""
                     str1 = rt.Text & " KB"
-                ElseIf lpath >= 1048576 And lpath < 1073741824 Then
+                    rt.Dispose()
+                ElseIf lpath >= 1048576 Then
                     strs = (Val(strs) / 1048576)
                     Dim rt As RichTextBox = New RichTextBox
                     rt.Text = strs
-                    rt.Find(".")
+                    rt.SelectionStart = rt.TextLength
+                    rt.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     rt.SelectionStart += 3
                     rt.SelectionLength = rt.TextLength
                     rt.SelectedText = ""
                     str1 = rt.Text & " MB"
+                    rt.Dispose()
                 End If
 
                 Dim LVI As New ListViewItem
@@ -397,13 +404,14 @@ Public Class SFE
     End Sub
 
     Private Sub Fbutton5_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton5.ClickZ
-        ' Restarts from the first item. The buttons stay disabled until Timer1 finishes the list
-        ' or the run is cancelled below.
+        ' Restarts from the first item. The buttons, this one too, stay disabled until Timer1
+        ' finishes the list or the run is cancelled below.
         l = 0
         Fbutton1.Enabled = False
         Fbutton2.Enabled = False
         Fbutton3.Enabled = False
         Fbutton4.Enabled = False
+        Fbutton5.Enabled = False
         If ListView1.Items.Count Then
             Dim FD As New FolderBrowserDialog
             FD.ShowNewFolderButton = True
@@ -428,12 +436,14 @@ Public Class SFE
                 Fbutton2.Enabled = True
                 Fbutton3.Enabled = True
                 Fbutton4.Enabled = True
+                Fbutton5.Enabled = True
             End If
         Else
             Fbutton1.Enabled = True
             Fbutton2.Enabled = True
             Fbutton3.Enabled = True
             Fbutton4.Enabled = True
+            Fbutton5.Enabled = True
             MsgBox("No file(s) is added.", MsgBoxStyle.Information, "Flash Manager")
         End If
 

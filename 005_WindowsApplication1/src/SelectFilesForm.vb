@@ -48,37 +48,38 @@ Public NotInheritable Class SelectFilesForm
 	End Sub
 
 	Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
-		Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
-			' Only these exact state combinations are drawn, and any other state paints nothing.
-			' Rows are 15 pixels high at 15 * Index. Selected or focused rows use the image, and
-			' the rest are cleared with the list's back colour.
+		If e.Index < 0 Then Exit Sub
+		Select Case e.State And (DrawItemState.Selected Or DrawItemState.Focus) Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Only Selected and Focus choose the look; the two flags Windows sets here are always added
+			' Each case matches one combination of Selected and Focus, drawn in the row's bounds.
+			' Selected or focused rows use the image, and the rest are cleared with the list's
+			' back colour.
 			Case Is = DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected
-				e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+				e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
 			Case Is = DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
-				e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+				e.Graphics.FillRectangle(asd, e.Bounds)
+				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, e.Bounds)
 
 			Case Is = DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
-				e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+				e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
 
 			Case Is = DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Selected
-				e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+				e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
 
 			Case Is = DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.Selected
-				e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+				e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
 
 			Case Is = DrawItemState.NoAccelerator + DrawItemState.Selected
-				e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+				e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
 
 
 			Case Is = DrawItemState.NoAccelerator
-				e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+				e.Graphics.FillRectangle(asd, e.Bounds)
+				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, e.Bounds)
 		End Select
 	End Sub
 	Dim asd As Brush
@@ -103,27 +104,28 @@ Public NotInheritable Class SelectFilesForm
 			' is listed. If no playlist exists, Items(0) throws and the empty catch leaves the
 			' file list blank.
 			If FileIO.FileSystem.FileExists(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.Items(0).ToString & ".PLXD") Then
-				Dim YepFiles As New System.IO.StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.Items(0).ToString & ".PLXD")
-				For z = 0 To Val(YepFiles.ReadLine) - 1
-					Dim YepStr As New RichTextBox
-					YepStr.Text = YepFiles.ReadLine
-					Dim YepPP As Integer = 0
-					YepStr.Find(" \ ")
-					YepPP = YepStr.SelectionStart
-					YepStr.SelectionStart = 0
-					' The text before " \ " becomes the shown name. The text after it, past the
-					' three separator characters, becomes the path kept in Tag, and its extension
-					' fills the Type column.
-					YepStr.SelectionLength = YepPP
-					Dim YepInfo As New ListViewItem
-					YepInfo.Text = YepStr.SelectedText
-					YepStr.SelectionStart = YepPP + 3
-					YepStr.SelectionLength = YepStr.TextLength
-					YepInfo.Tag = YepStr.SelectedText
-					YepInfo.SubItems.Add(FileIO.FileSystem.GetFileInfo(YepStr.SelectedText).Extension)
-					ListView1.Items.Add(YepInfo)
-				Next
-				YepFiles.Close()
+				Using YepFiles As New System.IO.StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.Items(0).ToString & ".PLXD")
+					For z = 0 To Val(YepFiles.ReadLine) - 1
+						Dim YepStr As New RichTextBox
+						YepStr.Text = YepFiles.ReadLine
+						Dim YepPP As Integer = 0
+						YepStr.Find(" \ ")
+						YepPP = YepStr.SelectionStart
+						YepStr.SelectionStart = 0
+						' The text before " \ " becomes the shown name. The text after it, past the
+						' three separator characters, becomes the path kept in Tag, and its extension
+						' fills the Type column.
+						YepStr.SelectionLength = YepPP
+						Dim YepInfo As New ListViewItem
+						YepInfo.Text = YepStr.SelectedText
+						YepStr.SelectionStart = YepPP + 3
+						YepStr.SelectionLength = YepStr.TextLength
+						YepInfo.Tag = YepStr.SelectedText
+						YepInfo.SubItems.Add(FileIO.FileSystem.GetFileInfo(YepStr.SelectedText).Extension)
+						ListView1.Items.Add(YepInfo)
+						YepStr.Dispose()
+					Next
+				End Using
 			End If
 		Catch ex As Exception
 
@@ -136,33 +138,37 @@ Public NotInheritable Class SelectFilesForm
 			If ListView1.SelectedIndices.Count <> 0 Then
 				For Each YepSel As Object In ListView1.SelectedIndices
 					Dim FLocation As String = ListView1.Items.Item(YepSel).tag
-					Dim size As Integer = FileLen(FLocation)
+					Dim size As Long = FileLen(FLocation)
 					Dim sizeB, sizeKb As String
 					sizeB = size.ToString
 					sizeKb = ""
 					If size < 1024 Then
 						sizeKb = size.ToString + " Bytes"
 					ElseIf size >= 1024 And size < 1048576 Then
-						' This keeps the "." and two digits after it. For example, 5000 bytes
-						' gives 4.8828125, shown as "4.88 KB". Sizes of 1073741824 bytes or more
-						' match no branch and leave the size text empty.
+						' This keeps the decimal separator and two digits after it. For example,
+						' 5000 bytes gives 4.8828125, shown as "4.88 KB". Sizes of 1073741824
+						' bytes or more are shown in MB.
 						sizeB = Val(sizeB) / 1024
 						Dim YepStr As New RichTextBox
 						YepStr.Text = sizeB
-						YepStr.Find(".")
+						YepStr.SelectionStart = YepStr.TextLength
+						YepStr.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 						YepStr.SelectionStart += 3
 						YepStr.SelectionLength = YepStr.TextLength
 						YepStr.SelectedText = ""
 						sizeKb = YepStr.Text + " KB"
-					ElseIf size >= 1048576 And size < 1073741824 Then
+						YepStr.Dispose()
+					ElseIf size >= 1048576 Then
 						sizeB = Val(sizeB) / 1048576
 						Dim YepStr As New RichTextBox
 						YepStr.Text = sizeB
-						YepStr.Find(".")
+						YepStr.SelectionStart = YepStr.TextLength
+						YepStr.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 						YepStr.SelectionStart += 3
 						YepStr.SelectionLength = YepStr.TextLength
 						YepStr.SelectedText = ""
 						sizeKb = YepStr.Text + " MB"
+						YepStr.Dispose()
 					End If
 					Dim x As Integer = 2
 					Dim YepFin As New ListViewItem
@@ -197,30 +203,31 @@ Public NotInheritable Class SelectFilesForm
 			' This parses the same way as the first playlist shown at load. Both copies must stay
 			' in step with the file format.
 			If FileIO.FileSystem.FileExists(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD") Then
-				Dim YepFiles As New System.IO.StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD")
-				For z = 0 To Val(YepFiles.ReadLine) - 1
-					Dim YepStr As New RichTextBox
+				Using YepFiles As New System.IO.StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD")
+					For z = 0 To Val(YepFiles.ReadLine) - 1
+						Dim YepStr As New RichTextBox
 
-					YepStr.Text = YepFiles.ReadLine
-					Dim YepPP As Integer = 0
+						YepStr.Text = YepFiles.ReadLine
+						Dim YepPP As Integer = 0
 
-					YepStr.Find(" \ ")
+						YepStr.Find(" \ ")
 
-					YepPP = YepStr.SelectionStart
+						YepPP = YepStr.SelectionStart
 
-					YepStr.SelectionStart = 0
-					YepStr.SelectionLength = YepPP
+						YepStr.SelectionStart = 0
+						YepStr.SelectionLength = YepPP
 
-					Dim YepInfo As New ListViewItem
-					YepInfo.Text = YepStr.SelectedText
-					YepStr.SelectionStart = YepPP + 3
-					YepStr.SelectionLength = YepStr.TextLength
-					YepInfo.Tag = YepStr.SelectedText
-					YepInfo.SubItems.Add(FileIO.FileSystem.GetFileInfo(YepStr.SelectedText).Extension)
+						Dim YepInfo As New ListViewItem
+						YepInfo.Text = YepStr.SelectedText
+						YepStr.SelectionStart = YepPP + 3
+						YepStr.SelectionLength = YepStr.TextLength
+						YepInfo.Tag = YepStr.SelectedText
+						YepInfo.SubItems.Add(FileIO.FileSystem.GetFileInfo(YepStr.SelectedText).Extension)
 
-					ListView1.Items.Add(YepInfo)
-				Next
-				YepFiles.Close()
+						ListView1.Items.Add(YepInfo)
+						YepStr.Dispose()
+					Next
+				End Using
 			End If
 		Catch ex As Exception
 

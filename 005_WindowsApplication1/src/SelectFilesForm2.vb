@@ -61,37 +61,36 @@ Public NotInheritable Class SelectFilesForm2
 #Region "ListBox1 Item Draw"
     Dim asd As Brush
     ''' <summary>
-    ''' Rows are 15 pixels tall and drawn at 15 * index. e.State is matched against exact flag sums,
-    ''' so a state combination not listed draws nothing.
+    ''' Rows are drawn in their bounds. e.State is matched by its Selected and Focus flags.
     ''' </summary>
     Private Sub ListBox1_DrawItem(sender As System.Object, e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
         If e.Index < 0 Then
             Exit Sub
         End If
-        Select Case e.State Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Windows sets these two flags here; Mono leaves them out
+        Select Case e.State And (DrawItemState.Selected Or DrawItemState.Focus) Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect ' Only Selected and Focus choose the look; the two flags Windows sets here are always added
             ' Selected or focused rows get the x2 image with white text; plain rows get the list
             ' back colour with dark red text.
             Case = DrawItemState.Selected + DrawItemState.NoFocusRect + DrawItemState.NoAccelerator
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case = DrawItemState.NoFocusRect + DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, e.Bounds)
             Case = DrawItemState.Focus + DrawItemState.NoFocusRect + DrawItemState.NoAccelerator
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case = DrawItemState.Selected + DrawItemState.Focus + DrawItemState.NoFocusRect + DrawItemState.NoAccelerator
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case = DrawItemState.Selected + DrawItemState.Focus + DrawItemState.NoAccelerator
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case = DrawItemState.Selected + DrawItemState.NoAccelerator
-                e.Graphics.DrawImage(My.Resources.x2, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case = DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
-                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, New Rectangle(0, 15 * e.Index, ListBox1.Width, 15))
+                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
 #End Region
@@ -115,29 +114,30 @@ Public NotInheritable Class SelectFilesForm2
         Try
             ListView1.Items.Clear()
             If FileIO.FileSystem.FileExists(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.Items(0).ToString & ".PLXD") Then
-                Dim reader As New StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.Items(0).ToString & ".PLXD")
-                ' Playlist format: the first line holds the entry count, then one "name \ path"
-                ' line per entry. Val of a non-numeric first line is 0, so no rows are read.
-                For i = 0 To Val(reader.ReadLine) - 1
-                    Dim asd As New RichTextBox
-                    asd.Text = reader.ReadLine
-                    Dim fjk As Integer = 0
-                    ' The text before " \ " becomes the displayed name, and the text after it,
-                    ' skipping the three separator characters, is the full path kept in Tag for
-                    ' the Add button.
-                    asd.Find(" \ ")
-                    fjk = asd.SelectionStart
-                    asd.SelectionStart = 0
-                    asd.SelectionLength = fjk
-                    Dim sdf As New ListViewItem
-                    sdf.Text = asd.SelectedText
-                    asd.SelectionStart = fjk + 3
-                    asd.SelectionLength = asd.TextLength
-                    sdf.Tag = asd.SelectedText
-                    sdf.SubItems.Add(FileIO.FileSystem.GetFileInfo(asd.SelectedText).Extension)
-                    Me.ListView1.Items.Add(sdf)
-                Next
-                reader.Close()
+                Using reader As New StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.Items(0).ToString & ".PLXD")
+                    ' Playlist format: the first line holds the entry count, then one "name \ path"
+                    ' line per entry. Val of a non-numeric first line is 0, so no rows are read.
+                    For i = 0 To Val(reader.ReadLine) - 1
+                        Dim asd As New RichTextBox
+                        asd.Text = reader.ReadLine
+                        Dim fjk As Integer = 0
+                        ' The text before " \ " becomes the displayed name, and the text after it,
+                        ' skipping the three separator characters, is the full path kept in Tag for
+                        ' the Add button.
+                        asd.Find(" \ ")
+                        fjk = asd.SelectionStart
+                        asd.SelectionStart = 0
+                        asd.SelectionLength = fjk
+                        Dim sdf As New ListViewItem
+                        sdf.Text = asd.SelectedText
+                        asd.SelectionStart = fjk + 3
+                        asd.SelectionLength = asd.TextLength
+                        sdf.Tag = asd.SelectedText
+                        sdf.SubItems.Add(FileIO.FileSystem.GetFileInfo(asd.SelectedText).Extension)
+                        Me.ListView1.Items.Add(sdf)
+                        asd.Dispose()
+                    Next
+                End Using
             End If
         Catch ex As Exception
 
@@ -153,36 +153,37 @@ Public NotInheritable Class SelectFilesForm2
             Else
                 For Each it In ListView1.SelectedIndices
                     Dim Filename As String = ListView1.Items.Item(it).Tag
-                    ' FileLen returns a Long, so a file above Integer.MaxValue bytes throws
-                    ' OverflowException here; the Catch shows its message, and rows already added
-                    ' for earlier selections stay in the main list.
-                    Dim FileSizeBytes As Integer = FileLen(Filename)
+                    ' FileLen returns a Long; a file of 1 GB or more gets its size in MB.
+                    Dim FileSizeBytes As Long = FileLen(Filename)
                     Dim sz As String = FileSizeBytes.ToString
                     Dim SizeString As String = ""
                     If FileSizeBytes < 1024 Then
                         SizeString = FileSizeBytes.ToString & " Bytes"
                     ElseIf FileSizeBytes >= 1024 And FileSizeBytes < 1048576 Then
                         ' Keeps at most two decimals by cutting the text three characters past the
-                        ' dot. For example, 1500 bytes gives 1.46484375, which becomes "1.46 KB".
-                        ' Files of 1073741824 bytes or more match no branch and get an empty size
-                        ' text.
+                        ' decimal separator. For example, 1500 bytes gives 1.46484375, which becomes
+                        ' "1.46 KB".
                         sz = Val(sz) / 1024
                         Dim gf As New RichTextBox
                         gf.Text = sz
-                        gf.Find(".")
+                        gf.SelectionStart = gf.TextLength
+                        gf.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         gf.SelectionStart += 3
                         gf.SelectionLength = gf.TextLength
                         gf.SelectedText = ""
                         SizeString = gf.Text & " KB"
-                    ElseIf FileSizeBytes >= 1048576 And FileSizeBytes < 1073741824 Then
+                        gf.Dispose()
+                    ElseIf FileSizeBytes >= 1048576 Then
                         sz = Val(sz) / 1048576
                         Dim gf As New RichTextBox
                         gf.Text = sz
-                        gf.Find(".")
+                        gf.SelectionStart = gf.TextLength
+                        gf.Find(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         gf.SelectionStart += 3
                         gf.SelectionLength = gf.TextLength
                         gf.SelectedText = ""
                         SizeString = gf.Text & " MB"
+                        gf.Dispose()
                     End If
 2:                  Dim row As String() = {My.Computer.FileSystem.GetFileInfo(Filename).Extension, SizeString, My.Computer.FileSystem.GetFileInfo(Filename).CreationTime, Filename}
                     ' Columns after the name are extension, size text, creation time and full
@@ -210,24 +211,25 @@ Public NotInheritable Class SelectFilesForm2
             ' When the selection is cleared, SelectedItem is Nothing; the resulting exception is
             ' caught and the list stays empty.
             If FileIO.FileSystem.FileExists(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD") Then
-                Dim reader As New StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD")
-                For i = 0 To Val(reader.ReadLine) - 1
-                    Dim asd As New RichTextBox
-                    asd.Text = reader.ReadLine
-                    Dim fjk As Integer = 0
-                    asd.Find(" \ ")
-                    fjk = asd.SelectionStart
-                    asd.SelectionStart = 0
-                    asd.SelectionLength = fjk
-                    Dim sdf As New ListViewItem
-                    sdf.Text = asd.SelectedText
-                    asd.SelectionStart = fjk + 3
-                    asd.SelectionLength = asd.TextLength
-                    sdf.Tag = asd.SelectedText
-                    sdf.SubItems.Add(FileIO.FileSystem.GetFileInfo(asd.SelectedText).Extension)
-                    Me.ListView1.Items.Add(sdf)
-                Next
-                reader.Close()
+                Using reader As New StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD")
+                    For i = 0 To Val(reader.ReadLine) - 1
+                        Dim asd As New RichTextBox
+                        asd.Text = reader.ReadLine
+                        Dim fjk As Integer = 0
+                        asd.Find(" \ ")
+                        fjk = asd.SelectionStart
+                        asd.SelectionStart = 0
+                        asd.SelectionLength = fjk
+                        Dim sdf As New ListViewItem
+                        sdf.Text = asd.SelectedText
+                        asd.SelectionStart = fjk + 3
+                        asd.SelectionLength = asd.TextLength
+                        sdf.Tag = asd.SelectedText
+                        sdf.SubItems.Add(FileIO.FileSystem.GetFileInfo(asd.SelectedText).Extension)
+                        Me.ListView1.Items.Add(sdf)
+                        asd.Dispose()
+                    Next
+                End Using
             End If
         Catch ex As Exception
 

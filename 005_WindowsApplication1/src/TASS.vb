@@ -15,6 +15,7 @@ Public NotInheritable Class TASS
         Dim G As Graphics
         G = ComboBox1.CreateGraphics
         G.DrawString(ComboBox1.Text, Me.Font, Brushes.Black, New Point(0, 2)) 'draws the saveas type as text in the combobox
+        G.Dispose()
     End Sub
     Protected Overrides ReadOnly Property CreateParams() As CreateParams ' This creates a shadow under the form
         Get

@@ -88,8 +88,8 @@ Public Class titleControlBox
         ' Button16 sits on Button14's spot and is higher in the z-order, so showing it covers the
         ' maximize button.
         Button16.Visible = True
-        ParentForm.Location = New Point(0, 0)
-        ' With a 1920x1040 working area, the form becomes 1920x1040 at (0,0).
+        ParentForm.Location = My.Computer.Screen.WorkingArea.Location
+        ' With a 1920x1040 working area at (0,0), the form becomes 1920x1040 at (0,0).
         ParentForm.Size = New Size(My.Computer.Screen.WorkingArea.Width, My.Computer.Screen.WorkingArea.Height)
         ParentForm.BackColor = Color.FromArgb(224, 224, 224)
         WindowST = 1
