@@ -10,6 +10,25 @@ Public Class MainWindowTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Scrolls a playlist list down to its end and tells whether its first shown row,
+    ''' where the list shows it, holds more than its background.</summary>
+    Private Shared Function TopRowDrawn(ByVal list As ListBox) As Boolean
+        list.TopIndex = list.Items.Count - 1
+        Application.DoEvents()
+        Dim row As Rectangle = list.GetItemRectangle(list.TopIndex)
+        Using picture As New Bitmap(list.Width, list.Height)
+            list.DrawToBitmap(picture, New Rectangle(Point.Empty, list.Size))
+            Dim border As Integer = (list.Width - list.ClientSize.Width) \ 2
+            Dim colors As New HashSet(Of Integer)
+            For x As Integer = row.Left To row.Right - 1
+                For y As Integer = row.Top To row.Bottom - 1
+                    colors.Add(picture.GetPixel(x + border, y + border).ToArgb())
+                Next
+            Next
+            Return colors.Count > 1
+        End Using
+    End Function
+
     Private Shared Function Listed(ByVal main As Form1) As String()
         Return main.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & " \ " & CStr(i.Tag)).ToArray()
     End Function
@@ -98,12 +117,21 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ItemsAreCopiedAndMovedToAnotherPlaylist()
         Dim files As String() = MediaFiles("a.swf", "b.swf", "old.flv")
-        Dim main As Form1 = Start("From", "To")
+        Dim main As Form1 = Start("From")
         WritePlaylist("From", files(0), files(1))
-        WritePlaylist("To", files(2))
         ChoosePlaylist(main, "From")
 
         main.ListView1.Items(0).Selected = True
+        ' With no other playlist, the dialog opens with an empty list and Copy does nothing.
+        Dim offered As Integer = -1
+        WhileModal(Sub()
+                       offered = Forms().CopyItemsForm.ListBox1.Items.Count
+                       Click(Forms().CopyItemsForm.Fbutton3.Label3)
+                       Forms().CopyItemsForm.Close()
+                   End Sub, Sub() main.l3.PerformClick())
+        Assert.Equal(0, offered)
+        Assert.Equal({"From.PLXD"}, Directory.GetFiles(PlaylistFolder).Select(Function(f) Path.GetFileName(f)))
+        WritePlaylist("To", files(2))
         ' A click on a button lands on its label or, beside the label, on its panel.
         WhileModal(Sub() WhileModal(Sub() Answer("OK"), Sub() Click(Forms().CopyItemsForm.Fbutton3.Label3)),
                    Sub() main.l3.PerformClick())
@@ -123,22 +151,69 @@ Public Class MainWindowTests
         Dim target As String = NewFolder()
         WhileModal(Sub() Choose(target), Sub() main.l2.PerformClick())
         Assert.True(IO.File.Exists(Path.Combine(target, "a.swf")))
+        ' A copy that fails is told.
+        IO.File.Delete(files(0))
+        Dim told As Integer = Answered
+        Answering("OK", Sub() WhileModal(Sub() Choose(NewFolder()), Sub() main.l2.PerformClick()))
+        Assert.Equal(told + 1, Answered)
         main.l0.PerformClick()
         Assert.Equal({Path.GetDirectoryName(files(0))}, Opened())
     End Sub
 
     <Fact>
+    Public Sub PlaylistDialogsDrawTheirRowsWhereTheyAreAfterScrolling()
+        Dim main As Form1 = Start(Enumerable.Range(10, 30).Select(Function(n) "List" & n).ToArray())
+        WritePlaylist("List10", MediaFiles("a.swf"))
+        ChoosePlaylist(main, "List10")
+        main.ListView1.Items(0).Selected = True
+        Dim dialogs As New Dictionary(Of String, Action) From {
+            {"PlaylistDeleteForm", Sub() main.to2.PerformClick()}, {"ExportPlaylistsForm", Sub() main.ToolStripMenuItem5.PerformClick()},
+            {"CopyItemsForm", Sub() main.l3.PerformClick()}, {"MoveItemsForm", Sub() main.l4.PerformClick()},
+            {"ATAP2", Sub()
+                          main.FlashFilesDownloaderToolStripMenuItem.PerformClick()
+                          Click(Forms().FFD.Fbutton3)
+                      End Sub},
+            {"SelectFilesForm", Sub()
+                                    main.ToolStripMenuItem9.PerformClick()
+                                    Click(Forms().SFE.Fbutton4)
+                                End Sub},
+            {"PlaylistFileSelectorForm", Sub()
+                                             main.FlashGalleryMakerToexeToolStripMenuItem.PerformClick()
+                                             Click(Forms().FlashGalleryMakerForm.Fbutton6)
+                                         End Sub},
+            {"SelectFilesForm2", Sub()
+                                     main.ScreenSaverMakerToscrToolStripMenuItem.PerformClick()
+                                     Click(Forms().SSM.Fbutton6)
+                                 End Sub}}
+        Dim drawn As New List(Of String)
+        For Each dialog As KeyValuePair(Of String, Action) In dialogs
+            WhileModal(Sub()
+                           Dim window As Form = Application.OpenForms(dialog.Key)
+                           If TopRowDrawn(Part(window, "ListBox1")) Then drawn.Add(dialog.Key)
+                           window.Close()
+                       End Sub, dialog.Value)
+        Next
+        Assert.Equal(dialogs.Keys, drawn)
+    End Sub
+
+    <Fact>
     Public Sub ChoosingAnItemPlaysItAndTheKeysStepThroughTheList()
-        Dim files As String() = MediaFiles("a.swf", "b.flv")
+        Dim files As String() = MediaFiles("a.swf", "b&c=d.flv")
+        ' The video's path is passed in the player's variables with its own & and = escaped.
+        Dim video As String = "vp=file:///" & files(1).Replace("&", "%26").Replace("=", "%3D")
         Dim main As Form1 = Start("P")
         WritePlaylist("P", files)
         ChoosePlaylist(main, "P")
 
+        ' With nothing chosen, the keys choose nothing.
+        Raise(main.FlashOCX, "OnPreviewKeyDown", New PreviewKeyDownEventArgs(Keys.Down))
+        Raise(main.FlashOCX, "OnPreviewKeyDown", New PreviewKeyDownEventArgs(Keys.Up))
+        Assert.Empty(main.ListView1.SelectedItems)
         main.ListView1.Items(0).Selected = True
         Assert.Equal(files(0), main.FlashOCX.Movie)
         Raise(main.FlashOCX, "OnPreviewKeyDown", New PreviewKeyDownEventArgs(Keys.Down))
         Assert.Equal(DataFolder & "\hih.swf", main.FlashOCX.Movie)
-        Assert.Equal("vp=file:///" & files(1) & "&s=0&p=-2&sm=0&v=1", main.FlashOCX.FlashVars)
+        Assert.Equal(video & "&s=0&p=-2&sm=0&v=1", main.FlashOCX.FlashVars)
         Raise(main.FlashOCX, "OnPreviewKeyDown", New PreviewKeyDownEventArgs(Keys.Down))
         Assert.Equal(files(0), main.FlashOCX.Movie)
 
@@ -154,7 +229,11 @@ Public Class MainWindowTests
         main.c4.PerformClick()
         main.FlashOCX.RaiseFSCommand("xX0caxCom", "")
         Assert.Equal(DataFolder & "\hih.swf", main.FlashOCX.Movie)
-        Assert.Equal("vp=file:///" & files(1) & "&s=0&p=-2&sm=1&v=1", main.FlashOCX.FlashVars)
+        Assert.Equal(video & "&s=0&p=-2&sm=1&v=1", main.FlashOCX.FlashVars)
+        main.FlashOCX.RaiseFSCommand("xX0caxCom", "")
+        Assert.Equal(files(0), main.FlashOCX.Movie)
+        ' With nothing chosen, nothing follows the movie's end.
+        main.ListView1.SelectedItems.Clear()
         main.FlashOCX.RaiseFSCommand("xX0caxCom", "")
         Assert.Equal(files(0), main.FlashOCX.Movie)
     End Sub

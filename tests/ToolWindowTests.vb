@@ -36,6 +36,106 @@ Public Class ToolWindowTests
         End Using
     End Function
 
+    ''' <summary>The Size column of a list's rows, in the order of their names.</summary>
+    Private Shared Function Sizes(ByVal list As ListView) As String()
+        Return list.Items.Cast(Of ListViewItem)().OrderBy(Function(r) r.Text).Select(Function(r) r.SubItems(2).Text).ToArray()
+    End Function
+
+    ''' <summary>Whether a caption, as it draws itself, shows text in white, which stands out from the
+    ''' window's grey.</summary>
+    Private Shared Function ShowsWhite(ByVal caption As Label) As Boolean
+        Using picture As New Bitmap(caption.Width, caption.Height)
+            caption.DrawToBitmap(picture, New Rectangle(Point.Empty, caption.Size))
+            Return Enumerable.Range(0, caption.Width * caption.Height).Select(Function(i) picture.GetPixel(i Mod caption.Width, i \ caption.Width)).Any(Function(c) Math.Min(c.R, Math.Min(c.G, c.B)) > 230)
+        End Using
+    End Function
+
+    ''' <summary>Adds a file through a window's Add button and its open file dialog.</summary>
+    Private Shared Sub AddFile(ByVal button As Control, ByVal file As String)
+        WhileModal(Sub() Choose(file), Sub() Click(button))
+    End Sub
+
+    <Fact>
+    Public Sub SizesPastTwoGigabytesAndWithTheCulturesSeparatorShowInEveryList()
+        Dim folder As String = NewFolder()
+        Dim big As String = Path.Combine(folder, "big.flv"), piece As String = Path.Combine(folder, "part.swf")
+        Using file As New FileStream(big, FileMode.Create)
+            file.SetLength(3L << 30)
+        End Using
+        IO.File.WriteAllBytes(piece, New Byte(1024255) {})
+        Dim main As Form1 = Start("Sizes")
+        WritePlaylist("Sizes", big, piece)
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Dim both As String() = {"3072 MB", "1000,25 KB"}, twice As String() = {"3072 MB", "3072 MB", "1000,25 KB", "1000,25 KB"}
+            main.ComputerDrivesSearcherToolStripMenuItem.PerformClick()
+            Search(Forms().DriveSearchForm, folder)
+            Assert.Equal(both, Sizes(Forms().DriveSearchForm.ListView1))
+
+            ' The packager: added one by one, from the playlist, and as additional files.
+            main.ToolStripMenuItem9.PerformClick()
+            Dim packager As SFE = Forms().SFE
+            AddFile(packager.Fbutton1, big)
+            AddFile(packager.Fbutton1, piece)
+            WhileModal(Sub()
+                           Forms().SelectFilesForm.ListBox1.SelectedItem = "Sizes"
+                           Forms().SelectFilesForm.ListView1.Items(0).Selected = True
+                           Forms().SelectFilesForm.ListView1.Items(1).Selected = True
+                           Answering("OK", Sub() Click(Forms().SelectFilesForm.Fbutton3))
+                           Forms().SelectFilesForm.Close()
+                       End Sub, Sub() Click(packager.Fbutton4))
+            Assert.Equal(twice, Sizes(packager.ListView1))
+            packager.ListView1.Items.Cast(Of ListViewItem)().First(Function(r) r.Text = "part.swf").Selected = True
+            Dim shown As String() = {}
+            WhileModal(Sub()
+                           AddFile(Forms().AddFilesForm.Fbutton1, big)
+                           shown = Sizes(Forms().AddFilesForm.ListView1)
+                           Click(Forms().AddFilesForm.Fbutton3)
+                       End Sub, Sub() Click(packager.Fbutton3))
+            Assert.Equal({"3072 MB"}, shown)
+            WhileModal(Sub()
+                           shown = Sizes(Forms().AddFilesForm.ListView1)
+                           Forms().AddFilesForm.Close()
+                       End Sub, Sub() Click(packager.Fbutton3))
+            Assert.Equal({"3072 MB"}, shown)
+
+            ' The gallery and screen saver makers: added one by one, from the playlist, and as
+            ' additional files.
+            main.FlashGalleryMakerToexeToolStripMenuItem.PerformClick()
+            main.ScreenSaverMakerToscrToolStripMenuItem.PerformClick()
+            For Each maker As FlashGalleryMakerForm In {Forms().FlashGalleryMakerForm, Forms().SSM}
+                Dim pick As Func(Of Form) = Function() If(TypeOf maker Is SSM, CType(Forms().SelectFilesForm2, Form), Forms().PlaylistFileSelectorForm)
+                Dim assign As Func(Of Form) = Function() If(TypeOf maker Is SSM, CType(Forms().AssignFilesForm2, Form), Forms().AssignFilesForm)
+                AddFile(maker.Fbutton3, big)
+                AddFile(maker.Fbutton3, piece)
+                WhileModal(Sub()
+                               Part(pick(), "ListBox1").SelectedItem = "Sizes"
+                               Part(pick(), "ListView1").Items(0).Selected = True
+                               Part(pick(), "ListView1").Items(1).Selected = True
+                               Answering("OK", Sub() Click(Part(pick(), "Fbutton3")))
+                               pick().Close()
+                           End Sub, Sub() Click(maker.Fbutton6))
+                Assert.Equal(twice, Sizes(maker.ListView1))
+                maker.ListView1.SelectedItems.Clear()
+                maker.ListView1.Items.Cast(Of ListViewItem)().First(Function(r) r.Text = "part.swf").Selected = True
+                WhileModal(Sub()
+                               AddFile(Part(assign(), "Fbutton1"), big)
+                               shown = Sizes(Part(assign(), "ListView1"))
+                               Click(Part(assign(), "Fbutton3"))
+                           End Sub, Sub() Click(maker.Fbutton5))
+                Assert.Equal({"3072 MB"}, shown)
+                WhileModal(Sub()
+                               shown = Sizes(Part(assign(), "ListView1"))
+                               assign().Close()
+                           End Sub, Sub() Click(maker.Fbutton5))
+                Assert.Equal({"3072 MB"}, shown)
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TheDrivesSearcherListsAFolderAndPreviewsOpensAndAddsItsRows()
         Dim files As String() = FlashTree()
@@ -69,7 +169,7 @@ Public Class ToolWindowTests
     <Fact>
     Public Sub TheInternetFilesSearcherStartsAtTheCacheFolderAndAddsItsOwnRows()
         Dim files As String() = FlashTree()
-        Dim main As Form1 = Start("Mine")
+        Dim main As Form1 = Start()
         main.TemporaryInternetFilesSearcherToolStripMenuItem.PerformClick()
         Dim searcher As TIFS = Forms().TIFS
         Assert.True(searcher.RadioButton2.Checked)
@@ -77,6 +177,12 @@ Public Class ToolWindowTests
 
         Search(searcher, Path.GetDirectoryName(files(0)))
         searcher.ListView1.Items.Cast(Of ListViewItem)().First(Function(r) r.Text = "small.swf").Selected = True
+        ' With no playlist yet, the window opens with an empty list and Add does nothing.
+        Click(searcher.Fbutton6)
+        Assert.Empty(Forms().ATAP.ListBox1.Items)
+        Click(Forms().ATAP.Fbutton3)
+        Assert.Empty(Directory.GetFiles(PlaylistFolder))
+        WritePlaylist("Mine")
         Click(searcher.Fbutton6)
         Assert.Equal(2, Forms().ATAP.SourceMode)
         WhileModal(Sub() Answer("OK"), Sub() Click(Forms().ATAP.Fbutton3))
@@ -119,7 +225,10 @@ Public Class ToolWindowTests
 
         Dim target As String = NewFolder()
         WhileModal(Sub() Choose(target), Sub() Click(packager.Fbutton5))
+        ' A run under way cannot be started again.
+        Assert.False(packager.Fbutton5.Enabled)
         WaitUntil(Function() packager.Fbutton1.Enabled)
+        Assert.True(packager.Fbutton5.Enabled)
         Assert.Equal({"Done !", "Done !"}, packager.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(3).Text))
         Dim one As String = Path.Combine(target, "one.exe"), two As String = Path.Combine(target, "two.exe")
         Assert.Equal({"one.swf", "extra.xml", "settings.txt"}, Entries(one))
@@ -188,9 +297,14 @@ Public Class ToolWindowTests
         main.ScreenSaverMakerToscrToolStripMenuItem.PerformClick()
         Dim saver As SSM = Forms().SSM
         Dim output As String = Path.Combine(NewFolder(), "movies.scr")
+        Dim captionsShown As Boolean = False
 
         Make(saver, Function() Forms().SelectFilesForm2, Function() Forms().AssignFilesForm2,
-             Sub(dialog) Part(dialog, "ComboBox2").Text = "Slow", Function() Forms().SaverSettingsForm, files(2), output)
+             Sub(dialog)
+                 Part(dialog, "ComboBox2").Text = "Slow"
+                 captionsShown = ShowsWhite(Part(dialog, "Label2")) And ShowsWhite(Part(dialog, "Label3"))
+             End Sub, Function() Forms().SaverSettingsForm, files(2), output)
+        Assert.True(captionsShown)
         Assert.Equal("quality:Slow|scale:-1|", saver.TextBox1.Text)
         Assert.Equal({"one.swf", "extra.xml", "two.flv", "settings.txt"}, Entries(output))
         Assert.Equal(saver.TextBox1.Text, Settings(output).Trim(ChrW(&HFEFF)))

@@ -136,12 +136,18 @@ Friend Module Ui
         Answer("Save")
     End Sub
 
+    ''' <summary>How many message boxes Answering has answered.</summary>
+    Public Answered As Integer
+
     ''' <summary>Does action while every message box that comes up is answered with answer, or
     ''' with OK where it has no such button.</summary>
     Public Sub Answering(ByVal answer As String, ByVal action As Action)
         Dim answerer As New Timer With {.Interval = 200}
         AddHandler answerer.Tick, Sub()
-                                      If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name.Contains("MessageBox")) AndAlso Not Ui.Answer(answer) Then Ui.Answer("OK")
+                                      If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name.Contains("MessageBox")) Then
+                                          Answered += 1
+                                          If Not Ui.Answer(answer) Then Ui.Answer("OK")
+                                      End If
                                   End Sub
         answerer.Start()
         Try
