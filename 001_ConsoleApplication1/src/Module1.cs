@@ -2,20 +2,18 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.IO;
-using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 
 namespace ConsoleApplication1
 {
-    [StandardModule]
-    sealed class Module1
+    static class Module1
     {
         /// <summary>
         /// Holds the first non-empty command-line argument, which is either a folder or
         /// "|"-separated roots.
         /// </summary>
-        private static string ru = "";
-        [MethodImpl(MethodImplOptions.NoInlining | MethodImplOptions.NoOptimization), STAThread]
+        private static string argument = "";
+        [STAThread]
         public static void Main()
         {
             try
@@ -24,18 +22,16 @@ namespace ConsoleApplication1
                 // A missing file makes Kill throw, and that is ignored.
                 FileSystem.Kill(My.MyProject.Application.Info.DirectoryPath + @"\CLZA2.PXD");
             }
-            catch (Exception ex)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(ex);
-                ProjectData.ClearProjectError();
             }
             bool hasArgument = false;
             foreach (string arg in My.MyProject.Application.CommandLineArgs)
             {
                 // Only the first non-empty argument is used. Any later arguments are ignored.
-                if (Operators.CompareString(arg, "", false) != 0)
+                if (arg != "")
                 {
-                    ru = arg;
+                    argument = arg;
                     hasArgument = true;
                     break;
                 }
@@ -46,17 +42,17 @@ namespace ConsoleApplication1
                 {
                     // Without a "|" the argument is a single folder. With one it is a list of
                     // drive roots.
-                    if (!ru.Contains("|"))
+                    if (!argument.Contains("|"))
                     {
                         // These controls are never shown. They serve only as growable lists of
                         // paths.
                         ListBox current = new ListBox();
                         ListBox next = new ListBox();
                         ListBox allDirs = new ListBox();
-                        allDirs.Items.Add(ru);
+                        allDirs.Items.Add(argument);
                         // A root that cannot be listed is not caught here. It goes to the outer
                         // catch, which shows the message box and ends the scan.
-                        foreach (string dir in Directory.GetDirectories(ru))
+                        foreach (string dir in Directory.GetDirectories(argument))
                         {
                             current.Items.Add(dir);
                             allDirs.Items.Add(dir);
@@ -67,9 +63,8 @@ namespace ConsoleApplication1
                         // by level.
                         while (true)
                         {
-                            foreach (object item in current.Items)
+                            foreach (string parent in current.Items)
                             {
-                                string parent = Conversions.ToString(item);
                                 try
                                 {
                                     // A subfolder that cannot be listed is skipped silently, and
@@ -80,10 +75,8 @@ namespace ConsoleApplication1
                                         allDirs.Items.Add(child);
                                     }
                                 }
-                                catch (Exception ex)
+                                catch (Exception)
                                 {
-                                    ProjectData.SetProjectError(ex);
-                                    ProjectData.ClearProjectError();
                                 }
                             }
                             if (next.Items.Count == 0)
@@ -91,9 +84,8 @@ namespace ConsoleApplication1
                                 break;
                             }
                             current.Items.Clear();
-                            foreach (object item in next.Items)
+                            foreach (string parent in next.Items)
                             {
-                                string parent = Conversions.ToString(item);
                                 try
                                 {
                                     foreach (string child in Directory.GetDirectories(parent))
@@ -102,10 +94,8 @@ namespace ConsoleApplication1
                                         allDirs.Items.Add(child);
                                     }
                                 }
-                                catch (Exception ex)
+                                catch (Exception)
                                 {
-                                    ProjectData.SetProjectError(ex);
-                                    ProjectData.ClearProjectError();
                                 }
                             }
                             if (current.Items.Count == 0)
@@ -117,31 +107,26 @@ namespace ConsoleApplication1
                         // The writer overwrites the list file. Paths are written in the order
                         // their folders were found.
                         StreamWriter writer = new StreamWriter(My.MyProject.Application.Info.DirectoryPath + @"\CLZA2.PXD");
-                        foreach (object item in allDirs.Items)
+                        foreach (string folder in allDirs.Items)
                         {
-                            object objectValue = RuntimeHelpers.GetObjectValue(item);
                             try
                             {
-                                foreach (string file in Directory.GetFiles(Conversions.ToString(objectValue)))
+                                foreach (string file in Directory.GetFiles(folder))
                                 {
                                     // All three extensions are four characters long, so comparing
                                     // the last four characters matches them exactly. ToLower makes
                                     // the binary compare below ignore case, so "A.SWF" matches.
                                     string extension = file.Substring(file.Length - 4).ToLower();
-                                    // The non-short-circuit "|" evaluates all three comparisons
-                                    // every time. The result is the same as "||".
-                                    if (((Operators.CompareString(extension, ".swf", false) == 0) | (Operators.CompareString(extension, ".flv", false) == 0)) | (Operators.CompareString(extension, ".f4v", false) == 0))
+                                    if (extension == ".swf" || extension == ".flv" || extension == ".f4v")
                                     {
                                         writer.WriteLine(file);
                                     }
                                 }
                             }
-                            catch (Exception ex)
+                            catch (Exception)
                             {
                                 // Files in a folder that cannot be read are skipped, and the scan
                                 // goes on with the next folder.
-                                ProjectData.SetProjectError(ex);
-                                ProjectData.ClearProjectError();
                             }
                         }
                         writer.Close();
@@ -151,12 +136,12 @@ namespace ConsoleApplication1
                         // A single list file collects the matches from every root in turn.
                         // Disposed when this block is left, also by an exception, so the matches
                         // of the roots listed before a failure are kept.
-                        using StreamWriter writer2 = new StreamWriter(My.MyProject.Application.Info.DirectoryPath + @"\CLZA2.PXD");
+                        using StreamWriter writer = new StreamWriter(My.MyProject.Application.Info.DirectoryPath + @"\CLZA2.PXD");
                         // The RichTextBox is used only as an editable text buffer for cutting the
                         // root list apart.
                         RichTextBox rootText = new RichTextBox();
-                        rootText.Text = ru;
-                        ListBox items = new ListBox();
+                        rootText.Text = argument;
+                        ListBox roots = new ListBox();
                         // Each root is exactly three characters followed by "|". Three are read,
                         // then four are removed. For "C:\|D:\|" this gives "C:\" and "D:\". Text
                         // after the last "|" is never read, so "C:\|D:\" yields only "C:\".
@@ -164,13 +149,12 @@ namespace ConsoleApplication1
                         {
                             rootText.SelectionStart = 0;
                             rootText.SelectionLength = 3;
-                            items.Items.Add(rootText.SelectedText);
+                            roots.Items.Add(rootText.SelectedText);
                             rootText.SelectionLength = 4;
                             rootText.SelectedText = "";
                         }
-                        foreach (object rootItem in items.Items)
+                        foreach (string root in roots.Items)
                         {
-                            string root = Conversions.ToString(rootItem);
                             ListBox current = new ListBox();
                             ListBox next = new ListBox();
                             ListBox allDirs = new ListBox();
@@ -184,9 +168,8 @@ namespace ConsoleApplication1
                             }
                             while (true)
                             {
-                                foreach (object item in current.Items)
+                                foreach (string parent in current.Items)
                                 {
-                                    string parent = Conversions.ToString(item);
                                     try
                                     {
                                         foreach (string child in Directory.GetDirectories(parent))
@@ -195,10 +178,8 @@ namespace ConsoleApplication1
                                             allDirs.Items.Add(child);
                                         }
                                     }
-                                    catch (Exception ex)
+                                    catch (Exception)
                                     {
-                                        ProjectData.SetProjectError(ex);
-                                        ProjectData.ClearProjectError();
                                     }
                                 }
                                 if (next.Items.Count == 0)
@@ -206,9 +187,8 @@ namespace ConsoleApplication1
                                     break;
                                 }
                                 current.Items.Clear();
-                                foreach (object item in next.Items)
+                                foreach (string parent in next.Items)
                                 {
-                                    string parent = Conversions.ToString(item);
                                     try
                                     {
                                         foreach (string child in Directory.GetDirectories(parent))
@@ -217,10 +197,8 @@ namespace ConsoleApplication1
                                             allDirs.Items.Add(child);
                                         }
                                     }
-                                    catch (Exception ex)
+                                    catch (Exception)
                                     {
-                                        ProjectData.SetProjectError(ex);
-                                        ProjectData.ClearProjectError();
                                     }
                                 }
                                 if (current.Items.Count == 0)
@@ -229,37 +207,32 @@ namespace ConsoleApplication1
                                 }
                                 next.Items.Clear();
                             }
-                            foreach (object item in allDirs.Items)
+                            foreach (string folder in allDirs.Items)
                             {
-                                object objectValue = RuntimeHelpers.GetObjectValue(item);
                                 try
                                 {
-                                    foreach (string file in Directory.GetFiles(Conversions.ToString(objectValue)))
+                                    foreach (string file in Directory.GetFiles(folder))
                                     {
                                         string extension = file.Substring(file.Length - 4).ToLower();
-                                        if (((Operators.CompareString(extension, ".swf", false) == 0) | (Operators.CompareString(extension, ".flv", false) == 0)) | (Operators.CompareString(extension, ".f4v", false) == 0))
+                                        if (extension == ".swf" || extension == ".flv" || extension == ".f4v")
                                         {
-                                            writer2.WriteLine(file);
+                                            writer.WriteLine(file);
                                         }
                                     }
                                 }
-                                catch (Exception ex)
+                                catch (Exception)
                                 {
-                                    ProjectData.SetProjectError(ex);
-                                    ProjectData.ClearProjectError();
                                 }
                             }
                         }
-                        writer2.Close();
+                        writer.Close();
                     }
                 }
                 catch (Exception ex)
                 {
                     // Any failure not caught further in is shown to the user. Matches written
                     // before the failure are kept in the list.
-                    ProjectData.SetProjectError(ex);
-                    Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
-                    ProjectData.ClearProjectError();
+                    Interaction.MsgBox(ex.Message);
                 }
             }
             // Ends the process whether or not a scan ran.
