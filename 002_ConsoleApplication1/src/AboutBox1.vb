@@ -6,14 +6,13 @@ Imports System.IO
 Public NotInheritable Class AboutBox1
 
     ''' <summary>
-    ''' Richtextbox1 and Listbox6 are never shown. One is the text buffer and the other the list of
-    ''' unique addresses.
+    ''' Richtextbox1 and addresses are never shown. One is the text buffer and the other the list
+    ''' of unique addresses.
     ''' </summary>
     Dim Richtextbox1 As New RichTextBox
-    Dim Listbox6 As New ListBox
-    Dim Isc As Integer = 0
-    Dim ru As String = ""
-    Dim o As Integer = 0
+    Dim addresses As New ListBox
+    Dim flag As Integer = 0
+    Dim argument As String = ""
     Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' Deletes the previous list before any work, so a run that fails before writing leaves
@@ -22,84 +21,79 @@ Public NotInheritable Class AboutBox1
             Kill(My.Application.Info.DirectoryPath & "\FDTZ2.PXD")
         Catch ex As Exception
         End Try
-        ' Only the first non-empty argument is used. With none, the process ends at label 9
+        ' Only the first non-empty argument is used. With none, the process ends at Finish
         ' without touching the network.
-        For Each args As String In My.Application.CommandLineArgs
-            If args <> "" Then
-                ru = args
-                GoTo 2
+        For Each arg As String In My.Application.CommandLineArgs
+            If arg <> "" Then
+                argument = arg
+                GoTo ArgumentFound
             End If
-        Next args
-        GoTo 9
-2:
+        Next arg
+        GoTo Finish
+ArgumentFound:
         Try
-            If ru.Contains("|") Then
-                Dim t As New RichTextBox
-                t.Text = ru
-                ' Removing the pipe first leaves the address as exactly the first z characters, so
-                ' it can be cut out and the flag left behind.
-                t.Find("|")
-                Dim z As Integer = t.SelectionStart
-                t.SelectedText = ""
-                t.SelectionStart = 0
-                t.SelectionLength = z
-                Dim b As String = t.SelectedText
-                t.SelectedText = ""
-                If t.Text = "0" Then
-                    Isc = 0
+            If argument.Contains("|") Then
+                Dim argumentText As New RichTextBox
+                argumentText.Text = argument
+                ' Removing the pipe first leaves the address as exactly the first pipeIndex
+                ' characters, so it can be cut out and the flag left behind.
+                argumentText.Find("|")
+                Dim pipeIndex As Integer = argumentText.SelectionStart
+                argumentText.SelectedText = ""
+                argumentText.SelectionStart = 0
+                argumentText.SelectionLength = pipeIndex
+                Dim address As String = argumentText.SelectedText
+                argumentText.SelectedText = ""
+                If argumentText.Text = "0" Then
+                    flag = 0
                 Else
-                    Isc = 1
+                    flag = 1
                 End If
-                o = 0
-                Call Webbrowser1_DocumentCompleted(New Uri(b))
+                Call ListFlashAddresses(New Uri(address))
             End If
         Catch ex As Exception
             ' Errors from the download or the parsing are reported here, and the process then ends.
             MsgBox(ex.Message)
         End Try
-        GoTo 9
-9:
+Finish:
         End
-8:
     End Sub
     ''' <summary>
-    ''' This is called directly from Load, not by a browser event. It downloads the page into
-    ''' Richtextbox1, which serves as the working text buffer: all searching is done with Find and
-    ''' selection changes.
+    ''' Downloads the page into Richtextbox1, which serves as the working text buffer: all
+    ''' searching is done with Find and selection changes.
     ''' </summary>
-    Private Sub Webbrowser1_DocumentCompleted(ByVal KDL As System.Uri)
-        Dim KDL2 As Uri = KDL
+    Private Sub ListFlashAddresses(ByVal page As System.Uri)
         ' Blocks until the page arrives. A download failure propagates to the Try in Load.
-        Richtextbox1.Text = WebClient1.DownloadString(KDL.OriginalString)
+        Richtextbox1.Text = WebClient1.DownloadString(page.OriginalString)
 
-        Dim sss As String = ""
+        Dim codeBlocks As String = ""
         ' Cuts each <code ...</code> block out of the page and gathers them, then puts them back
         ' ahead of the rest of the page. Each pass removes one closing tag, so the loop ends.
         While Richtextbox1.Text.Contains("</code>")
             Richtextbox1.Find("<code")
-            Dim sss1 As Integer = Richtextbox1.SelectionStart
-            Richtextbox1.Find("</code>", sss1, RichTextBoxFinds.None)
+            Dim codeStart As Integer = Richtextbox1.SelectionStart
+            Richtextbox1.Find("</code>", codeStart, RichTextBoxFinds.None)
             ' Adds 7, the length of "</code>", so the cut includes the closing tag. For
-            ' "<code>x</code>" at 10, the close is at 17, sss2 is 24 and the length is 14.
-            Dim sss2 As Integer = Richtextbox1.SelectionStart + 7
-            Richtextbox1.SelectionStart = sss1
-            Richtextbox1.SelectionLength = sss2 - sss1
-            Dim sssr As New RichTextBox
-            sssr.Text = Richtextbox1.SelectedText
+            ' "<code>x</code>" at 10, the close is at 17, codeEnd is 24 and the length is 14.
+            Dim codeEnd As Integer = Richtextbox1.SelectionStart + 7
+            Richtextbox1.SelectionStart = codeStart
+            Richtextbox1.SelectionLength = codeEnd - codeStart
+            Dim codeBlock As New RichTextBox
+            codeBlock.Text = Richtextbox1.SelectedText
             Richtextbox1.SelectedText = ""
             ' In blocks that mention a media extension, "&gt;" is decoded, so the resulting ">"
             ' characters act as stop points for the backward scan below.
-            If sssr.Text.Contains(".swf") Or sssr.Text.Contains(".flv") Or sssr.Text.Contains(".f4v") Then
-                sssr.Text = sssr.Text.Replace("&gt;", ">")
+            If codeBlock.Text.Contains(".swf") Or codeBlock.Text.Contains(".flv") Or codeBlock.Text.Contains(".f4v") Then
+                codeBlock.Text = codeBlock.Text.Replace("&gt;", ">")
             End If
-            sss = sss & sssr.Text
+            codeBlocks = codeBlocks & codeBlock.Text
         End While
-        Richtextbox1.Text = sss & Richtextbox1.Text
+        Richtextbox1.Text = codeBlocks & Richtextbox1.Text
 
         ' Creates or overwrites the list file. It is written only after all three scans finish.
-        Dim swriter As New StreamWriter(My.Application.Info.DirectoryPath & "\FDTZ2.PXD")
-        If Listbox6.Items.Count > 0 Then
-            Listbox6.Items.Clear()
+        Dim writer As New StreamWriter(My.Application.Info.DirectoryPath & "\FDTZ2.PXD")
+        If addresses.Items.Count > 0 Then
+            addresses.Items.Clear()
         End If
 
         ' ListBox3 holds ".swf" followed by each character that can end a link, in raw and
@@ -108,9 +102,9 @@ Public NotInheritable Class AboutBox1
             Do While Richtextbox1.Text.Contains(s2)
                 Richtextbox1.Find(s2, RichTextBoxFinds.None)
                 Dim richtextbox2 As New RichTextBox
-                ' AB is the index just past the 4-character extension. A match at 120 gives AB
-                ' 124, so the terminator character stays out of the link.
-                Dim AB As Integer = Richtextbox1.SelectionStart + 4
+                ' linkEnd is the index just past the 4-character extension. A match at 120 gives
+                ' linkEnd 124, so the terminator character stays out of the link.
+                Dim linkEnd As Integer = Richtextbox1.SelectionStart + 4
                 ' Walks back one character at a time from the match to the nearest double quote
                 ' (Label2), single quote or ">". The scan depends on one of these characters
                 ' coming before the match. The first test never stops it, because the selection
@@ -119,10 +113,10 @@ Public NotInheritable Class AboutBox1
                     Richtextbox1.SelectionStart -= 1
                     Richtextbox1.SelectionLength = 1
                 Loop
-                ' Steps past the delimiter and selects up to AB. For src="/m/a.swf" this yields
-                ' /m/a.swf.
+                ' Steps past the delimiter and selects up to linkEnd. For src="/m/a.swf" this
+                ' yields /m/a.swf.
                 Richtextbox1.SelectionStart += 1
-                Richtextbox1.SelectionLength = AB - Richtextbox1.SelectionStart
+                Richtextbox1.SelectionLength = linkEnd - Richtextbox1.SelectionStart
                 richtextbox2.Text = Richtextbox1.SelectedText
                 ' ListBox1 and ListBox2 are paired by index: each escape in ListBox1 is replaced
                 ' by the character at the same index in ListBox2, so both lists must keep the same
@@ -135,8 +129,7 @@ Public NotInheritable Class AboutBox1
                         richtextbox2.SelectedText = CType(ListBox2.Items(o), String)
                     Loop
                 Next o
-                Do While 1
-4:
+                Do While True
                     richtextbox2.SelectionStart = 0
                     richtextbox2.SelectionLength = 2
                     If richtextbox2.SelectedText = "//" Then
@@ -148,7 +141,7 @@ Public NotInheritable Class AboutBox1
                         richtextbox2.SelectionLength = 1
                         If richtextbox2.SelectedText = "/" Then
                             richtextbox2.SelectedText = ""
-                            richtextbox2.Text = "http://" & KDL2.Authority & "/" & richtextbox2.Text
+                            richtextbox2.Text = "http://" & page.Authority & "/" & richtextbox2.Text
                             GoTo KCC
                         Else
                             richtextbox2.SelectionLength = 7
@@ -182,7 +175,7 @@ Public NotInheritable Class AboutBox1
                     Try
                         ' Probes the root-based address. bstream(20) has 21 elements, and at most
                         ' 20 bytes are read into it.
-                        Dim astream As Stream = WebClient1.OpenRead("http://" & KDL2.Authority & "/" & jh.Text)
+                        Dim astream As Stream = WebClient1.OpenRead("http://" & page.Authority & "/" & jh.Text)
                         Dim bstream(20) As Byte
                         astream.Read(bstream, 0, 20)
                         astream.Close()
@@ -191,49 +184,49 @@ Public NotInheritable Class AboutBox1
                         ' the link is resolved from the page address. Otherwise the stripped path
                         ' is placed under the host root.
                         If TextBox1.Text.Length > 15 Then
-                            Dim count11 As Integer = 0
+                            Dim parentSteps As Integer = 0
                             jh.Text = richtextbox2.Text
-                            ' count11 is the number of "../" in the link. It is at least 1 here,
-                            ' because this branch requires a leading "../".
+                            ' parentSteps is the number of "../" in the link. It is at least 1
+                            ' here, because this branch requires a leading "../".
                             While jh.Text.Contains("../")
                                 jh.Find("../")
                                 jh.SelectedText = ""
-                                count11 += 1
+                                parentSteps += 1
                             End While
                             ' From the end of the page address, the last "/" ends the page's folder and
                             ' each "../" steps one folder up.
-                            jh.Text = KDL.OriginalString
-                            For yy As Integer = 0 To count11
+                            jh.Text = page.OriginalString
+                            For stepIndex As Integer = 0 To parentSteps
                                 jh.Find("/", 8, RichTextBoxFinds.Reverse)
                                 jh.SelectedText = "'"
                             Next
-                            Dim rrt4 As Integer = jh.SelectionStart
-                            jh.Text = KDL.OriginalString
-                            jh.SelectionStart = rrt4
+                            Dim folderEnd As Integer = jh.SelectionStart
+                            jh.Text = page.OriginalString
+                            jh.SelectionStart = folderEnd
                             jh.SelectionLength = jh.TextLength
                             jh.SelectedText = hj
                             richtextbox2.Text = jh.Text
                             GoTo KCC
                         Else
-                            richtextbox2.Text = "http://" & KDL2.Authority & "/" & hj
+                            richtextbox2.Text = "http://" & page.Authority & "/" & hj
                             GoTo KCC
                         End If
                     Catch ex As Exception
-                        Dim count11 As Integer = 0
+                        Dim parentSteps As Integer = 0
                         jh.Text = richtextbox2.Text
                         While jh.Text.Contains("../")
                             jh.Find("../")
                             jh.SelectedText = ""
-                            count11 += 1
+                            parentSteps += 1
                         End While
-                        jh.Text = KDL.OriginalString
-                        For yy As Integer = 0 To count11
+                        jh.Text = page.OriginalString
+                        For stepIndex As Integer = 0 To parentSteps
                             jh.Find("/", 8, RichTextBoxFinds.Reverse)
                             jh.SelectedText = "'"
                         Next
-                        Dim rrt4 As Integer = jh.SelectionStart
-                        jh.Text = KDL.OriginalString
-                        jh.SelectionStart = rrt4
+                        Dim folderEnd As Integer = jh.SelectionStart
+                        jh.Text = page.OriginalString
+                        jh.SelectionStart = folderEnd
                         jh.SelectionLength = jh.TextLength
                         jh.SelectedText = hj
                         richtextbox2.Text = jh.Text
@@ -242,19 +235,18 @@ Public NotInheritable Class AboutBox1
                     End Try
                 End If
                 Dim abx As New RichTextBox
-                abx.Text = KDL2.AbsoluteUri
+                abx.Text = page.AbsoluteUri
                 Dim count1 As Integer = 0
                 While abx.Text.Contains("/")
                     abx.Find("/")
                     abx.SelectedText = "'"
                 End While
                 count1 = abx.SelectionStart
-                abx.Text = KDL2.AbsoluteUri
+                abx.Text = page.AbsoluteUri
                 abx.SelectionStart = 0
                 abx.SelectionLength = count1
                 richtextbox2.Text = abx.SelectedText & richtextbox2.Text
 KCC:
-2:
                 richtextbox2.Text &= "http://"
                 richtextbox2.SelectionStart = 0
                 ' Decodes "&quot;" to the double quote held in Label4 and "&amp;" to "&". Then it
@@ -278,16 +270,16 @@ KCC:
                 While richtextbox2.Text.Contains("http://")
 
                     richtextbox2.Find("http://", 4, RichTextBoxFinds.None)
-                    Dim fgh As Integer = richtextbox2.SelectionStart
+                    Dim nextStart As Integer = richtextbox2.SelectionStart
                     richtextbox2.SelectionStart = 0
-                    richtextbox2.SelectionLength = fgh
+                    richtextbox2.SelectionLength = nextStart
                     If richtextbox2.Text.Length = 7 Then
                         richtextbox2.Text = ""
                     Else
                         ' Keeps a piece only if it contains ".swf" and is not already listed, so
                         ' each address is written once per run.
-                        If Not Listbox6.Items.Contains(richtextbox2.SelectedText) And richtextbox2.SelectedText.Contains(".swf") Then
-                            Listbox6.Items.Add(richtextbox2.SelectedText)
+                        If Not addresses.Items.Contains(richtextbox2.SelectedText) And richtextbox2.SelectedText.Contains(".swf") Then
+                            addresses.Items.Add(richtextbox2.SelectedText)
                         End If
                         richtextbox2.SelectedText = ""
                     End If
@@ -307,13 +299,13 @@ KCC:
             Do While Richtextbox1.Text.Contains(s2)
                 Richtextbox1.Find(s2, RichTextBoxFinds.None)
                 Dim richtextbox2f As New RichTextBox
-                Dim AB As Integer = Richtextbox1.SelectionStart + 4
+                Dim linkEnd As Integer = Richtextbox1.SelectionStart + 4
                 Do Until Richtextbox1.SelectedText = Label2.Text Or Richtextbox1.SelectedText = "'" Or Richtextbox1.SelectedText = ">" Or Richtextbox1.SelectedText = "%27"
                     Richtextbox1.SelectionStart -= 1
                     Richtextbox1.SelectionLength = 1
                 Loop
                 Richtextbox1.SelectionStart += 1
-                Richtextbox1.SelectionLength = AB - Richtextbox1.SelectionStart
+                Richtextbox1.SelectionLength = linkEnd - Richtextbox1.SelectionStart
                 richtextbox2f.Text = Richtextbox1.SelectedText
                 For o As Integer = 0 To ListBox1.Items.Count - 1
                     Dim strV2 As String = CType(ListBox1.Items(o), String)
@@ -323,7 +315,6 @@ KCC:
                     Loop
                 Next o
                 Do While True
-9:
                     richtextbox2f.SelectionStart = 0
                     richtextbox2f.SelectionLength = 2
                     If richtextbox2f.SelectedText = "//" Then
@@ -335,7 +326,7 @@ KCC:
                         richtextbox2f.SelectionLength = 1
                         If richtextbox2f.SelectedText = "/" Then
                             richtextbox2f.SelectedText = ""
-                            richtextbox2f.Text = "http://" & KDL2.Authority & "/" & richtextbox2f.Text
+                            richtextbox2f.Text = "http://" & page.Authority & "/" & richtextbox2f.Text
                             GoTo KCCf
                         Else
                             richtextbox2f.SelectionLength = 7
@@ -367,51 +358,51 @@ KCC:
                     Dim hjf As String = jhf.Text
                     TextBox1.Text = ""
                     Try
-                        Dim astreamf As Stream = WebClient1.OpenRead("http://" & KDL2.Authority & "/" & jhf.Text)
+                        Dim astreamf As Stream = WebClient1.OpenRead("http://" & page.Authority & "/" & jhf.Text)
                         Dim bstreamf(20) As Byte
                         astreamf.Read(bstreamf, 0, 20)
                         astreamf.Close()
                         TextBox1.Text = System.Text.Encoding.UTF7.GetString(bstreamf)
                         If TextBox1.Text.Length > 15 Then
-                            Dim count11 As Integer = 0
+                            Dim parentSteps As Integer = 0
                             jhf.Text = richtextbox2f.Text
                             While jhf.Text.Contains("../")
                                 jhf.Find("../")
                                 jhf.SelectedText = ""
-                                count11 += 1
+                                parentSteps += 1
                             End While
-                            jhf.Text = KDL.OriginalString
-                            For yy As Integer = 0 To count11
+                            jhf.Text = page.OriginalString
+                            For stepIndex As Integer = 0 To parentSteps
                                 jhf.Find("/", 8, RichTextBoxFinds.Reverse)
                                 jhf.SelectedText = "'"
                             Next
-                            Dim rrt4 As Integer = jhf.SelectionStart
-                            jhf.Text = KDL.OriginalString
-                            jhf.SelectionStart = rrt4
+                            Dim folderEnd As Integer = jhf.SelectionStart
+                            jhf.Text = page.OriginalString
+                            jhf.SelectionStart = folderEnd
                             jhf.SelectionLength = jhf.TextLength
                             jhf.SelectedText = hjf
                             richtextbox2f.Text = jhf.Text
                             GoTo KCCf
                         Else
-                            richtextbox2f.Text = "http://" & KDL2.Authority & "/" & hjf
+                            richtextbox2f.Text = "http://" & page.Authority & "/" & hjf
                             GoTo KCCf
                         End If
                     Catch ex As Exception
-                        Dim count11 As Integer = 0
+                        Dim parentSteps As Integer = 0
                         jhf.Text = richtextbox2f.Text
                         While jhf.Text.Contains("../")
                             jhf.Find("../")
                             jhf.SelectedText = ""
-                            count11 += 1
+                            parentSteps += 1
                         End While
-                        jhf.Text = KDL.OriginalString
-                        For yy As Integer = 0 To count11
+                        jhf.Text = page.OriginalString
+                        For stepIndex As Integer = 0 To parentSteps
                             jhf.Find("/", 8, RichTextBoxFinds.Reverse)
                             jhf.SelectedText = "'"
                         Next
-                        Dim rrt4 As Integer = jhf.SelectionStart
-                        jhf.Text = KDL.OriginalString
-                        jhf.SelectionStart = rrt4
+                        Dim folderEnd As Integer = jhf.SelectionStart
+                        jhf.Text = page.OriginalString
+                        jhf.SelectionStart = folderEnd
                         jhf.SelectionLength = jhf.TextLength
                         jhf.SelectedText = hjf
                         richtextbox2f.Text = jhf.Text
@@ -419,19 +410,18 @@ KCC:
                     End Try
                 End If
                 Dim abxf As New RichTextBox
-                abxf.Text = KDL2.AbsoluteUri
+                abxf.Text = page.AbsoluteUri
                 Dim count1f As Integer = 0
                 While abxf.Text.Contains("/")
                     abxf.Find("/")
                     abxf.SelectedText = "'"
                 End While
                 count1f = abxf.SelectionStart
-                abxf.Text = KDL2.AbsoluteUri
+                abxf.Text = page.AbsoluteUri
                 abxf.SelectionStart = 0
                 abxf.SelectionLength = count1f
                 richtextbox2f.Text = abxf.SelectedText & richtextbox2f.Text
 KCCf:
-22:
                 richtextbox2f.Text &= "http://"
                 richtextbox2f.SelectionStart = 0
                 While richtextbox2f.Text.Contains("&quot;")
@@ -453,14 +443,14 @@ KCCf:
                 While richtextbox2f.Text.Contains("http://")
 
                     richtextbox2f.Find("http://", 4, RichTextBoxFinds.None)
-                    Dim fgh As Integer = richtextbox2f.SelectionStart
+                    Dim nextStart As Integer = richtextbox2f.SelectionStart
                     richtextbox2f.SelectionStart = 0
-                    richtextbox2f.SelectionLength = fgh
+                    richtextbox2f.SelectionLength = nextStart
                     If richtextbox2f.Text.Length = 7 Then
                         richtextbox2f.Text = ""
                     Else
-                        If Not Listbox6.Items.Contains(richtextbox2f.SelectedText) And richtextbox2f.SelectedText.Contains(".flv") Then
-                            Listbox6.Items.Add(richtextbox2f.SelectedText)
+                        If Not addresses.Items.Contains(richtextbox2f.SelectedText) And richtextbox2f.SelectedText.Contains(".flv") Then
+                            addresses.Items.Add(richtextbox2f.SelectedText)
                         End If
                         richtextbox2f.SelectedText = ""
                     End If
@@ -478,13 +468,13 @@ KCCf:
             Do While Richtextbox1.Text.Contains(s2)
                 Richtextbox1.Find(s2, RichTextBoxFinds.None)
                 Dim richtextbox2 As New RichTextBox
-                Dim AB As Integer = Richtextbox1.SelectionStart + 4
+                Dim linkEnd As Integer = Richtextbox1.SelectionStart + 4
                 Do Until Richtextbox1.SelectedText = Label2.Text Or Richtextbox1.SelectedText = "'" Or Richtextbox1.SelectedText = ">" Or Richtextbox1.SelectedText = "%27"
                     Richtextbox1.SelectionStart -= 1
                     Richtextbox1.SelectionLength = 1
                 Loop
                 Richtextbox1.SelectionStart += 1
-                Richtextbox1.SelectionLength = AB - Richtextbox1.SelectionStart
+                Richtextbox1.SelectionLength = linkEnd - Richtextbox1.SelectionStart
                 richtextbox2.Text = Richtextbox1.SelectedText
                 For o As Integer = 0 To ListBox1.Items.Count - 1
                     Dim strV2 As String = CType(ListBox1.Items(o), String)
@@ -493,8 +483,7 @@ KCCf:
                         richtextbox2.SelectedText = CType(ListBox2.Items(o), String)
                     Loop
                 Next o
-                Do While 1
-33:
+                Do While True
                     richtextbox2.SelectionStart = 0
                     richtextbox2.SelectionLength = 2
                     If richtextbox2.SelectedText = "//" Then
@@ -506,7 +495,7 @@ KCCf:
                         richtextbox2.SelectionLength = 1
                         If richtextbox2.SelectedText = "/" Then
                             richtextbox2.SelectedText = ""
-                            richtextbox2.Text = "http://" & KDL2.Authority & "/" & richtextbox2.Text
+                            richtextbox2.Text = "http://" & page.Authority & "/" & richtextbox2.Text
                             GoTo KCCh
                         Else
                             richtextbox2.SelectionLength = 7
@@ -538,51 +527,51 @@ KCCf:
                     Dim hj As String = jh.Text
                     TextBox1.Text = ""
                     Try
-                        Dim astream As Stream = WebClient1.OpenRead("http://" & KDL2.Authority & "/" & jh.Text)
+                        Dim astream As Stream = WebClient1.OpenRead("http://" & page.Authority & "/" & jh.Text)
                         Dim bstream(20) As Byte
                         astream.Read(bstream, 0, 20)
                         astream.Close()
                         TextBox1.Text = System.Text.Encoding.UTF7.GetString(bstream)
                         If TextBox1.Text.Length > 15 Then
-                            Dim count11 As Integer = 0
+                            Dim parentSteps As Integer = 0
                             jh.Text = richtextbox2.Text
                             While jh.Text.Contains("../")
                                 jh.Find("../")
                                 jh.SelectedText = ""
-                                count11 += 1
+                                parentSteps += 1
                             End While
-                            jh.Text = KDL.OriginalString
-                            For yy As Integer = 0 To count11
+                            jh.Text = page.OriginalString
+                            For stepIndex As Integer = 0 To parentSteps
                                 jh.Find("/", 8, RichTextBoxFinds.Reverse)
                                 jh.SelectedText = "'"
                             Next
-                            Dim rrt4 As Integer = jh.SelectionStart
-                            jh.Text = KDL.OriginalString
-                            jh.SelectionStart = rrt4
+                            Dim folderEnd As Integer = jh.SelectionStart
+                            jh.Text = page.OriginalString
+                            jh.SelectionStart = folderEnd
                             jh.SelectionLength = jh.TextLength
                             jh.SelectedText = hj
                             richtextbox2.Text = jh.Text
                             GoTo KCCh
                         Else
-                            richtextbox2.Text = "http://" & KDL2.Authority & "/" & hj
+                            richtextbox2.Text = "http://" & page.Authority & "/" & hj
                             GoTo KCCh
                         End If
                     Catch ex As Exception
-                        Dim count11 As Integer = 0
+                        Dim parentSteps As Integer = 0
                         jh.Text = richtextbox2.Text
                         While jh.Text.Contains("../")
                             jh.Find("../")
                             jh.SelectedText = ""
-                            count11 += 1
+                            parentSteps += 1
                         End While
-                        jh.Text = KDL.OriginalString
-                        For yy As Integer = 0 To count11
+                        jh.Text = page.OriginalString
+                        For stepIndex As Integer = 0 To parentSteps
                             jh.Find("/", 8, RichTextBoxFinds.Reverse)
                             jh.SelectedText = "'"
                         Next
-                        Dim rrt4 As Integer = jh.SelectionStart
-                        jh.Text = KDL.OriginalString
-                        jh.SelectionStart = rrt4
+                        Dim folderEnd As Integer = jh.SelectionStart
+                        jh.Text = page.OriginalString
+                        jh.SelectionStart = folderEnd
                         jh.SelectionLength = jh.TextLength
                         jh.SelectedText = hj
                         richtextbox2.Text = jh.Text
@@ -591,20 +580,19 @@ KCCf:
                     End Try
                 End If
                 Dim abx As New RichTextBox
-                abx.Text = KDL2.AbsoluteUri
+                abx.Text = page.AbsoluteUri
                 Dim count1 As Integer = 0
                 While abx.Text.Contains("/")
                     abx.Find("/")
                     abx.SelectedText = "'"
                 End While
                 count1 = abx.SelectionStart
-                abx.Text = KDL2.AbsoluteUri
+                abx.Text = page.AbsoluteUri
                 abx.SelectionStart = 0
                 abx.SelectionLength = count1
                 richtextbox2.Text = abx.SelectedText & richtextbox2.Text
 
 KCCh:
-23:
                 richtextbox2.Text &= "http://"
                 richtextbox2.SelectionStart = 0
                 While richtextbox2.Text.Contains("&quot;")
@@ -626,14 +614,14 @@ KCCh:
                 While richtextbox2.Text.Contains("http://")
 
                     richtextbox2.Find("http://", 4, RichTextBoxFinds.None)
-                    Dim fgh As Integer = richtextbox2.SelectionStart
+                    Dim nextStart As Integer = richtextbox2.SelectionStart
                     richtextbox2.SelectionStart = 0
-                    richtextbox2.SelectionLength = fgh
+                    richtextbox2.SelectionLength = nextStart
                     If richtextbox2.Text.Length = 7 Then
                         richtextbox2.Text = ""
                     Else
-                        If Not Listbox6.Items.Contains(richtextbox2.SelectedText) And richtextbox2.SelectedText.Contains(".f4v") Then
-                            Listbox6.Items.Add(richtextbox2.SelectedText)
+                        If Not addresses.Items.Contains(richtextbox2.SelectedText) And richtextbox2.SelectedText.Contains(".f4v") Then
+                            addresses.Items.Add(richtextbox2.SelectedText)
                         End If
                         richtextbox2.SelectedText = ""
                     End If
@@ -645,15 +633,15 @@ KCCh:
 
         Richtextbox1.Text = ""
         ' Writes one address per line in discovery order. A failed write skips that line only.
-        For Each item As Object In Listbox6.Items
+        For Each item As Object In addresses.Items
             Try
-                swriter.WriteLine(item)
+                writer.WriteLine(item)
             Catch ex As Exception
             End Try
         Next
         ' Closing flushes the list to disk. The End that follows terminates the process, so
         ' nothing runs after the file is written.
-        swriter.Close()
+        writer.Close()
         End
     End Sub
 End Class
