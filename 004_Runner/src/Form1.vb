@@ -1,13 +1,12 @@
 Public Class Form1
-    Dim AP As String = My.Application.Info.DirectoryPath
-    Dim OP As String = System.IO.Path.GetTempPath
+    Dim appPath As String = My.Application.Info.DirectoryPath
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim menu As Microsoft.Win32.RegistryKey
         menu = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Internet Explorer\MenuExt\")
         Dim menuflash As Microsoft.Win32.RegistryKey
         menuflash = menu.CreateSubKey("Download flash files with Flash Manager 3.1")
-        menuflash.SetValue("", AP & "\IESCRIPT.html")
+        menuflash.SetValue("", appPath & "\IESCRIPT.html")
 
         Dim p As System.Diagnostics.Process
         Try
@@ -18,12 +17,11 @@ Public Class Form1
             ' nothing from an earlier run is left.
             Reg.SetValue("loc", "")
             Reg.SetValue("net", "")
-            Dim p_ As System.Diagnostics.Process
-            For Each p_ In System.Diagnostics.Process.GetProcesses
+            For Each running As System.Diagnostics.Process In System.Diagnostics.Process.GetProcesses
                 Try
                     ' ProcessName has no ".exe", so it is appended before this exact,
                     ' case-sensitive compare.
-                    If p_.ProcessName & ".exe" = "FM30.exe" Then
+                    If running.ProcessName & ".exe" = "FM30.exe" Then
                         Dim Args As String = ""
                         For Each arg In My.Application.CommandLineArgs
                             If arg <> "" Then Args = Args & arg & " "
@@ -37,7 +35,7 @@ Public Class Form1
                         End If
                         ' The program is already running, so the arguments are only stored and no
                         ' second copy is started.
-                        GoTo fuck
+                        GoTo Finish
                     End If
                 Catch ex As Exception
                     MsgBox(ex.Message)
@@ -62,11 +60,11 @@ Public Class Form1
             p = New System.Diagnostics.Process()
             ' Joined with the system's separator: Mono takes a program started as "...\Data\FM30.exe"
             ' to live in the folder above, where it does not find the assemblies beside it.
-            p.StartInfo.FileName = IO.Path.Combine(AP, "Data", "FM30.exe")
+            p.StartInfo.FileName = IO.Path.Combine(appPath, "Data", "FM30.exe")
             p.StartInfo.Arguments = "|x"
             p.Start()
 
-fuck:
+Finish:
             End
         Catch ex As Exception
             MsgBox(ex.Message)
