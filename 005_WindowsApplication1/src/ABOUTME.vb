@@ -5,7 +5,7 @@ Public NotInheritable Class ABOUTME
         w.DocumentText = " "
         w.Document.Window.OpenNew("http://www.sample-products.example/", "")
     End Sub
-    Private Sub AboutBox1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub ABOUTME_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False
         TitleControlBox1.IsDoubleClickToggleEnabled = False

@@ -23,7 +23,7 @@ Public NotInheritable Class ATAP
     Private r As Integer = 0
     Private asd As Brush
 
-    Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub ATAP_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Remembers a minimize so the title box's window mode can be restored when the form
         ' returns to Normal.
         If Me.WindowState = FormWindowState.Minimized Then Jaz = True
@@ -32,7 +32,7 @@ Public NotInheritable Class ATAP
             Me.TitleControlBox1.WindowST = Me.TitleControlBox1.PreviousWindowMode
         End If
     End Sub
-    Private Sub AboutBox4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ATAP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         asd = New SolidBrush(Me.ListBox1.BackColor)
         Me.TitleControlBox1.Button14.Enabled = False
         Me.TitleControlBox1.Button15.Enabled = False

@@ -13,7 +13,7 @@ Public NotInheritable Class ATAP2
 
     End Sub
     Dim Jaz As Boolean = False
-    Private Sub AboutBox4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ATAP2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This brush matches the list background, so unselected rows paint over any earlier
         ' highlight.
         asd = New SolidBrush(ListBox1.BackColor)
@@ -89,7 +89,7 @@ Public NotInheritable Class ATAP2
             Return cp
         End Get
     End Property
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub ATAP2_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
         ' Jaz records a minimize, so the title control's previous window mode is restored only
         ' once on return to Normal.

@@ -15,7 +15,7 @@ Public NotInheritable Class AddFilesForm
             Return cp
         End Get
     End Property
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub AddFilesForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Remembers a minimize, so the title box's previous window mode can be restored when the
         ' form returns to Normal.
         If Me.WindowState = FormWindowState.Minimized Then
@@ -76,7 +76,7 @@ Public NotInheritable Class AddFilesForm
         e.DrawDefault = True
     End Sub
 
-    Private Sub AboutBox12_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AddFilesForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False
         TitleControlBox1.IsDoubleClickToggleEnabled = False

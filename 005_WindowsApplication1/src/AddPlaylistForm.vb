@@ -5,7 +5,7 @@ Public NotInheritable Class AddPlaylistForm
         Me.Close()
     End Sub
 
-    Private Sub AboutBox2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub AddPlaylistForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         TitleControlBox1.IsDoubleClickToggleEnabled = False
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False

@@ -108,7 +108,7 @@ Public NotInheritable Class AssignFilesForm
         End Get
     End Property
     Dim Jaz As Boolean = False
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub AssignFilesForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If WindowState = FormWindowState.Minimized Then
             Jaz = True
         End If
@@ -154,7 +154,7 @@ Public NotInheritable Class AssignFilesForm
         e.DrawDefault = True
     End Sub
 
-    Private Sub AboutBox12_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub AssignFilesForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False
         TitleControlBox1.IsDoubleClickToggleEnabled = False

@@ -80,7 +80,7 @@ Public NotInheritable Class AssignFilesForm2
             Return cp
         End Get
     End Property
-    Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub AssignFilesForm2_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Jaz remembers a minimize, so that on restore the title box returns to the window mode it
         ' had before.
         If Me.WindowState = FormWindowState.Minimized Then : Jaz = True : End If : If Jaz = True And Me.WindowState = FormWindowState.Normal Then : Jaz = False : TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
@@ -117,7 +117,7 @@ Public NotInheritable Class AssignFilesForm2
         e.DrawDefault = True
     End Sub
 
-    Private Sub AboutBox12_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AssignFilesForm2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.TitleControlBox1.Button14.Enabled = False : Me.TitleControlBox1.Button15.Enabled = False : Me.TitleControlBox1.IsDoubleClickToggleEnabled = False
         ' Needs at least one selected item in the main list, since SelectedItems(0) is read here
         ' and on the next line.

@@ -19,7 +19,7 @@ Public NotInheritable Class CopyItemsForm
             Return param
         End Get
     End Property
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub CopyItemsForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             Jaz = True
         End If
@@ -56,7 +56,7 @@ Public NotInheritable Class CopyItemsForm
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
-    Private Sub AboutBox4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CopyItemsForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Created before any row is drawn, since unselected rows fill with it.
         asd = New SolidBrush(ListBox1.BackColor)
         TitleControlBox1.Button14.Enabled = False

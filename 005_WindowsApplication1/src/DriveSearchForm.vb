@@ -19,7 +19,7 @@ Public Class DriveSearchForm
         AddHandler BottomLeftGrip.MouseMove, AddressOf s2_MouseMove
     End Sub
 
-    Private Sub Dialog1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub DriveSearchForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             Timer1.Enabled = False
             f.Kill()
@@ -32,7 +32,7 @@ Public Class DriveSearchForm
     ''' Stops polling and ends a running helper when the form closes. Kill throws if no process is
     ''' running, and that is ignored.
     ''' </summary>
-    Private Sub Dialog1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub DriveSearchForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             Timer1.Enabled = False
             f.Kill()
@@ -40,7 +40,7 @@ Public Class DriveSearchForm
         End Try
     End Sub
 
-    Private Sub Dialog1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DriveSearchForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Icon = Form1.Icon
         ListView1.ContextMenu = ContextMenu1
         ListView1.ContextMenu = ContextMenu1
@@ -330,7 +330,7 @@ Public Class DriveSearchForm
     ''' Jaz records that the form was minimized. On the next return to Normal, the title box's
     ''' PreviousWindowMode is written back to its WindowST.
     ''' </summary>
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub DriveSearchForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             Jaz = True
         End If
@@ -408,7 +408,7 @@ Public Class DriveSearchForm
     ''' The resize bars and grips are hidden exactly when the back color is 224,224,224, and shown
     ''' for any other color.
     ''' </summary>
-    Private Sub SFE_BackColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.BackColorChanged
+    Private Sub DriveSearchForm_BackColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.BackColorChanged
         If Me.BackColor = Color.FromArgb(224, 224, 224) Then
             SetBorderVisibility(False)
         Else

@@ -64,7 +64,7 @@ Public NotInheritable Class ExportPlaylistsForm
             Return cp
         End Get
     End Property
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub ExportPlaylistsForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             Jaz = True
         End If
@@ -103,7 +103,7 @@ Public NotInheritable Class ExportPlaylistsForm
                 e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
-    Private Sub AboutBox3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ExportPlaylistsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' DrawItem fills unselected rows with this brush, so it has to exist before the list first
         ' paints.
         asd = New SolidBrush(ListBox1.BackColor)

@@ -47,7 +47,7 @@ Public Class FlashGalleryMakerForm
         AddHandler BottomLeftGrip.MouseMove, AddressOf s2_MouseMove
     End Sub
 
-    Private Sub Dialog6_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FlashGalleryMakerForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' Stops a running builder so it does not outlive the window. When none was started, or
             ' it already exited, the exception is ignored.
@@ -55,7 +55,7 @@ Public Class FlashGalleryMakerForm
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub Dialog4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FlashGalleryMakerForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Icon = Form1.Icon
     End Sub
     ''' <summary>
@@ -136,7 +136,7 @@ Public Class FlashGalleryMakerForm
             Me.Refresh()
         End If
     End Sub
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub FlashGalleryMakerForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Jaz remembers that the window was minimized, so restoring it gives the title box its
         ' previous mode back.
         If (Me.WindowState = FormWindowState.Minimized) Then Jaz = True
@@ -202,7 +202,7 @@ Public Class FlashGalleryMakerForm
     Private Sub b3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomBorder.MouseUp
         menup = False
     End Sub
-    Private Sub SFE_BackColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.BackColorChanged
+    Private Sub FlashGalleryMakerForm_BackColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.BackColorChanged
         ' A back color of exactly 224, 224, 224 hides the borders and grips; any other color shows
         ' them.
         If Me.BackColor = Color.FromArgb(224, 224, 224) Then SetBordersVisible(False) Else SetBordersVisible(True)

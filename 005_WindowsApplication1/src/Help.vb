@@ -35,7 +35,7 @@ Public Class HELP
         TextBox7.Visible = False
     End Sub
 
-    Private Sub Dialog7_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HELP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Replaces the designer icon with Form1's icon.
         Me.Icon = Form1.Icon
         ' Each browser starts blank, so the first click on its topic passes the empty check and
@@ -228,7 +228,7 @@ Public Class HELP
     ''' Jaz records that the form was minimized. On the next restore to Normal, the title control
     ''' gets back its previous window mode.
     ''' </summary>
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub HELP_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             Jaz = True
 
@@ -318,7 +318,7 @@ Public Class HELP
         menup = False
     End Sub
 
-    Private Sub SFE_BackColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.BackColorChanged
+    Private Sub HELP_BackColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.BackColorChanged
         ' Only this exact gray hides the borders and resize handles; every other back color shows
         ' them.
         If Me.BackColor = Color.FromArgb(224, 224, 224) Then

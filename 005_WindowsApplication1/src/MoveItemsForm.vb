@@ -16,7 +16,7 @@ Public NotInheritable Class MoveItemsForm
         End Get
     End Property
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub MoveItemsForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             Jaz = True
 
@@ -64,7 +64,7 @@ Public NotInheritable Class MoveItemsForm
 
     End Sub
 
-    Private Sub AboutBox4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MoveItemsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The brush must exist before the first row is drawn.
         asd = New SolidBrush(ListBox1.BackColor)
         Me.TitleControlBox1.Button14.Enabled = False

@@ -13,7 +13,7 @@ Public NotInheritable Class OutputSettingsForm3
         End Get
     End Property
     Dim Jaz As Boolean = 0
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub OutputSettingsForm3_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             Jaz = True
         End If
@@ -44,7 +44,7 @@ Public NotInheritable Class OutputSettingsForm3
         End Set
     End Property
 
-    Private Sub AboutBox12_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OutputSettingsForm3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 

@@ -3,7 +3,7 @@ Imports Microsoft.VisualBasic.FileIO
 
 Public Class PARP
 
-    Private Sub AboutBox6_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub PARP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False

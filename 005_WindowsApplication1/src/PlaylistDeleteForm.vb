@@ -52,7 +52,7 @@ Public NotInheritable Class PlaylistDeleteForm
         End Get
     End Property
     Dim Jaz As Boolean = False
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub PlaylistDeleteForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If WindowState = FormWindowState.Minimized Then
             Jaz = True
         End If
@@ -95,7 +95,7 @@ Public NotInheritable Class PlaylistDeleteForm
         End Select
     End Sub
     Dim asd As Brush
-    Private Sub AboutBox3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PlaylistDeleteForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This brush paints the unselected rows in DrawItem, so it must exist before the list
         ' draws its first row.
         asd = New SolidBrush(ListBox1.BackColor)

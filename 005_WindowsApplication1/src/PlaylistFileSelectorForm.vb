@@ -75,7 +75,7 @@ Public NotInheritable Class PlaylistFileSelectorForm
                 e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
-    Private Sub AboutBox4_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub PlaylistFileSelectorForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.Focus()
         ' The brush must exist before items are drawn. Items are only added after this line.
         asd = New SolidBrush(ListBox1.BackColor)

@@ -19,7 +19,7 @@ Public Class SFE
     ''' Stops a running helper when the form closes. Kill throws if the process was never started or
     ''' has already exited; that is ignored.
     ''' </summary>
-    Private Sub Dialog3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub SFE_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             F.Kill()
         Catch ex As Exception
@@ -28,7 +28,7 @@ Public Class SFE
     Private Sub SFE_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
 
     End Sub
-    Private Sub Dialog4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SFE_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = Form1.Icon
     End Sub
     ''' <summary>
@@ -177,7 +177,7 @@ Public Class SFE
 
         End If
     End Sub
-    Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub SFE_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
         ' Remembers a minimize so that, when restored to Normal, the title box gets back its
         ' previous window mode.

@@ -12,7 +12,7 @@ Public NotInheritable Class SaverSettingsForm
         End Get
     End Property
     Private Jaz As Boolean = False
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub SaverSettingsForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             Jaz = True
         End If
@@ -23,7 +23,7 @@ Public NotInheritable Class SaverSettingsForm
     End Sub
 
     Dim menup As Boolean = False
-    Private Sub AboutBox12_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SaverSettingsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
             ComboBox2.Text = "Normal"

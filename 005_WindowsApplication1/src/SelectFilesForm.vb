@@ -84,7 +84,7 @@ Public NotInheritable Class SelectFilesForm
 	End Sub
 	Dim asd As Brush
 
-	Private Sub AboutBox4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub SelectFilesForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Me.Focus()
 		asd = New SolidBrush(ListBox1.BackColor)
 		TitleControlBox1.Button14.Enabled = False

@@ -96,7 +96,7 @@ Public NotInheritable Class SelectFilesForm2
 #End Region
 
 #Region "Form Load"
-    Private Sub AboutBox4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SelectFilesForm2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Focus()
         ' The brush for unselected rows must exist before items are added below and painted.
         asd = New SolidBrush(ListBox1.BackColor)

@@ -6,7 +6,7 @@ Public NotInheritable Class TASS
     Private Const CS_DROPSHADOW As Integer = &H20000
     ''' <summary>The folder of the screenshots that Form1 takes.</summary>
     Public Shared ReadOnly ScreenshotsFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\MelraTo Flash Manager 3.1\Screenshots\"
-    Private Sub AboutBox7_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub TASS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TitleControlBox1.Button14.Enabled = False          'disables this button of the title bar
         TitleControlBox1.IsDoubleClickToggleEnabled = False
 
