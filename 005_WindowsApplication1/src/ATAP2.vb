@@ -4,7 +4,7 @@ Public NotInheritable Class ATAP2
 
     Dim asd As Brush
     Private Const CS_DROPSHADOW As Integer = &H20000
-    Private Sub Button1_Click(ByVal sender As System.Object, _
+    Private Sub Cancel_ClickZ(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) _
     Handles Cancel.ClickZ
 
@@ -39,14 +39,14 @@ Public NotInheritable Class ATAP2
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, _
+    Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, _
    ByVal e As System.EventArgs) _
    Handles Fbutton3.ClickZ
 
         Me.Close()
         ' SelectedItem holds the file name without its extension, or Nothing when no .PLXD file
         ' was found.
-        FFD.Heehaa(ListBox1.SelectedItem)
+        FFD.AddSavedFilesToPlaylist(ListBox1.SelectedItem)
     End Sub
 
     Private Const colH = 22

@@ -10,7 +10,7 @@ Public NotInheritable Class AssignFilesForm
     Private p As Integer = 0
     Private Const CS_DROPSHADOW As Integer = &H20000
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton2.ClickZ
+    Private Sub Fbutton2_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton2.ClickZ
         ' Confirmation is asked before the selection is checked.
         If MsgBox("Do you want to remove the selected item(s) from the list ?", MsgBoxStyle.Exclamation + vbYesNo, "Flash Manager") = vbYes Then
             If ListView1.SelectedIndices.Count <> 0 Then
@@ -30,7 +30,7 @@ Public NotInheritable Class AssignFilesForm
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton1.ClickZ
+    Private Sub Fbutton1_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton1.ClickZ
         Dim ii As New OpenFileDialog
         ii.Filter = "Any file (*.*) | *.*"
         ii.Multiselect = True
@@ -70,7 +70,7 @@ Public NotInheritable Class AssignFilesForm
                     qs = rtr.Text & " MB"
                     rtr.Dispose()
                 End If
-                ' Sub-items follow the column order Type, Size, Location. Button3_Click reads the
+                ' Sub-items follow the column order Type, Size, Location. Fbutton3_ClickZ reads the
                 ' full path back from sub-item 3.
                 Dim f() As String = {My.Computer.FileSystem.GetFileInfo(r).Extension, qs, r}
                 ListView1.Items.Add(My.Computer.FileSystem.GetName(r)).SubItems.AddRange(f)
@@ -78,7 +78,7 @@ Public NotInheritable Class AssignFilesForm
         End If
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+    Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
         ' Set before Close so the caller sees OK.
         DialogResult = Windows.Forms.DialogResult.OK
         ' Only main-window items whose type sub-item is ".swf" get the list. Each item's Tag is
@@ -95,7 +95,7 @@ Public NotInheritable Class AssignFilesForm
         Close()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+    Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
         Close()
     End Sub
 

@@ -3,7 +3,7 @@ Public NotInheritable Class AssignFilesForm2
     Const CS_DROPSHADOW = &H20000
     Dim Jaz As Boolean = False
     Dim menup As Boolean = False
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton2.ClickZ
+    Private Sub Fbutton2_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton2.ClickZ
         If MsgBox("Do you want to remove the selected item(s) from the list ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Flash Manager") = MsgBoxResult.Yes Then 'make sure you want to remove ?
             ' Count = Nothing compares against 0, so this catches an empty selection after the
             ' user has already confirmed.
@@ -21,7 +21,7 @@ Public NotInheritable Class AssignFilesForm2
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton1.ClickZ
+    Private Sub Fbutton1_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton1.ClickZ
         Dim ofd As New OpenFileDialog
         ofd.Filter = "Any file (*.*) | *.*"
         ofd.Multiselect = True
@@ -50,7 +50,7 @@ Public NotInheritable Class AssignFilesForm2
         End If
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+    Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
         DialogResult = Windows.Forms.DialogResult.OK
         ' Every selected movie receives the same list, although only the first selected movie's
         ' files were loaded when the form opened.
@@ -68,7 +68,7 @@ Public NotInheritable Class AssignFilesForm2
         Me.Close()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+    Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
         Me.Close()
     End Sub
 

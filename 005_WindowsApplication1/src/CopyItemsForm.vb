@@ -8,7 +8,7 @@ Public NotInheritable Class CopyItemsForm
     Const colH As Integer = 22
     Dim k2 As New Pen(Color.FromArgb(150, 50, 50))
     Dim asd As Brush
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+    Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
         Me.Close()
     End Sub
     Protected Overloads Overrides ReadOnly Property CreateParams() As CreateParams
@@ -73,7 +73,7 @@ Public NotInheritable Class CopyItemsForm
         ' With no other playlist listed, nothing is selected and Copy does nothing.
         If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0
     End Sub
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+    Private Sub Fbutton3_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
         If ListBox1.SelectedItem Is Nothing Then Exit Sub
         Dim row, oldPlay As String
         Dim ListToDele, i As Integer

@@ -166,7 +166,7 @@ Public Class DriveSearchForm
         ListView1.Sorting = SortOrder.Descending
     End Sub
 
-    Private Sub ListView1_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         ' Live preview: when the preview panel is open and exactly one row is selected, selecting
         ' a row swaps the movie using the same rules as Preview.
         If ListView1.SelectedIndices.Count = 1 AndAlso Panel1.Visible = True Then
@@ -317,7 +317,7 @@ Public Class DriveSearchForm
         End Get
     End Property
 
-    Private Sub s1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomRightGrip.MouseMove
+    Private Sub BottomRightGrip_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomRightGrip.MouseMove
         If (e.Button = Windows.Forms.MouseButtons.Left) Then
             ' Resizes so the form's bottom-right corner follows the mouse in screen coordinates.
             ' MinimumSize (332 x 48) still bounds the result.
@@ -350,14 +350,14 @@ Public Class DriveSearchForm
         BottomLeftGrip.Visible = V
     End Sub
 
-    Private Sub b2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightResizeBar.MouseMove
+    Private Sub RightResizeBar_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightResizeBar.MouseMove
         If (e.Button = Windows.Forms.MouseButtons.Left) Then
             Me.Width = (MousePosition.X - Me.Left)
             Me.Refresh()
         End If
     End Sub
 
-    Private Sub b3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomResizeBar.MouseMove
+    Private Sub BottomResizeBar_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomResizeBar.MouseMove
         If (e.Button = Windows.Forms.MouseButtons.Left) Then
             Me.Height = (MousePosition.Y - Me.Top)
             Me.Refresh()
@@ -388,19 +388,19 @@ Public Class DriveSearchForm
         End If
     End Sub
 
-    Private Sub b4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftResizeBar.MouseUp
+    Private Sub LeftResizeBar_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftResizeBar.MouseUp
         menup = False
     End Sub
 
-    Private Sub b1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TopResizeBar.MouseUp
+    Private Sub TopResizeBar_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TopResizeBar.MouseUp
         menup = False
     End Sub
 
-    Private Sub b2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightResizeBar.MouseUp
+    Private Sub RightResizeBar_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightResizeBar.MouseUp
         menup = False
     End Sub
 
-    Private Sub b3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomResizeBar.MouseUp
+    Private Sub BottomResizeBar_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomResizeBar.MouseUp
         menup = False
     End Sub
 
@@ -466,11 +466,11 @@ Public Class DriveSearchForm
         e.DrawDefault = True
     End Sub
 
-    Private Sub s2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomLeftGrip.MouseUp
+    Private Sub BottomLeftGrip_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomLeftGrip.MouseUp
         menup = False
     End Sub
 
-    Private Sub s1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomRightGrip.MouseUp
+    Private Sub BottomRightGrip_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomRightGrip.MouseUp
         menup = False
     End Sub
 

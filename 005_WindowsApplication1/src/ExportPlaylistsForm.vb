@@ -13,10 +13,10 @@ Public NotInheritable Class ExportPlaylistsForm
     Private k2 As Pen = New System.Drawing.Pen(System.Drawing.Color.FromArgb(150, 50, 50))
     Private asd As System.Drawing.Brush
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cancel.ClickZ
+    Private Sub Cancel_ClickZ(ByVal sender As Object, ByVal e As EventArgs) Handles Cancel.ClickZ
         Me.Close()
     End Sub
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Fbutton3.ClickZ
+    Private Sub Fbutton3_ClickZ(ByVal sender As Object, ByVal e As EventArgs) Handles Fbutton3.ClickZ
         ' Reset on every click so the count shown covers only this export.
         p = 0
         ' With nothing selected, no folder is asked for and nothing is copied.

@@ -1,10 +1,10 @@
 ''' <summary>
 ''' The Flash Files Downloader: FDTZ.exe finds the flash files of a web page, the chosen ones are
-''' downloaded into a folder, and ATAP2 adds the downloaded files to a playlist through Heehaa.
+''' downloaded into a folder, and ATAP2 adds the downloaded files to a playlist through AddSavedFilesToPlaylist.
 ''' </summary>
 Public Class FFD
     Private f As New Process
-    ''' <summary>The files that Download... saved, which Heehaa adds to a playlist.</summary>
+    ''' <summary>The files that Download... saved, which AddSavedFilesToPlaylist adds to a playlist.</summary>
     Private Saved As New List(Of String)
 
     ''' <summary>Runs FDTZ.exe on the address; Timer1 lists what it found once it has ended.</summary>
@@ -57,7 +57,7 @@ Public Class FFD
     ''' Appends the saved files to the playlist, in the format ATAP writes (the count, then one
     ''' "name \ path" line per item, UTF-16), and reloads it in Form1 when it is the one shown.
     ''' </summary>
-    Public Sub Heehaa(ByVal playlist As String)
+    Public Sub AddSavedFilesToPlaylist(ByVal playlist As String)
         Dim file As String = FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & playlist & ".PLXD"
         Dim lines As String() = IO.File.ReadAllLines(file)
         Dim items As New List(Of String)

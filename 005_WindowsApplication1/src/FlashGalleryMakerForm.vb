@@ -127,7 +127,7 @@ Public Class FlashGalleryMakerForm
         End Get
     End Property
 
-    Private Sub s1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomRightGrip.MouseMove
+    Private Sub BottomRightGrip_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomRightGrip.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' Size comes from the screen mouse position minus the form's origin. With the form at
             ' (100, 50) and the mouse at (700, 480), the size is 600 x 430. MinimumSize still
@@ -154,13 +154,13 @@ Public Class FlashGalleryMakerForm
         BottomLeftGrip.Visible = V
     End Sub
     Dim Jaz As Boolean = False
-    Private Sub b2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightBorder.MouseMove
+    Private Sub RightBorder_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightBorder.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Me.Width = MousePosition.X - Me.Left
             Me.Refresh()
         End If
     End Sub
-    Private Sub b3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomBorder.MouseMove
+    Private Sub BottomBorder_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomBorder.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Me.Height = MousePosition.Y - Me.Top
             Me.Refresh()
@@ -190,16 +190,16 @@ Public Class FlashGalleryMakerForm
     Dim menup As Boolean = False
     Dim cup As Point
     Dim sup As Point
-    Private Sub b4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftBorder.MouseUp
+    Private Sub LeftBorder_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftBorder.MouseUp
         menup = False
     End Sub
-    Private Sub b1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TopBorder.MouseUp
+    Private Sub TopBorder_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TopBorder.MouseUp
         menup = False
     End Sub
-    Private Sub b2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightBorder.MouseUp
+    Private Sub RightBorder_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightBorder.MouseUp
         menup = False
     End Sub
-    Private Sub b3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomBorder.MouseUp
+    Private Sub BottomBorder_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomBorder.MouseUp
         menup = False
     End Sub
     Private Sub FlashGalleryMakerForm_BackColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.BackColorChanged
@@ -263,11 +263,11 @@ Public Class FlashGalleryMakerForm
     End Sub
 
 
-    Private Sub s2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomLeftGrip.MouseUp
+    Private Sub BottomLeftGrip_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomLeftGrip.MouseUp
         menup = False
     End Sub
 
-    Private Sub s1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomRightGrip.MouseUp
+    Private Sub BottomRightGrip_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BottomRightGrip.MouseUp
         menup = False
     End Sub
 

@@ -211,7 +211,7 @@ Public Class HELP
 
 
 
-    Private Sub s1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ResizeHandleSouthEast.MouseMove
+    Private Sub ResizeHandleSouthEast_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ResizeHandleSouthEast.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
             ' Size runs from the form's top-left corner to the cursor in screen coordinates. For
@@ -249,7 +249,7 @@ Public Class HELP
         ResizeHandleSouthWest.Visible = V
     End Sub
 
-    Private Sub b2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderRight.MouseMove
+    Private Sub BorderRight_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderRight.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             With Me
                 ' Only the right edge follows the cursor; Left stays fixed.
@@ -259,7 +259,7 @@ Public Class HELP
         End If
     End Sub
 
-    Private Sub b3_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderBottom.MouseMove
+    Private Sub BorderBottom_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderBottom.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             With Me
                 ' Only the bottom edge follows the cursor; Top stays fixed.
@@ -302,19 +302,19 @@ Public Class HELP
     ''' <summary>
     ''' Releasing the mouse on any border or resize handle clears menup.
     ''' </summary>
-    Private Sub b4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderLeft.MouseUp
+    Private Sub BorderLeft_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderLeft.MouseUp
         menup = False
     End Sub
 
-    Private Sub b1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderTop.MouseUp
+    Private Sub BorderTop_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderTop.MouseUp
         menup = False
     End Sub
 
-    Private Sub b2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderRight.MouseUp
+    Private Sub BorderRight_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderRight.MouseUp
         menup = False
     End Sub
 
-    Private Sub b3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderBottom.MouseUp
+    Private Sub BorderBottom_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BorderBottom.MouseUp
         menup = False
     End Sub
 
@@ -329,11 +329,11 @@ Public Class HELP
 
     End Sub
 
-    Private Sub s2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ResizeHandleSouthWest.MouseUp
+    Private Sub ResizeHandleSouthWest_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ResizeHandleSouthWest.MouseUp
         menup = False
     End Sub
 
-    Private Sub s1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ResizeHandleSouthEast.MouseUp
+    Private Sub ResizeHandleSouthEast_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ResizeHandleSouthEast.MouseUp
         menup = False
     End Sub
 

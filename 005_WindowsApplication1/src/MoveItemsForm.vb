@@ -5,7 +5,7 @@ Public NotInheritable Class MoveItemsForm
     Private Jaz As Boolean = False, menup As Boolean = False
     Const colH As Integer = 22
     Dim k2 As New Pen(Color.FromArgb(150, 50, 50))
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+    Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
         Me.Close()
     End Sub
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
@@ -90,7 +90,7 @@ Public NotInheritable Class MoveItemsForm
     ''' Moved items are queued into RI and RI2 before the target file is read, so the rewritten file
     ''' lists them ahead of the playlist's existing entries.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+    Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
         If Me.ListBox1.SelectedItem Is Nothing Then
             Exit Sub
         End If

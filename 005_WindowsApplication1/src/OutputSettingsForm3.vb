@@ -1,7 +1,7 @@
 Public NotInheritable Class OutputSettingsForm3
     Private Const CS_DROPSHADOW As Integer = &H20000
 
-    Private Sub Button4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cancel.ClickZ
+    Private Sub Cancel_ClickZ(ByVal sender As Object, ByVal e As EventArgs) Handles Cancel.ClickZ
         Me.Close()
     End Sub
     Protected Overrides ReadOnly Property CreateParams() As CreateParams

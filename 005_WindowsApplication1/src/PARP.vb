@@ -35,7 +35,7 @@ Public Class PARP
 
     End Sub
 
-    Private Sub Button1_Click() Handles Fbutton3.ClickZ
+    Private Sub Fbutton3_ClickZ() Handles Fbutton3.ClickZ
 
 
         ListView1.Focus()
@@ -62,7 +62,7 @@ Public Class PARP
 
     End Sub
 
-    Private Sub Button2_Click() Handles Fbutton1.ClickZ
+    Private Sub Fbutton1_ClickZ() Handles Fbutton1.ClickZ
 
         ListView1.Focus()
         Try
@@ -87,7 +87,7 @@ Public Class PARP
     End Sub
 
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton2.ClickZ
+    Private Sub Fbutton2_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton2.ClickZ
         Form1.ListView1.Items.Clear()
         Dim lv As Windows.Forms.ListViewItem
         Dim x As Int32

@@ -1,9 +1,9 @@
 Public NotInheritable Class PlaylistDeleteForm
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+    Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
         Me.Close()
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+    Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
         If ListBox1.SelectedIndices.Count = 0 Then
             MsgBox("Please select a playlist.", MsgBoxStyle.Information, "Flash Manager")
         Else

@@ -2,7 +2,7 @@ Imports System.IO
 
 Public NotInheritable Class PlaylistFileSelectorForm
     Dim k2 As New Pen(Color.FromArgb(150, 50, 50))
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+    Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
         Me.Close()
     End Sub
     ''' <summary>
@@ -130,7 +130,7 @@ Public NotInheritable Class PlaylistFileSelectorForm
 
         End Try
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+    Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
         Try
             If ListView1.SelectedIndices.Count <> 0 Then
                 For Each lvi In ListView1.SelectedIndices

@@ -349,7 +349,7 @@ Public Class SFE
             Next
         End If
     End Sub
-    Private Sub FFbutton2_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton2.ClickZ
+    Private Sub Fbutton2_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton2.ClickZ
         Dim i As Integer
         If MsgBox("Do you want to remove the selected item(s) from the list ?", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo, "Flash Manager") = MsgBoxResult.Yes Then
             ' A nonzero count counts as True.
@@ -373,7 +373,7 @@ Public Class SFE
             End If
         End If
     End Sub
-    Private Sub FFbutton3_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+    Private Sub Fbutton3_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
         AddFilesForm.Close()
         ListView1.Focus()
         If ListView1.SelectedItems.Count Then

@@ -1,5 +1,5 @@
 Public NotInheritable Class SaverSettingsForm
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+    Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
         Me.Close()
     End Sub
     Const CS_DROPSHADOW As Integer = &H20000

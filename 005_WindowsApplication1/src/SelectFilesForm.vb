@@ -3,7 +3,7 @@ Public NotInheritable Class SelectFilesForm
 	Public Whoisthecaller As Integer = 0
 
 
-	Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+	Private Sub Cancel_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
 		Me.Close()
 	End Sub
 
@@ -133,7 +133,7 @@ Public NotInheritable Class SelectFilesForm
 	End Sub
 
 
-	Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+	Private Sub Fbutton3_ClickZ(ByVal sender As Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
 		Try
 			If ListView1.SelectedIndices.Count <> 0 Then
 				For Each YepSel As Object In ListView1.SelectedIndices

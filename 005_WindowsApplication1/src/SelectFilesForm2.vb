@@ -3,7 +3,7 @@ Imports System.IO
 Public NotInheritable Class SelectFilesForm2
 
 #Region "Button Clicks"
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
+    Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
         Me.Close()
     End Sub
 #End Region
@@ -146,7 +146,7 @@ Public NotInheritable Class SelectFilesForm2
 #End Region
 
 #Region "Add To SSM's listview"
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
+    Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
         Try
             If ListView1.SelectedIndices.Count = 0 Then
                 MsgBox("No file(s) selected in the playlist.", MsgBoxStyle.Information)

@@ -43,7 +43,7 @@ Public Class titleControlBox
     Private Sub Button16_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button16.MouseEnter
         Button16.Image = My.Resources.norover
     End Sub
-    Private Sub BButton16_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button16.MouseLeave
+    Private Sub Button16_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button16.MouseLeave
         Button16.Image = My.Resources.nor
     End Sub
 
