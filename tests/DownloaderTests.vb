@@ -12,7 +12,7 @@ Public Class DownloaderTests
         Dim earlier As String() = MediaFiles("old.swf")
         Dim main As Form1 = Start("Web")
         WritePlaylist("Web", earlier)
-        main.Pl.MenuItems(0).PerformClick()
+        main.PlaylistMenu.MenuItems(0).PerformClick()
         Using site As Site = FlashSite()
             main.FlashFilesDownloaderToolStripMenuItem.PerformClick()
             Dim downloader As FFD = Forms().FFD

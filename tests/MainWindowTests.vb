@@ -6,7 +6,7 @@ Public Class MainWindowTests
     End Function
 
     Private Shared Sub ChoosePlaylist(ByVal main As Form1, ByVal playlist As String)
-        main.Pl.MenuItems.Cast(Of MenuItem)().First(Function(m) m.Text = playlist).PerformClick()
+        main.PlaylistMenu.MenuItems.Cast(Of MenuItem)().First(Function(m) m.Text = playlist).PerformClick()
         Application.DoEvents()
     End Sub
 
@@ -39,23 +39,23 @@ Public Class MainWindowTests
         Dim main As Form1 = Start("Rock", "Jazz")
         WritePlaylist("Rock", files)
 
-        Assert.Equal({"Jazz", "Rock"}, Texts(main.Pl).Take(2).OrderBy(Function(t) t))
-        Assert.Equal({"-", "New Playlist...", "-", "Delete Playlist..."}, Texts(main.Pl).Skip(2))
-        Assert.Equal("Select A Playlist", main.Plas.Text)
+        Assert.Equal({"Jazz", "Rock"}, Texts(main.PlaylistMenu).Take(2).OrderBy(Function(t) t))
+        Assert.Equal({"-", "New Playlist...", "-", "Delete Playlist..."}, Texts(main.PlaylistMenu).Skip(2))
+        Assert.Equal("Select A Playlist", main.PlaylistButton.Text)
         Assert.Equal("100%", main.VolumeLabel.Text)
 
         ChoosePlaylist(main, "Rock")
-        Assert.Equal("Rock", main.Plas.Text)
+        Assert.Equal("Rock", main.PlaylistButton.Text)
         Assert.Equal({"one \ " & files(0), "two \ " & files(1)}, Listed(main))
 
         ' File > Playlists > Jazz.
         main.Button8.PerformClick()
-        main.t1.ShowDropDown()
+        main.PlaylistsToolStripMenuItem.ShowDropDown()
         Application.DoEvents()
-        Assert.True(main.toos5.Visible)
-        Assert.Equal({"Jazz", "Rock"}, main.toos5.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
-        ClickItem(main.toos5.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Jazz"))
-        Assert.Equal("Jazz", main.Plas.Text)
+        Assert.True(main.PlaylistsMenu.Visible)
+        Assert.Equal({"Jazz", "Rock"}, main.PlaylistsMenu.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
+        ClickItem(main.PlaylistsMenu.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Jazz"))
+        Assert.Equal("Jazz", main.PlaylistButton.Text)
         Assert.Empty(main.ListView1.Items)
     End Sub
 
@@ -65,18 +65,18 @@ Public Class MainWindowTests
         WhileModal(Sub()
                        Forms().AddPlaylistForm.TextBox1.Text = "New one"
                        Click(Forms().AddPlaylistForm.Fbutton3)
-                   End Sub, Sub() main.cap.PerformClick())
+                   End Sub, Sub() main.NewPlaylistMenuItem.PerformClick())
         Assert.True(IO.File.Exists(Path.Combine(PlaylistFolder, "New one.PLXD")))
-        Assert.Contains("New one", Texts(main.Pl))
+        Assert.Contains("New one", Texts(main.PlaylistMenu))
 
         WhileModal(Sub()
                        Dim dialog As PlaylistDeleteForm = Forms().PlaylistDeleteForm
                        dialog.ListBox1.SelectedItem = "Old"
                        WhileModal(Sub() Answer("Yes"), Sub() Click(dialog.Fbutton3))
                        dialog.Close()
-                   End Sub, Sub() main.to2.PerformClick())
+                   End Sub, Sub() main.DeletePlaylistToolStripMenuItem.PerformClick())
         Assert.False(IO.File.Exists(Path.Combine(PlaylistFolder, "Old.PLXD")))
-        Assert.Equal({"New one", "-", "New Playlist...", "-", "Delete Playlist..."}, Texts(main.Pl))
+        Assert.Equal({"New one", "-", "New Playlist...", "-", "Delete Playlist..."}, Texts(main.PlaylistMenu))
 
         Dim target As String = NewFolder()
         WhileModal(Sub()
@@ -109,7 +109,7 @@ Public Class MainWindowTests
                        arrange.ListView1.Items(1).Selected = True
                        Click(arrange.Fbutton3)
                        Click(arrange.Fbutton2)
-                   End Sub, Sub() main.l6.PerformClick())
+                   End Sub, Sub() main.ArrangeThePlaylistToolStripMenuItem.PerformClick())
         Assert.Equal({"c \ " & files(2), "a \ " & files(0)}, Listed(main))
         Assert.Equal({"2", "c \ " & files(2), "a \ " & files(0)}, ReadPlaylist("List"))
     End Sub
@@ -128,20 +128,20 @@ Public Class MainWindowTests
                        offered = Forms().CopyItemsForm.ListBox1.Items.Count
                        Click(Forms().CopyItemsForm.Fbutton3.Label3)
                        Forms().CopyItemsForm.Close()
-                   End Sub, Sub() main.l3.PerformClick())
+                   End Sub, Sub() main.CopyToPlaylistToolStripMenuItem.PerformClick())
         Assert.Equal(0, offered)
         Assert.Equal({"From.PLXD"}, Directory.GetFiles(PlaylistFolder).Select(Function(f) Path.GetFileName(f)))
         WritePlaylist("To", files(2))
         ' A click on a button lands on its label or, beside the label, on its panel.
         WhileModal(Sub() WhileModal(Sub() Answer("OK"), Sub() Click(Forms().CopyItemsForm.Fbutton3.Label3)),
-                   Sub() main.l3.PerformClick())
+                   Sub() main.CopyToPlaylistToolStripMenuItem.PerformClick())
         Assert.Equal({"2", "a \ " & files(0), "old \ " & files(2)}, ReadPlaylist("To"))
         Assert.Equal(2, main.ListView1.Items.Count)
 
         main.ListView1.SelectedItems.Clear()
         main.ListView1.Items(1).Selected = True
         WhileModal(Sub() WhileModal(Sub() Answer("OK"), Sub() Click(Forms().MoveItemsForm.Fbutton3.Panel11)),
-                   Sub() main.l4.PerformClick())
+                   Sub() main.MoveToPlaylistToolStripMenuItem.PerformClick())
         Assert.Equal({"3", "b \ " & files(1), "a \ " & files(0), "old \ " & files(2)}, ReadPlaylist("To"))
         Assert.Equal({"1", "a \ " & files(0)}, ReadPlaylist("From"))
         Assert.Equal({"a \ " & files(0)}, Listed(main))
@@ -149,14 +149,14 @@ Public Class MainWindowTests
         ' The files themselves: copied to a folder, and their folder opened on the desktop.
         main.ListView1.Items(0).Selected = True
         Dim target As String = NewFolder()
-        WhileModal(Sub() Choose(target), Sub() main.l2.PerformClick())
+        WhileModal(Sub() Choose(target), Sub() main.CopyToFolderToolStripMenuItem.PerformClick())
         Assert.True(IO.File.Exists(Path.Combine(target, "a.swf")))
         ' A copy that fails is told.
         IO.File.Delete(files(0))
         Dim told As Integer = Answered
-        Answering("OK", Sub() WhileModal(Sub() Choose(NewFolder()), Sub() main.l2.PerformClick()))
+        Answering("OK", Sub() WhileModal(Sub() Choose(NewFolder()), Sub() main.CopyToFolderToolStripMenuItem.PerformClick()))
         Assert.Equal(told + 1, Answered)
-        main.l0.PerformClick()
+        main.OpenFilesLocationsToolStripMenuItem.PerformClick()
         Assert.Equal({Path.GetDirectoryName(files(0))}, Opened())
     End Sub
 
@@ -167,8 +167,8 @@ Public Class MainWindowTests
         ChoosePlaylist(main, "List10")
         main.ListView1.Items(0).Selected = True
         Dim dialogs As New Dictionary(Of String, Action) From {
-            {"PlaylistDeleteForm", Sub() main.to2.PerformClick()}, {"ExportPlaylistsForm", Sub() main.ToolStripMenuItem5.PerformClick()},
-            {"CopyItemsForm", Sub() main.l3.PerformClick()}, {"MoveItemsForm", Sub() main.l4.PerformClick()},
+            {"PlaylistDeleteForm", Sub() main.DeletePlaylistToolStripMenuItem.PerformClick()}, {"ExportPlaylistsForm", Sub() main.ToolStripMenuItem5.PerformClick()},
+            {"CopyItemsForm", Sub() main.CopyToPlaylistToolStripMenuItem.PerformClick()}, {"MoveItemsForm", Sub() main.MoveToPlaylistToolStripMenuItem.PerformClick()},
             {"ATAP2", Sub()
                           main.FlashFilesDownloaderToolStripMenuItem.PerformClick()
                           Click(Forms().FFD.Fbutton3)
@@ -225,8 +225,8 @@ Public Class MainWindowTests
 
         ' View > Play As Sequence and Smooth Video: at a movie's end (xX0caxCom) the next item
         ' plays, smoothed, and after the last the first.
-        main.c2.PerformClick()
-        main.c4.PerformClick()
+        main.PlayAsSequenceToolStripMenuItem.PerformClick()
+        main.SmoothVideoToolStripMenuItem.PerformClick()
         main.FlashOCX.RaiseFSCommand("xX0caxCom", "")
         Assert.Equal(DataFolder & "\hih.swf", main.FlashOCX.Movie)
         Assert.Equal(video & "&s=0&p=-2&sm=1&v=1", main.FlashOCX.FlashVars)
@@ -248,7 +248,7 @@ Public Class MainWindowTests
         main.Button9.PerformClick()
         main.ToolStripMenuItem7.ShowDropDown()
         Assert.True(main.v3.Checked And Not main.v2.Checked)
-        main.toos2.Close()
+        main.ViewMenu.Close()
         main.k3.PerformClick()
         Assert.Equal("ExactFit", main.FlashOCX.CtlScale)
         main.g6.PerformClick()
@@ -264,7 +264,7 @@ Public Class MainWindowTests
         Raise(main.Panel27, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.Equal("100%", main.VolumeLabel.Text)
 
-        main.c1.PerformClick()
+        main.FullScreenModeToolStripMenuItem.PerformClick()
         Assert.False(main.RightP.Visible)
         Raise(main.FlashOCX, "OnPreviewKeyDown", New PreviewKeyDownEventArgs(Keys.Escape))
         Assert.True(main.RightP.Visible)
@@ -295,7 +295,7 @@ Public Class MainWindowTests
                            Forms().TASS.Close()
                        End Sub, Sub() main.ToolStripMenuItem4.PerformClick())
             Assert.Equal("0", IO.File.ReadAllText(Path.Combine(DataFolder, "SCH4.PXD")))
-            Assert.Equal(0, main.SC)
+            Assert.Equal(0, main.ScreenshotCount)
         Finally
             For Each shot As String In {"0.jpeg", "1.png", "2.png"}
                 IO.File.Delete(shots & shot)

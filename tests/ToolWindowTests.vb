@@ -140,7 +140,7 @@ Public Class ToolWindowTests
     Public Sub TheDrivesSearcherListsAFolderAndPreviewsOpensAndAddsItsRows()
         Dim files As String() = FlashTree()
         Dim main As Form1 = Start("Mine")
-        main.Pl.MenuItems(0).PerformClick()
+        main.PlaylistMenu.MenuItems(0).PerformClick()
         main.ComputerDrivesSearcherToolStripMenuItem.PerformClick()
         Dim searcher As DriveSearchForm = Forms().DriveSearchForm
 

@@ -35,23 +35,23 @@ Public NotInheritable Class AddPlaylistForm
             End If
             ' The menu is rebuilt from the Playlists folder, so it lists what is on disk.
             ' Playlists come first, then the create and delete items.
-            Form1.Pl.MenuItems.Clear()
+            Form1.PlaylistMenu.MenuItems.Clear()
             Dim D As String
             For Each D In Directory.GetFiles(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists")
                 If FileIO.FileSystem.GetFileInfo(D).Extension = ".PLXD" Then
                     ' The name goes into sam before cloning so the copy carries it. Only an exact,
                     ' case-sensitive ".PLXD" extension is listed.
-                    Form1.sam.Text = FileIO.FileSystem.GetName(D).Replace(FileIO.FileSystem.GetFileInfo(D).Extension, "")
+                    Form1.PlaylistMenuItem.Text = FileIO.FileSystem.GetName(D).Replace(FileIO.FileSystem.GetFileInfo(D).Extension, "")
                     Dim LL As New MenuItem
-                    LL = Form1.sam.CloneMenu
-                    Form1.Pl.MenuItems.Add(LL)
+                    LL = Form1.PlaylistMenuItem.CloneMenu
+                    Form1.PlaylistMenu.MenuItems.Add(LL)
                 End If
             Next
 
-            Form1.Pl.MenuItems.Add("-")
-            Form1.Pl.MenuItems.Add(Form1.cap)
-            Form1.Pl.MenuItems.Add("-")
-            Form1.Pl.MenuItems.Add(Form1.dap)
+            Form1.PlaylistMenu.MenuItems.Add("-")
+            Form1.PlaylistMenu.MenuItems.Add(Form1.NewPlaylistMenuItem)
+            Form1.PlaylistMenu.MenuItems.Add("-")
+            Form1.PlaylistMenu.MenuItems.Add(Form1.DeletePlaylistMenuItem)
             Close()
         ElseIf TextBox1.Text = "" Then
             MsgBox("Please enter a name.", MsgBoxStyle.Information, "Flash Manager")

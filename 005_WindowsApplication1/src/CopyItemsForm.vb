@@ -66,7 +66,7 @@ Public NotInheritable Class CopyItemsForm
         For Each pla In Directory.GetFiles(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists")
             ' The playlist open in Form1 and any file without the .PLXD extension are left
             ' out.
-            If GetName(pla).Replace(GetFileInfo(pla).Extension, "") <> My.Forms.Form1.Plas.Text And GetFileInfo(pla).Extension = ".PLXD" Then
+            If GetName(pla).Replace(GetFileInfo(pla).Extension, "") <> My.Forms.Form1.PlaylistButton.Text And GetFileInfo(pla).Extension = ".PLXD" Then
                 ListBox1.Items.Add(GetName(pla).Replace(GetFileInfo(pla).Extension, ""))
             End If
         Next

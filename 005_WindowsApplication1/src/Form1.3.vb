@@ -91,7 +91,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub toos5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toos5.Click
+    Private Sub PlaylistsMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaylistsMenu.Click
 
     End Sub
 
@@ -99,11 +99,11 @@ Partial Public Class Form1
     ''' <summary>
     ''' Passes only the clicked item's text.
     ''' </summary>
-    Private Sub toos5_ItemClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles toos5.ItemClicked
-        plbb_DropDownItemClicked(e.ClickedItem.Text)
+    Private Sub PlaylistsMenu_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles PlaylistsMenu.ItemClicked
+        LoadPlaylist(e.ClickedItem.Text)
     End Sub
 
-    Private Sub to1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles to1.Click, cap.Click
+    Private Sub NewPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewPlaylistToolStripMenuItem.Click, NewPlaylistMenuItem.Click
         ' Closing first keeps ShowDialog from being called on a form that is already open.
         AddPlaylistForm.Close()
         If AddPlaylistForm.ShowDialog = DialogResult.OK Then
@@ -111,7 +111,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub to2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles to2.Click, dap.Click
+    Private Sub DeletePlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeletePlaylistToolStripMenuItem.Click, DeletePlaylistMenuItem.Click
 
         PlaylistDeleteForm.Close()
         If PlaylistDeleteForm.ShowDialog = DialogResult.OK Then
@@ -119,7 +119,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub OpenFilesLocationsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l0.Click
+    Private Sub OpenFilesLocationsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFilesLocationsToolStripMenuItem.Click
         If ListView1.SelectedItems.Count = 0 Then
             MsgBox("Please select an item.", MsgBoxStyle.Information, "Flash Manager")
             Exit Sub
@@ -131,7 +131,7 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub ArrangeThePlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l5.Click
+    Private Sub ArrangeInASeparateWindowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArrangeInASeparateWindowToolStripMenuItem.Click
 
         PARP.Close()
         ' Reopens the window instead of bringing an open one forward.
@@ -139,8 +139,8 @@ Partial Public Class Form1
     End Sub
 
 
-#Region "CopyToolStripMenuItem_Click"
-    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l2.Click
+#Region "CopyToFolderToolStripMenuItem_Click"
+    Private Sub CopyToFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToFolderToolStripMenuItem.Click
         ' Any failure ends the loop with its message, and later items are not copied.
         Try
 
@@ -177,7 +177,7 @@ Partial Public Class Form1
 #End Region
 
 
-    Private Sub CopyToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l3.Click
+    Private Sub CopyToPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToPlaylistToolStripMenuItem.Click
 
         If ListView1.SelectedItems.Count = 0 Then
             MsgBox("Please select an item.", MsgBoxStyle.Information, "Flash Manager")
@@ -190,7 +190,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub MoveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles l4.Click
+    Private Sub MoveToPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MoveToPlaylistToolStripMenuItem.Click
         If ListView1.SelectedItems.Count = 0 Then
             MsgBox("Please select an item.", MsgBoxStyle.Information, "Flash Manager")
             Exit Sub
@@ -210,11 +210,11 @@ Partial Public Class Form1
             Panel10.Visible = True
             Timer3.Enabled = True
         End If
-        ' _cursorHidden follows Panel10.Visible, and Hide or Show runs only when that changes, so
+        ' _cursorShown follows Panel10.Visible, and Hide or Show runs only when that changes, so
         ' the two calls stay paired.
-        If _cursorHidden <> Panel10.Visible Then
-            _cursorHidden = Panel10.Visible
-            Select Case _cursorHidden
+        If _cursorShown <> Panel10.Visible Then
+            _cursorShown = Panel10.Visible
+            Select Case _cursorShown
                 Case False
                     Cursor.Hide()
                 Case True

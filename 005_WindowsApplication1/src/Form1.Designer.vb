@@ -7,7 +7,7 @@ Partial Class Form1
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
-        Me.Funtional = New System.Windows.Forms.Timer(Me.components)
+        Me.RunnerTimer = New System.Windows.Forms.Timer(Me.components)
         Me.RightP = New System.Windows.Forms.Panel()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Panel7 = New System.Windows.Forms.Panel()
@@ -24,10 +24,10 @@ Partial Class Form1
         Me.Timer5 = New System.Windows.Forms.Timer(Me.components)
         Me.FlashOCX = New AxShockwaveFlashObjects.AxShockwaveFlash()
         Me.Panel10 = New System.Windows.Forms.Panel()
-        Me.b1 = New System.Windows.Forms.Panel()
-        Me.b3 = New System.Windows.Forms.Panel()
-        Me.b2 = New System.Windows.Forms.Panel()
-        Me.b4 = New System.Windows.Forms.Panel()
+        Me.TopBorder = New System.Windows.Forms.Panel()
+        Me.BottomBorder = New System.Windows.Forms.Panel()
+        Me.RightBorder = New System.Windows.Forms.Panel()
+        Me.LeftBorder = New System.Windows.Forms.Panel()
         Me.Panel16 = New System.Windows.Forms.Panel()
         Me.Panel13 = New System.Windows.Forms.Panel()
         Me.Panel12 = New System.Windows.Forms.Panel()
@@ -39,15 +39,15 @@ Partial Class Form1
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Panel18 = New System.Windows.Forms.Panel()
         Me.Panel19 = New System.Windows.Forms.Panel()
-        Me.Plas = New System.Windows.Forms.Button()
+        Me.PlaylistButton = New System.Windows.Forms.Button()
         Me.Panel9 = New System.Windows.Forms.Panel()
         Me.Panel20 = New System.Windows.Forms.Panel()
         Me.Panel21 = New System.Windows.Forms.Panel()
         Me.ContextMenu3 = New System.Windows.Forms.ContextMenu()
-        Me.cap = New System.Windows.Forms.MenuItem()
-        Me.dap = New System.Windows.Forms.MenuItem()
-        Me.Pl = New System.Windows.Forms.ContextMenu()
-        Me.sam = New System.Windows.Forms.MenuItem()
+        Me.NewPlaylistMenuItem = New System.Windows.Forms.MenuItem()
+        Me.DeletePlaylistMenuItem = New System.Windows.Forms.MenuItem()
+        Me.PlaylistMenu = New System.Windows.Forms.ContextMenu()
+        Me.PlaylistMenuItem = New System.Windows.Forms.MenuItem()
         Me.sapa = New System.Windows.Forms.MenuItem()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
@@ -81,32 +81,32 @@ Partial Class Form1
         Me.Showtime = New System.Windows.Forms.Panel()
         Me.showtext = New System.Windows.Forms.Label()
         Me.Panel22 = New System.Windows.Forms.Panel()
-        Me.s1 = New System.Windows.Forms.Panel()
-        Me.s2 = New System.Windows.Forms.Panel()
+        Me.BottomRightGrip = New System.Windows.Forms.Panel()
+        Me.BottomLeftGrip = New System.Windows.Forms.Panel()
         Me.MenuItem82 = New System.Windows.Forms.MenuItem()
-        Me.toos = New System.Windows.Forms.ToolStripDropDownMenu()
-        Me.t1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FileMenu = New System.Windows.Forms.ToolStripDropDownMenu()
+        Me.PlaylistsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.t2 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.t3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PlaylistFilesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AddToThePlaylistToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripSeparator()
         Me.t4 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripSeparator()
         Me.t5 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.toos2 = New System.Windows.Forms.ToolStripDropDownMenu()
-        Me.c1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ViewMenu = New System.Windows.Forms.ToolStripDropDownMenu()
+        Me.FullScreenModeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.c2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PlayAsSequenceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItem28 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripMenuItem7 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
-        Me.c4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SmoothVideoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.v1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.v2 = New System.Windows.Forms.ToolStripMenuItem()
         Me.v3 = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItem14 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.dddd = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AlignModeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.k1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.k2 = New System.Windows.Forms.ToolStripMenuItem()
         Me.k3 = New System.Windows.Forms.ToolStripMenuItem()
@@ -122,7 +122,7 @@ Partial Class Form1
         Me.g7 = New System.Windows.Forms.ToolStripMenuItem()
         Me.g8 = New System.Windows.Forms.ToolStripMenuItem()
         Me.g9 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.toos3 = New System.Windows.Forms.ToolStripDropDownMenu()
+        Me.ToolsMenu = New System.Windows.Forms.ToolStripDropDownMenu()
         Me.FlashGalleryMakerToexeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ComputerDrivesSearcherToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TemporaryInternetFilesSearcherToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -133,7 +133,7 @@ Partial Class Form1
         Me.TakingAScreenshotTojpegToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
         Me.ScreenSaverMakerToscrToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.toos4 = New System.Windows.Forms.ToolStripDropDownMenu()
+        Me.MoreMenu = New System.Windows.Forms.ToolStripDropDownMenu()
         Me.ToolStripMenuItem10 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem12 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripMenuItem11 = New System.Windows.Forms.ToolStripMenuItem()
@@ -146,24 +146,24 @@ Partial Class Form1
         Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.toop = New System.Windows.Forms.ToolStripDropDownMenu()
+        Me.PlaylistFilesMenu = New System.Windows.Forms.ToolStripDropDownMenu()
         Me.to0 = New System.Windows.Forms.ToolStripSeparator()
-        Me.to1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.to2 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.toos5 = New System.Windows.Forms.ToolStripDropDownMenu()
-        Me.toos6 = New System.Windows.Forms.ToolStripDropDownMenu()
+        Me.NewPlaylistToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DeletePlaylistToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PlaylistsMenu = New System.Windows.Forms.ToolStripDropDownMenu()
+        Me.AddToPlaylistMenu = New System.Windows.Forms.ToolStripDropDownMenu()
         Me.AddNowPlayingFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddFilesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.toos7 = New System.Windows.Forms.ToolStripDropDownMenu()
-        Me.l6 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PlaylistItemMenu = New System.Windows.Forms.ToolStripDropDownMenu()
+        Me.ArrangeThePlaylistToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripSeparator()
-        Me.l0 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.l9 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenFilesLocationsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RemoveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem8 = New System.Windows.Forms.ToolStripSeparator()
-        Me.l5 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.l2 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.l3 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.l4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ArrangeInASeparateWindowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopyToFolderToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopyToPlaylistToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MoveToPlaylistToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Timer3 = New System.Windows.Forms.Timer(Me.components)
         Me.ToolStripMenuItem9 = New System.Windows.Forms.ToolStripMenuItem()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -174,14 +174,14 @@ Partial Class Form1
         Me.Panel19.SuspendLayout()
         Me.SeekLn.SuspendLayout()
         Me.Showtime.SuspendLayout()
-        Me.toos.SuspendLayout()
-        Me.toos2.SuspendLayout()
-        Me.toos3.SuspendLayout()
-        Me.toos4.SuspendLayout()
-        Me.toos5.SuspendLayout()
-        Me.toos6.SuspendLayout()
-        Me.toos7.SuspendLayout()
-        Me.toop.SuspendLayout()
+        Me.FileMenu.SuspendLayout()
+        Me.ViewMenu.SuspendLayout()
+        Me.ToolsMenu.SuspendLayout()
+        Me.MoreMenu.SuspendLayout()
+        Me.PlaylistsMenu.SuspendLayout()
+        Me.AddToPlaylistMenu.SuspendLayout()
+        Me.PlaylistItemMenu.SuspendLayout()
+        Me.PlaylistFilesMenu.SuspendLayout()
         Me.ToolStripDropDownMenu1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -191,15 +191,15 @@ Partial Class Form1
         Me.ImageList1.ImageSize = New System.Drawing.Size(1, 16)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         '
-        'Funtional
+        'RunnerTimer
         '
-        Me.Funtional.Enabled = True
-        Me.Funtional.Interval = 500
+        Me.RunnerTimer.Enabled = True
+        Me.RunnerTimer.Interval = 500
         '
         'RightP
         '
         Me.RightP.Controls.Add(Me.ListView1)
-        Me.RightP.Controls.Add(Me.Plas)
+        Me.RightP.Controls.Add(Me.PlaylistButton)
         Me.RightP.Controls.Add(Me.Panel19)
         Me.RightP.Controls.Add(Me.Panel18)
         Me.RightP.Controls.Add(Me.Panel2)
@@ -333,33 +333,33 @@ Partial Class Form1
         Me.Panel10.TabIndex = 1
         Me.Panel10.Name = "Panel10"
         '
-        'b1
+        'TopBorder
         '
-        Me.b1.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.b1.Dock = System.Windows.Forms.DockStyle.Top
-        Me.b1.Size = New System.Drawing.Size(900, 2)
-        Me.b1.Name = "b1"
+        Me.TopBorder.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.TopBorder.Dock = System.Windows.Forms.DockStyle.Top
+        Me.TopBorder.Size = New System.Drawing.Size(900, 2)
+        Me.TopBorder.Name = "TopBorder"
         '
-        'b3
+        'BottomBorder
         '
-        Me.b3.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.b3.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.b3.Size = New System.Drawing.Size(900, 2)
-        Me.b3.Name = "b3"
+        Me.BottomBorder.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.BottomBorder.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BottomBorder.Size = New System.Drawing.Size(900, 2)
+        Me.BottomBorder.Name = "BottomBorder"
         '
-        'b2
+        'RightBorder
         '
-        Me.b2.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.b2.Dock = System.Windows.Forms.DockStyle.Right
-        Me.b2.Size = New System.Drawing.Size(2, 556)
-        Me.b2.Name = "b2"
+        Me.RightBorder.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.RightBorder.Dock = System.Windows.Forms.DockStyle.Right
+        Me.RightBorder.Size = New System.Drawing.Size(2, 556)
+        Me.RightBorder.Name = "RightBorder"
         '
-        'b4
+        'LeftBorder
         '
-        Me.b4.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.b4.Dock = System.Windows.Forms.DockStyle.Left
-        Me.b4.Size = New System.Drawing.Size(2, 556)
-        Me.b4.Name = "b4"
+        Me.LeftBorder.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.LeftBorder.Dock = System.Windows.Forms.DockStyle.Left
+        Me.LeftBorder.Size = New System.Drawing.Size(2, 556)
+        Me.LeftBorder.Name = "LeftBorder"
         '
         'Panel16
         '
@@ -458,17 +458,17 @@ Partial Class Form1
         Me.Panel19.TabIndex = 2
         Me.Panel19.Name = "Panel19"
         '
-        'Plas
+        'PlaylistButton
         '
-        Me.Plas.Dock = System.Windows.Forms.DockStyle.Top
-        Me.Plas.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Plas.Location = New System.Drawing.Point(0, 0)
-        Me.Plas.Size = New System.Drawing.Size(193, 26)
-        Me.Plas.TabIndex = 0
-        Me.Plas.Text = "Select A Playlist"
-        Me.Plas.UseVisualStyleBackColor = True
-        Me.Plas.Name = "Plas"
-        Me.ToolTip1.SetToolTip(Me.Plas, "Choose, create or delete a playlist")
+        Me.PlaylistButton.Dock = System.Windows.Forms.DockStyle.Top
+        Me.PlaylistButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.PlaylistButton.Location = New System.Drawing.Point(0, 0)
+        Me.PlaylistButton.Size = New System.Drawing.Size(193, 26)
+        Me.PlaylistButton.TabIndex = 0
+        Me.PlaylistButton.Text = "Select A Playlist"
+        Me.PlaylistButton.UseVisualStyleBackColor = True
+        Me.PlaylistButton.Name = "PlaylistButton"
+        Me.ToolTip1.SetToolTip(Me.PlaylistButton, "Choose, create or delete a playlist")
         '
         'Panel9
         '
@@ -493,26 +493,26 @@ Partial Class Form1
         '
         'ContextMenu3
         '
-        Me.ContextMenu3.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.sam, Me.sapa, Me.MenuItem82})
+        Me.ContextMenu3.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.PlaylistMenuItem, Me.sapa, Me.MenuItem82})
         '
-        'cap
+        'NewPlaylistMenuItem
         '
-        Me.cap.Index = 0
-        Me.cap.Text = "New Playlist..."
+        Me.NewPlaylistMenuItem.Index = 0
+        Me.NewPlaylistMenuItem.Text = "New Playlist..."
         '
-        'dap
+        'DeletePlaylistMenuItem
         '
-        Me.dap.Index = 1
-        Me.dap.Text = "Delete Playlist..."
+        Me.DeletePlaylistMenuItem.Index = 1
+        Me.DeletePlaylistMenuItem.Text = "Delete Playlist..."
         '
-        'Pl
+        'PlaylistMenu
         '
-        Me.Pl.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.cap, Me.dap})
+        Me.PlaylistMenu.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.NewPlaylistMenuItem, Me.DeletePlaylistMenuItem})
         '
-        'sam
+        'PlaylistMenuItem
         '
-        Me.sam.Index = 0
-        Me.sam.Text = "Playlist"
+        Me.PlaylistMenuItem.Index = 0
+        Me.PlaylistMenuItem.Text = "Playlist"
         '
         'sapa
         '
@@ -800,55 +800,55 @@ Partial Class Form1
         Me.Panel22.Visible = False
         Me.Panel22.Name = "Panel22"
         '
-        's1
+        'BottomRightGrip
         '
-        Me.s1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.s1.BackgroundImage = Global.WindowsApplication1.My.Resources.Resources.siZe2
-        Me.s1.Cursor = System.Windows.Forms.Cursors.SizeNWSE
-        Me.s1.Location = New System.Drawing.Point(885, 545)
-        Me.s1.Size = New System.Drawing.Size(13, 13)
-        Me.s1.Name = "s1"
+        Me.BottomRightGrip.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.BottomRightGrip.BackgroundImage = Global.WindowsApplication1.My.Resources.Resources.siZe2
+        Me.BottomRightGrip.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.BottomRightGrip.Location = New System.Drawing.Point(885, 545)
+        Me.BottomRightGrip.Size = New System.Drawing.Size(13, 13)
+        Me.BottomRightGrip.Name = "BottomRightGrip"
         '
-        's2
+        'BottomLeftGrip
         '
-        Me.s2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.s2.BackgroundImage = Global.WindowsApplication1.My.Resources.Resources.siZe2___Copy
-        Me.s2.Cursor = System.Windows.Forms.Cursors.SizeNESW
-        Me.s2.Location = New System.Drawing.Point(2, 545)
-        Me.s2.Size = New System.Drawing.Size(13, 13)
-        Me.s2.Name = "s2"
+        Me.BottomLeftGrip.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.BottomLeftGrip.BackgroundImage = Global.WindowsApplication1.My.Resources.Resources.siZe2___Copy
+        Me.BottomLeftGrip.Cursor = System.Windows.Forms.Cursors.SizeNESW
+        Me.BottomLeftGrip.Location = New System.Drawing.Point(2, 545)
+        Me.BottomLeftGrip.Size = New System.Drawing.Size(13, 13)
+        Me.BottomLeftGrip.Name = "BottomLeftGrip"
         '
         'MenuItem82
         '
         Me.MenuItem82.Index = 2
         Me.MenuItem82.Visible = False
         '
-        'toos
+        'FileMenu
         '
-        Me.toos.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.t1, Me.ToolStripMenuItem1, Me.t2, Me.t3, Me.ToolStripMenuItem2, Me.t4, Me.ToolStripMenuItem3, Me.t5})
-        Me.toos.Name = "toos"
+        Me.FileMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PlaylistsToolStripMenuItem, Me.ToolStripMenuItem1, Me.PlaylistFilesToolStripMenuItem, Me.AddToThePlaylistToolStripMenuItem, Me.ToolStripMenuItem2, Me.t4, Me.ToolStripMenuItem3, Me.t5})
+        Me.FileMenu.Name = "FileMenu"
         '
-        't1
+        'PlaylistsToolStripMenuItem
         '
-        Me.t1.Text = "Playlists"
-        Me.t1.DropDown = Me.toos5
-        Me.t1.Name = "t1"
+        Me.PlaylistsToolStripMenuItem.Text = "Playlists"
+        Me.PlaylistsToolStripMenuItem.DropDown = Me.PlaylistsMenu
+        Me.PlaylistsToolStripMenuItem.Name = "PlaylistsToolStripMenuItem"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
         '
-        't2
+        'PlaylistFilesToolStripMenuItem
         '
-        Me.t2.Text = "Playlist Files"
-        Me.t2.DropDown = Me.toop
-        Me.t2.Name = "t2"
+        Me.PlaylistFilesToolStripMenuItem.Text = "Playlist Files"
+        Me.PlaylistFilesToolStripMenuItem.DropDown = Me.PlaylistFilesMenu
+        Me.PlaylistFilesToolStripMenuItem.Name = "PlaylistFilesToolStripMenuItem"
         '
-        't3
+        'AddToThePlaylistToolStripMenuItem
         '
-        Me.t3.Text = "Add To The Playlist"
-        Me.t3.DropDown = Me.toos6
-        Me.t3.Name = "t3"
+        Me.AddToThePlaylistToolStripMenuItem.Text = "Add To The Playlist"
+        Me.AddToThePlaylistToolStripMenuItem.DropDown = Me.AddToPlaylistMenu
+        Me.AddToThePlaylistToolStripMenuItem.Name = "AddToThePlaylistToolStripMenuItem"
         '
         'ToolStripMenuItem2
         '
@@ -869,24 +869,24 @@ Partial Class Form1
         Me.t5.Visible = False
         Me.t5.Name = "t5"
         '
-        'toos2
+        'ViewMenu
         '
-        Me.toos2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.c1, Me.ToolStripSeparator1, Me.c2, Me.MenuItem28, Me.ToolStripSeparator2, Me.ToolStripMenuItem7, Me.c4, Me.ToolStripSeparator3, Me.MenuItem14, Me.dddd})
-        Me.toos2.Name = "toos2"
+        Me.ViewMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FullScreenModeToolStripMenuItem, Me.ToolStripSeparator1, Me.PlayAsSequenceToolStripMenuItem, Me.MenuItem28, Me.ToolStripSeparator2, Me.ToolStripMenuItem7, Me.SmoothVideoToolStripMenuItem, Me.ToolStripSeparator3, Me.MenuItem14, Me.AlignModeToolStripMenuItem})
+        Me.ViewMenu.Name = "ViewMenu"
         '
-        'c1
+        'FullScreenModeToolStripMenuItem
         '
-        Me.c1.Text = "Full Screen Mode"
-        Me.c1.Name = "c1"
+        Me.FullScreenModeToolStripMenuItem.Text = "Full Screen Mode"
+        Me.FullScreenModeToolStripMenuItem.Name = "FullScreenModeToolStripMenuItem"
         '
         'ToolStripSeparator1
         '
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         '
-        'c2
+        'PlayAsSequenceToolStripMenuItem
         '
-        Me.c2.Text = "Play As Sequence"
-        Me.c2.Name = "c2"
+        Me.PlayAsSequenceToolStripMenuItem.Text = "Play As Sequence"
+        Me.PlayAsSequenceToolStripMenuItem.Name = "PlayAsSequenceToolStripMenuItem"
         '
         'MenuItem28
         '
@@ -909,10 +909,10 @@ Partial Class Form1
         '
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
         '
-        'c4
+        'SmoothVideoToolStripMenuItem
         '
-        Me.c4.Text = "Smooth Video"
-        Me.c4.Name = "c4"
+        Me.SmoothVideoToolStripMenuItem.Text = "Smooth Video"
+        Me.SmoothVideoToolStripMenuItem.Name = "SmoothVideoToolStripMenuItem"
         '
         'v1
         '
@@ -937,11 +937,11 @@ Partial Class Form1
         Me.MenuItem14.Text = "Scale Mode"
         Me.MenuItem14.Name = "MenuItem14"
         '
-        'dddd
+        'AlignModeToolStripMenuItem
         '
-        Me.dddd.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.g0, Me.g1, Me.g2, Me.g3, Me.g4, Me.g5, Me.g6, Me.g7, Me.g8, Me.g9})
-        Me.dddd.Text = "Align Mode"
-        Me.dddd.Name = "dddd"
+        Me.AlignModeToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.g0, Me.g1, Me.g2, Me.g3, Me.g4, Me.g5, Me.g6, Me.g7, Me.g8, Me.g9})
+        Me.AlignModeToolStripMenuItem.Text = "Align Mode"
+        Me.AlignModeToolStripMenuItem.Name = "AlignModeToolStripMenuItem"
         '
         'k1
         '
@@ -1022,10 +1022,10 @@ Partial Class Form1
         Me.g9.Text = "BottomRight"
         Me.g9.Name = "g9"
         '
-        'toos3
+        'ToolsMenu
         '
-        Me.toos3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ComputerDrivesSearcherToolStripMenuItem, Me.TemporaryInternetFilesSearcherToolStripMenuItem, Me.ToolStripSeparator4, Me.FlashFilesDownloaderToolStripMenuItem, Me.ToolStripSeparator5, Me.ToolStripMenuItem9, Me.FlashGalleryMakerToexeToolStripMenuItem, Me.ScreenSaverMakerToscrToolStripMenuItem, Me.ToolStripSeparator6, Me.TakingAScreenshotTojpegToolStripMenuItem, Me.ToolStripSeparator7, Me.ToolStripMenuItem4})
-        Me.toos3.Name = "toos3"
+        Me.ToolsMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ComputerDrivesSearcherToolStripMenuItem, Me.TemporaryInternetFilesSearcherToolStripMenuItem, Me.ToolStripSeparator4, Me.FlashFilesDownloaderToolStripMenuItem, Me.ToolStripSeparator5, Me.ToolStripMenuItem9, Me.FlashGalleryMakerToexeToolStripMenuItem, Me.ScreenSaverMakerToscrToolStripMenuItem, Me.ToolStripSeparator6, Me.TakingAScreenshotTojpegToolStripMenuItem, Me.ToolStripSeparator7, Me.ToolStripMenuItem4})
+        Me.ToolsMenu.Name = "ToolsMenu"
         '
         'FlashGalleryMakerToexeToolStripMenuItem
         '
@@ -1073,10 +1073,10 @@ Partial Class Form1
         Me.ScreenSaverMakerToscrToolStripMenuItem.Text = "Screen Saver Maker (to .scr)"
         Me.ScreenSaverMakerToscrToolStripMenuItem.Name = "ScreenSaverMakerToscrToolStripMenuItem"
         '
-        'toos4
+        'MoreMenu
         '
-        Me.toos4.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem10, Me.ToolStripMenuItem12, Me.ToolStripMenuItem11})
-        Me.toos4.Name = "toos4"
+        Me.MoreMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem10, Me.ToolStripMenuItem12, Me.ToolStripMenuItem11})
+        Me.MoreMenu.Name = "MoreMenu"
         '
         'ToolStripMenuItem10
         '
@@ -1180,33 +1180,33 @@ Partial Class Form1
         Me.ToolStripMenuItem5.Text = "Export Playlists..."
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
         '
-        'toop
+        'PlaylistFilesMenu
         '
-        Me.toop.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.to1, Me.to2, Me.to0, Me.ToolStripMenuItem5})
-        Me.toop.Name = "toop"
+        Me.PlaylistFilesMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewPlaylistToolStripMenuItem, Me.DeletePlaylistToolStripMenuItem, Me.to0, Me.ToolStripMenuItem5})
+        Me.PlaylistFilesMenu.Name = "PlaylistFilesMenu"
         '
         'to0
         '
         Me.to0.Name = "to0"
         '
-        'to1
+        'NewPlaylistToolStripMenuItem
         '
-        Me.to1.Text = "New Playlist..."
-        Me.to1.Name = "to1"
+        Me.NewPlaylistToolStripMenuItem.Text = "New Playlist..."
+        Me.NewPlaylistToolStripMenuItem.Name = "NewPlaylistToolStripMenuItem"
         '
-        'to2
+        'DeletePlaylistToolStripMenuItem
         '
-        Me.to2.Text = "Delete Playlist..."
-        Me.to2.Name = "to2"
+        Me.DeletePlaylistToolStripMenuItem.Text = "Delete Playlist..."
+        Me.DeletePlaylistToolStripMenuItem.Name = "DeletePlaylistToolStripMenuItem"
         '
-        'toos5
+        'PlaylistsMenu
         '
-        Me.toos5.Name = "toos5"
+        Me.PlaylistsMenu.Name = "PlaylistsMenu"
         '
-        'toos6
+        'AddToPlaylistMenu
         '
-        Me.toos6.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddNowPlayingFileToolStripMenuItem, Me.AddFilesToolStripMenuItem})
-        Me.toos6.Name = "toos6"
+        Me.AddToPlaylistMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddNowPlayingFileToolStripMenuItem, Me.AddFilesToolStripMenuItem})
+        Me.AddToPlaylistMenu.Name = "AddToPlaylistMenu"
         '
         'AddNowPlayingFileToolStripMenuItem
         '
@@ -1218,53 +1218,53 @@ Partial Class Form1
         Me.AddFilesToolStripMenuItem.Text = "Add Files..."
         Me.AddFilesToolStripMenuItem.Name = "AddFilesToolStripMenuItem"
         '
-        'toos7
+        'PlaylistItemMenu
         '
-        Me.toos7.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.l6, Me.l5, Me.ToolStripMenuItem6, Me.l0, Me.l9, Me.ToolStripMenuItem8, Me.l2, Me.l3, Me.l4})
-        Me.toos7.Name = "toos7"
+        Me.PlaylistItemMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArrangeThePlaylistToolStripMenuItem, Me.ArrangeInASeparateWindowToolStripMenuItem, Me.ToolStripMenuItem6, Me.OpenFilesLocationsToolStripMenuItem, Me.RemoveToolStripMenuItem, Me.ToolStripMenuItem8, Me.CopyToFolderToolStripMenuItem, Me.CopyToPlaylistToolStripMenuItem, Me.MoveToPlaylistToolStripMenuItem})
+        Me.PlaylistItemMenu.Name = "PlaylistItemMenu"
         '
-        'l6
+        'ArrangeThePlaylistToolStripMenuItem
         '
-        Me.l6.Text = "Arrange The Playlist..."
-        Me.l6.Name = "l6"
+        Me.ArrangeThePlaylistToolStripMenuItem.Text = "Arrange The Playlist..."
+        Me.ArrangeThePlaylistToolStripMenuItem.Name = "ArrangeThePlaylistToolStripMenuItem"
         '
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
         '
-        'l0
+        'OpenFilesLocationsToolStripMenuItem
         '
-        Me.l0.Text = "Open The Files' Location"
-        Me.l0.Name = "l0"
+        Me.OpenFilesLocationsToolStripMenuItem.Text = "Open The Files' Location"
+        Me.OpenFilesLocationsToolStripMenuItem.Name = "OpenFilesLocationsToolStripMenuItem"
         '
-        'l9
+        'RemoveToolStripMenuItem
         '
-        Me.l9.Text = "Remove"
-        Me.l9.Name = "l9"
+        Me.RemoveToolStripMenuItem.Text = "Remove"
+        Me.RemoveToolStripMenuItem.Name = "RemoveToolStripMenuItem"
         '
         'ToolStripMenuItem8
         '
         Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
         '
-        'l5
+        'ArrangeInASeparateWindowToolStripMenuItem
         '
-        Me.l5.Text = "Arrange In A Separate Window..."
-        Me.l5.Name = "l5"
+        Me.ArrangeInASeparateWindowToolStripMenuItem.Text = "Arrange In A Separate Window..."
+        Me.ArrangeInASeparateWindowToolStripMenuItem.Name = "ArrangeInASeparateWindowToolStripMenuItem"
         '
-        'l2
+        'CopyToFolderToolStripMenuItem
         '
-        Me.l2.Text = "Copy The Files To A Folder..."
-        Me.l2.Name = "l2"
+        Me.CopyToFolderToolStripMenuItem.Text = "Copy The Files To A Folder..."
+        Me.CopyToFolderToolStripMenuItem.Name = "CopyToFolderToolStripMenuItem"
         '
-        'l3
+        'CopyToPlaylistToolStripMenuItem
         '
-        Me.l3.Text = "Copy To Another Playlist..."
-        Me.l3.Name = "l3"
+        Me.CopyToPlaylistToolStripMenuItem.Text = "Copy To Another Playlist..."
+        Me.CopyToPlaylistToolStripMenuItem.Name = "CopyToPlaylistToolStripMenuItem"
         '
-        'l4
+        'MoveToPlaylistToolStripMenuItem
         '
-        Me.l4.Text = "Move To Another Playlist..."
-        Me.l4.Name = "l4"
+        Me.MoveToPlaylistToolStripMenuItem.Text = "Move To Another Playlist..."
+        Me.MoveToPlaylistToolStripMenuItem.Name = "MoveToPlaylistToolStripMenuItem"
         '
         'Timer3
         '
@@ -1298,12 +1298,12 @@ Partial Class Form1
         Me.Controls.Add(Me.RightP)
         Me.Controls.Add(Me.Panel10)
         Me.Controls.Add(Me.Panel16)
-        Me.Controls.Add(Me.s1)
-        Me.Controls.Add(Me.s2)
-        Me.Controls.Add(Me.b1)
-        Me.Controls.Add(Me.b2)
-        Me.Controls.Add(Me.b3)
-        Me.Controls.Add(Me.b4)
+        Me.Controls.Add(Me.BottomRightGrip)
+        Me.Controls.Add(Me.BottomLeftGrip)
+        Me.Controls.Add(Me.TopBorder)
+        Me.Controls.Add(Me.RightBorder)
+        Me.Controls.Add(Me.BottomBorder)
+        Me.Controls.Add(Me.LeftBorder)
         Me.Controls.Add(Me.ToolStrip2)
         Me.Controls.Add(Me.Panel7)
         Me.Controls.Add(Me.Panel9)
@@ -1324,14 +1324,14 @@ Partial Class Form1
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Flash Player"
         CType(Me.FlashOCX, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.toos.ResumeLayout(False)
-        Me.toos2.ResumeLayout(False)
-        Me.toos3.ResumeLayout(False)
-        Me.toos4.ResumeLayout(False)
-        Me.toos5.ResumeLayout(False)
-        Me.toos6.ResumeLayout(False)
-        Me.toos7.ResumeLayout(False)
-        Me.toop.ResumeLayout(False)
+        Me.FileMenu.ResumeLayout(False)
+        Me.ViewMenu.ResumeLayout(False)
+        Me.ToolsMenu.ResumeLayout(False)
+        Me.MoreMenu.ResumeLayout(False)
+        Me.PlaylistsMenu.ResumeLayout(False)
+        Me.AddToPlaylistMenu.ResumeLayout(False)
+        Me.PlaylistItemMenu.ResumeLayout(False)
+        Me.PlaylistFilesMenu.ResumeLayout(False)
         Me.ToolStripDropDownMenu1.ResumeLayout(False)
         Me.RightP.ResumeLayout(False)
         Me.RightP.PerformLayout()

@@ -42,7 +42,7 @@ Partial Class Form1
     ''' These are Windows Forms timers, so Tick runs on the UI thread. Handlers may touch controls
     ''' directly, but a long handler freezes the form and delays the next tick.
     ''' </summary>
-    Friend WithEvents Funtional As System.Windows.Forms.Timer
+    Friend WithEvents RunnerTimer As System.Windows.Forms.Timer
     Friend WithEvents RightP As System.Windows.Forms.Panel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel7 As System.Windows.Forms.Panel
@@ -63,10 +63,10 @@ Partial Class Form1
     ''' </summary>
     Friend WithEvents FlashOCX As AxShockwaveFlashObjects.AxShockwaveFlash
     Friend WithEvents Panel10 As System.Windows.Forms.Panel
-    Friend WithEvents b1 As System.Windows.Forms.Panel
-    Friend WithEvents b3 As System.Windows.Forms.Panel
-    Friend WithEvents b2 As System.Windows.Forms.Panel
-    Friend WithEvents b4 As System.Windows.Forms.Panel
+    Friend WithEvents TopBorder As System.Windows.Forms.Panel
+    Friend WithEvents BottomBorder As System.Windows.Forms.Panel
+    Friend WithEvents RightBorder As System.Windows.Forms.Panel
+    Friend WithEvents LeftBorder As System.Windows.Forms.Panel
     Friend WithEvents Panel16 As System.Windows.Forms.Panel
     Friend WithEvents Panel13 As System.Windows.Forms.Panel
     Friend WithEvents Panel12 As System.Windows.Forms.Panel
@@ -78,7 +78,7 @@ Partial Class Form1
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Panel18 As System.Windows.Forms.Panel
     Friend WithEvents Panel19 As System.Windows.Forms.Panel
-    Friend WithEvents Plas As System.Windows.Forms.Button
+    Friend WithEvents PlaylistButton As System.Windows.Forms.Button
     Friend WithEvents Panel9 As System.Windows.Forms.Panel
     Friend WithEvents Panel20 As System.Windows.Forms.Panel
     Friend WithEvents Panel21 As System.Windows.Forms.Panel
@@ -87,10 +87,10 @@ Partial Class Form1
     ''' items. An item of one kind cannot be placed in a menu of the other.
     ''' </summary>
     Friend WithEvents ContextMenu3 As System.Windows.Forms.ContextMenu
-    Friend WithEvents cap As System.Windows.Forms.MenuItem
-    Friend WithEvents dap As System.Windows.Forms.MenuItem
-    Friend WithEvents Pl As System.Windows.Forms.ContextMenu
-    Friend WithEvents sam As System.Windows.Forms.MenuItem
+    Friend WithEvents NewPlaylistMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents DeletePlaylistMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents PlaylistMenu As System.Windows.Forms.ContextMenu
+    Friend WithEvents PlaylistMenuItem As System.Windows.Forms.MenuItem
     Friend WithEvents sapa As System.Windows.Forms.MenuItem
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
@@ -128,35 +128,35 @@ Partial Class Form1
     Friend WithEvents Showtime As System.Windows.Forms.Panel
     Friend WithEvents showtext As System.Windows.Forms.Label
     Friend WithEvents Panel22 As System.Windows.Forms.Panel
-    Friend WithEvents s1 As System.Windows.Forms.Panel
-    Friend WithEvents s2 As System.Windows.Forms.Panel
+    Friend WithEvents BottomRightGrip As System.Windows.Forms.Panel
+    Friend WithEvents BottomLeftGrip As System.Windows.Forms.Panel
     Friend WithEvents MenuItem82 As System.Windows.Forms.MenuItem
-    Friend WithEvents toos As System.Windows.Forms.ToolStripDropDownMenu
-    Friend WithEvents t1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileMenu As System.Windows.Forms.ToolStripDropDownMenu
+    Friend WithEvents PlaylistsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>
     ''' Despite its name, this field is a separator, not a menu item.
     ''' </summary>
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents t2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents t3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlaylistFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddToThePlaylistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents t4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents t5 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents toos2 As System.Windows.Forms.ToolStripDropDownMenu
-    Friend WithEvents c1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewMenu As System.Windows.Forms.ToolStripDropDownMenu
+    Friend WithEvents FullScreenModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents c2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayAsSequenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItem28 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents c4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SmoothVideoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents v1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents v2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents v3 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItem14 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents dddd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlignModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents k1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents k2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents k3 As System.Windows.Forms.ToolStripMenuItem
@@ -172,7 +172,7 @@ Partial Class Form1
     Friend WithEvents g7 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents g8 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents g9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents toos3 As System.Windows.Forms.ToolStripDropDownMenu
+    Friend WithEvents ToolsMenu As System.Windows.Forms.ToolStripDropDownMenu
     Friend WithEvents FlashGalleryMakerToexeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ComputerDrivesSearcherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TemporaryInternetFilesSearcherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -183,7 +183,7 @@ Partial Class Form1
     Friend WithEvents TakingAScreenshotTojpegToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ScreenSaverMakerToscrToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents toos4 As System.Windows.Forms.ToolStripDropDownMenu
+    Friend WithEvents MoreMenu As System.Windows.Forms.ToolStripDropDownMenu
     Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
@@ -196,24 +196,24 @@ Partial Class Form1
     Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents toop As System.Windows.Forms.ToolStripDropDownMenu
+    Friend WithEvents PlaylistFilesMenu As System.Windows.Forms.ToolStripDropDownMenu
     Friend WithEvents to0 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents to1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents to2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents toos5 As System.Windows.Forms.ToolStripDropDownMenu
-    Friend WithEvents toos6 As System.Windows.Forms.ToolStripDropDownMenu
+    Friend WithEvents NewPlaylistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeletePlaylistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlaylistsMenu As System.Windows.Forms.ToolStripDropDownMenu
+    Friend WithEvents AddToPlaylistMenu As System.Windows.Forms.ToolStripDropDownMenu
     Friend WithEvents AddNowPlayingFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents toos7 As System.Windows.Forms.ToolStripDropDownMenu
-    Friend WithEvents l6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlaylistItemMenu As System.Windows.Forms.ToolStripDropDownMenu
+    Friend WithEvents ArrangeThePlaylistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents l0 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents l9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFilesLocationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents l5 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents l2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents l3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents l4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArrangeInASeparateWindowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyToFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyToPlaylistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MoveToPlaylistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Timer3 As System.Windows.Forms.Timer
     Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label1 As System.Windows.Forms.Label
@@ -234,7 +234,7 @@ Partial Class Form1
     ''' Dim at class level declares a Private field.
     ''' </summary>
     Dim _savedCursor As System.Windows.Forms.Cursor
-    Private IsSQ As Boolean
+    Private _playAsSequence As Boolean
     Dim _isPaused As Boolean
     Dim _flashPlayer As AxShockwaveFlash
     ''' <summary>
@@ -245,13 +245,13 @@ Partial Class Form1
     Dim _appPath As String
     Dim _openedPath As String
     Dim _mediaPath As String
-    Dim _nextPath As String
+    Dim _playlistName As String
     Dim IsFLV As Boolean
     Dim _originalPath As String
     Dim _itemCount As Integer
     Public _videoPath As String
 
-    Private issm As Short
+    Private _smoothing As Short
     Private _counter As Integer
     Private _pageIndex As Integer
     Private _cropValue As Integer
@@ -259,7 +259,7 @@ Partial Class Form1
     ''' <summary>
     ''' VB applies the trailing As clause to every name in the list, so both names are String.
     ''' </summary>
-    Public _titleText, _bodyText As String
+    Public _duration, _position As String
 
     Private _navigationOrder As Integer
     ''' <summary>
@@ -267,7 +267,7 @@ Partial Class Form1
     ''' copy leaves this field unchanged.
     ''' </summary>
     Private VideoRect As Rectangle
-    Private _audioMode As Integer
+    Private _alignMode As Integer
     Private _screenMode As String
 
     ''' <summary>
@@ -304,6 +304,6 @@ Partial Class Form1
     Private _powerState As Short
     Private _isDragging As Boolean
     Private _lastMousePosition As System.Drawing.Point
-    Private _cursorHidden As Boolean
+    Private _cursorShown As Boolean
   
 End Class

@@ -73,7 +73,7 @@ Public NotInheritable Class MoveItemsForm
         ' Only files in the Playlists folder beside the application folder's parent are listed,
         ' with an exact ".PLXD" extension, and the current playlist is left out.
         For Each foundFile As String In Directory.GetFiles(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\" & "Playlists")
-            If (FileIO.FileSystem.GetName(foundFile).Replace(FileIO.FileSystem.GetFileInfo(foundFile).Extension, "") <> Form1.Plas.Text) And (FileIO.FileSystem.GetFileInfo(foundFile).Extension = ".PLXD") Then
+            If (FileIO.FileSystem.GetName(foundFile).Replace(FileIO.FileSystem.GetFileInfo(foundFile).Extension, "") <> Form1.PlaylistButton.Text) And (FileIO.FileSystem.GetFileInfo(foundFile).Extension = ".PLXD") Then
                 ListBox1.Items.Add(FileIO.FileSystem.GetName(foundFile).Replace(FileIO.FileSystem.GetFileInfo(foundFile).Extension, ""))
             End If
         Next
@@ -153,7 +153,7 @@ Public NotInheritable Class MoveItemsForm
             isam = isam + (vbCrLf + RI.Items(i) + " \ " + RI2.Items(i))
         Next
         File.WriteAllText((FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\" & "Playlists" & "\") + Me.ListBox1.SelectedItem + ".PLXD", isam, System.Text.Encoding.Unicode)
-        Form1.TRYW()
+        Form1.RemoveMovedItems()
 
         ' No message is shown when r is 0.
         If r = 1 Then

@@ -102,7 +102,7 @@ Public Class PARP
             Form1.ListView1.Items.Add(lv)
         Next
 
-        Form1.ARCO()
+        Form1.SavePlaylist()
         Me.Close()
     End Sub
     Const colH As Integer = 22

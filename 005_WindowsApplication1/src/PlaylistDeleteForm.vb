@@ -11,8 +11,8 @@ Public NotInheritable Class PlaylistDeleteForm
                 ' The file path is rebuilt from the list text, so each row must hold the bare file
                 ' name without its ".PLXD" extension, exactly as the load loop adds it.
                 Kill((FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\") + ListBox1.SelectedItem + ".PLXD")
-                If Form1.Plas.Text = ListBox1.SelectedItem Then
-                    Form1.Plas.Text = "Select A Playlist"
+                If Form1.PlaylistButton.Text = ListBox1.SelectedItem Then
+                    Form1.PlaylistButton.Text = "Select A Playlist"
                     Form1.ListView1.Items.Clear()
                 End If
                 ' The row is removed only after the two reads of SelectedItem above, because
@@ -20,24 +20,24 @@ Public NotInheritable Class PlaylistDeleteForm
                 ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
                 ' The playlist menu is cleared and rebuilt from the folder contents. The fixed
                 ' entries appended after the loop must be added again each time.
-                Form1.Pl.MenuItems.Clear()
+                Form1.PlaylistMenu.MenuItems.Clear()
                 Dim sam As MenuItem
                 For Each file In IO.Directory.GetFiles(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists")
                     If FileIO.FileSystem.GetFileInfo(file).Extension = ".PLXD" Then
                         ' The shared template item is renamed before CloneMenu, so each clone
                         ' carries that file's name.
-                        Form1.sam.Text = FileIO.FileSystem.GetName(file).Replace(FileIO.FileSystem.GetFileInfo(file).Extension, "")
+                        Form1.PlaylistMenuItem.Text = FileIO.FileSystem.GetName(file).Replace(FileIO.FileSystem.GetFileInfo(file).Extension, "")
                         sam = New MenuItem
-                        sam = Form1.sam.CloneMenu
+                        sam = Form1.PlaylistMenuItem.CloneMenu
 
-                        Form1.Pl.MenuItems.Add(sam)
+                        Form1.PlaylistMenu.MenuItems.Add(sam)
                     End If
                 Next
-                Form1.Pl.MenuItems.Add("-")
+                Form1.PlaylistMenu.MenuItems.Add("-")
 
-                Form1.Pl.MenuItems.Add(Form1.cap)
-                Form1.Pl.MenuItems.Add("-")
-                Form1.Pl.MenuItems.Add(Form1.dap)
+                Form1.PlaylistMenu.MenuItems.Add(Form1.NewPlaylistMenuItem)
+                Form1.PlaylistMenu.MenuItems.Add("-")
+                Form1.PlaylistMenu.MenuItems.Add(Form1.DeletePlaylistMenuItem)
 
             End If
 

@@ -30,10 +30,10 @@ Public NotInheritable Class TASS
 "When you reset the counter it will count again from 0 ." & vbCrLf & _
 "If the new screenshot's name does exist in the screenshots folder , then the old screenshoot will be overwritten without asking you." & vbCrLf & _
 "Do you want to reset it ? ", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "Flash Manager") = vbYes Then
-            ' False overwrites the file rather than appending; Form1.SC is zeroed too, so both
-            ' hold the same count.
+            ' False overwrites the file rather than appending; Form1.ScreenshotCount is zeroed too, so
+            ' both hold the same count.
             My.Computer.FileSystem.WriteAllText(My.Application.Info.DirectoryPath + "\SCH4.PXD", "0", False) 'sets the screenshot names counter to 0
-            Form1.SC = 0
+            Form1.ScreenshotCount = 0
         End If
     End Sub
 
