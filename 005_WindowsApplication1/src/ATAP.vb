@@ -29,7 +29,7 @@ Public NotInheritable Class ATAP
         If Me.WindowState = FormWindowState.Minimized Then Jaz = True
         If Jaz = True And Me.WindowState = FormWindowState.Normal Then
             Jaz = False
-            Me.TitleControlBox1.WindowST = Me.TitleControlBox1.PreviousWindowMode
+            Me.TitleControlBox1.WindowMode = Me.TitleControlBox1.PreviousWindowMode
         End If
     End Sub
     Private Sub ATAP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

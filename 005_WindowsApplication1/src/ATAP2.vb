@@ -96,7 +96,7 @@ Public NotInheritable Class ATAP2
         If Me.WindowState = FormWindowState.Minimized Then Jaz = True
         If Jaz And Me.WindowState = FormWindowState.Normal Then
             Jaz = False
-            TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
+            TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
 
     End Sub

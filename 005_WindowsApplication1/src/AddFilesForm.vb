@@ -24,7 +24,7 @@ Public NotInheritable Class AddFilesForm
         If Jaz = True Then
             If Me.WindowState = Windows.Forms.FormWindowState.Normal Then
                 Jaz = False
-                TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
+                TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
             End If
         End If
     End Sub

@@ -115,7 +115,7 @@ Public NotInheritable Class AssignFilesForm
         ' After a restore from minimized, the title bar is put back into its previous window mode.
         If Jaz = True And WindowState = FormWindowState.Normal Then
             Jaz = False
-            TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
+            TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
     Dim menup As Boolean = False

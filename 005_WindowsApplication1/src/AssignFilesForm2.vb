@@ -83,7 +83,7 @@ Public NotInheritable Class AssignFilesForm2
     Private Sub AssignFilesForm2_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Jaz remembers a minimize, so that on restore the title box returns to the window mode it
         ' had before.
-        If Me.WindowState = FormWindowState.Minimized Then : Jaz = True : End If : If Jaz = True And Me.WindowState = FormWindowState.Normal Then : Jaz = False : TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
+        If Me.WindowState = FormWindowState.Minimized Then : Jaz = True : End If : If Jaz = True And Me.WindowState = FormWindowState.Normal Then : Jaz = False : TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
     Dim k2 As New Pen(Color.FromArgb(150, 50, 50))

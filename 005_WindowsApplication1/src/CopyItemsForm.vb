@@ -26,7 +26,7 @@ Public NotInheritable Class CopyItemsForm
         ' Restores the title box's window mode after returning from minimized.
         If Jaz = True And Me.WindowState = FormWindowState.Normal Then
             Jaz = False
-            TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode 'SET WINDOW STATE PREV STATE
+            TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode 'SET WINDOW STATE PREV STATE
         End If
     End Sub
     Private Sub ListBox1_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem

@@ -328,7 +328,7 @@ Public Class DriveSearchForm
 
     ''' <summary>
     ''' Jaz records that the form was minimized. On the next return to Normal, the title box's
-    ''' PreviousWindowMode is written back to its WindowST.
+    ''' PreviousWindowMode is written back to its WindowMode.
     ''' </summary>
     Private Sub DriveSearchForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Me.WindowState = FormWindowState.Minimized Then
@@ -337,7 +337,7 @@ Public Class DriveSearchForm
 
         If Jaz = True And Me.WindowState = FormWindowState.Normal Then
             Jaz = False
-            TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
+            TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
 

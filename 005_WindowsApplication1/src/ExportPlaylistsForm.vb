@@ -72,7 +72,7 @@ Public NotInheritable Class ExportPlaylistsForm
         ' previous window mode.
         If Jaz = True And Me.WindowState = FormWindowState.Normal Then
             Jaz = False
-            TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
+            TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
     Private Sub ListBox1_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem

@@ -142,7 +142,7 @@ Public Class FlashGalleryMakerForm
         If (Me.WindowState = FormWindowState.Minimized) Then Jaz = True
         If (Jaz And (Me.WindowState = FormWindowState.Normal)) Then
             Jaz = False
-            TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
+            TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
     Public Sub SetBordersVisible(ByVal V As Boolean)

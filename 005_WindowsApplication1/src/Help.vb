@@ -235,7 +235,7 @@ Public Class HELP
         End If
         If Jaz And Me.WindowState = FormWindowState.Normal Then
             Jaz = False
-            TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
+            TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
 
     End Sub

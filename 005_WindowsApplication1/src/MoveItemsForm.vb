@@ -24,7 +24,7 @@ Public NotInheritable Class MoveItemsForm
         ' When the form returns from minimized, the title box's previous window mode is restored.
         If Jaz = True And Me.WindowState = FormWindowState.Normal Then
             Jaz = False
-            Me.TitleControlBox1.WindowST = Me.TitleControlBox1.PreviousWindowMode
+            Me.TitleControlBox1.WindowMode = Me.TitleControlBox1.PreviousWindowMode
 
         End If
     End Sub

@@ -21,7 +21,7 @@ Public NotInheritable Class OutputSettingsForm3
         If Jaz = True And Me.WindowState = FormWindowState.Normal Then
 
             Jaz = False
-            Me.TitleControlBox1.WindowST = Me.TitleControlBox1.PreviousWindowMode
+            Me.TitleControlBox1.WindowMode = Me.TitleControlBox1.PreviousWindowMode
         End If
     End Sub
 

@@ -185,7 +185,7 @@ Public Class SFE
 
         If Jaz = True And Me.WindowState = FormWindowState.Normal Then
             Jaz = False
-            Me.TitleControlBox1.WindowST = Me.TitleControlBox1.PreviousWindowMode
+            Me.TitleControlBox1.WindowMode = Me.TitleControlBox1.PreviousWindowMode
         End If
 
     End Sub

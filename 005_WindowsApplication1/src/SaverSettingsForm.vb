@@ -18,7 +18,7 @@ Public NotInheritable Class SaverSettingsForm
         End If
         If Jaz = True And Me.WindowState = FormWindowState.Normal Then
             Jaz = False
-            TitleControlBox1.WindowST = TitleControlBox1.PreviousWindowMode
+            TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
 

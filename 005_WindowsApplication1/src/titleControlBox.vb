@@ -1,11 +1,11 @@
 Public Class titleControlBox
     ''' <summary>
-    ''' WindowST is 0 when restored, 1 when maximized by this control and 2 after Minimize.
-    ''' Double-click toggles only from 0 or 1, so it does nothing while WindowST is 2. AnCurrent
-    ''' holds the bounds to go back to.
+    ''' WindowMode is 0 when restored, 1 when maximized by this control and 2 after Minimize.
+    ''' Double-click toggles only from 0 or 1, so it does nothing while WindowMode is 2.
+    ''' NormalBounds holds the bounds to go back to.
     ''' </summary>
-    Public WindowST As Short = 0, PreviousWindowMode As Short = 0, RestoreLocation As Point, AnCurrent As Drawing.Rectangle, IsDoubleClickToggleEnabled As Boolean = True
-    Dim menup As Boolean = False, cup As Point
+    Public WindowMode As Short = 0, PreviousWindowMode As Short = 0, RestoreLocation As Point, NormalBounds As Drawing.Rectangle, IsDoubleClickToggleEnabled As Boolean = True
+    Dim dragging As Boolean = False, dragOffset As Point
 
     ''' <summary>
     ''' Every handler uses ParentForm, so the control must sit on a form; ParentForm is Nothing
@@ -76,15 +76,15 @@ Public Class titleControlBox
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
 
         ParentForm.WindowState = FormWindowState.Minimized
-        ' This must run before WindowST is overwritten, or the mode before minimizing is lost.
-        PreviousWindowMode = WindowST
-        WindowST = 2
+        ' This must run before WindowMode is overwritten, or the mode before minimizing is lost.
+        PreviousWindowMode = WindowMode
+        WindowMode = 2
     End Sub
 
     Private Sub Button14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button14.Click
         ' Save the bounds before moving the form, or Restore would bring back the maximized size.
-        AnCurrent.Size = ParentForm.Size
-        AnCurrent.Location = ParentForm.Location
+        NormalBounds.Size = ParentForm.Size
+        NormalBounds.Location = ParentForm.Location
         ' Button16 sits on Button14's spot and is higher in the z-order, so showing it covers the
         ' maximize button.
         Button16.Visible = True
@@ -92,18 +92,18 @@ Public Class titleControlBox
         ' With a 1920x1040 working area at (0,0), the form becomes 1920x1040 at (0,0).
         ParentForm.Size = New Size(My.Computer.Screen.WorkingArea.Width, My.Computer.Screen.WorkingArea.Height)
         ParentForm.BackColor = Color.FromArgb(224, 224, 224)
-        WindowST = 1
+        WindowMode = 1
        
     End Sub
 
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         Button16.Visible = False
         ParentForm.BackColor = Color.FromArgb(225, 225, 225)
-        ' Restore depends on AnCurrent from an earlier maximize; before that, it still holds its
+        ' Restore depends on NormalBounds from an earlier maximize; before that, it still holds its
         ' default empty rectangle.
-        ParentForm.Location = AnCurrent.Location
-        ParentForm.Size = AnCurrent.Size
-        WindowST = 0
+        ParentForm.Location = NormalBounds.Location
+        ParentForm.Size = NormalBounds.Size
+        WindowMode = 0
     End Sub
 
     ''' <summary>
@@ -112,20 +112,20 @@ Public Class titleControlBox
     ''' </summary>
     Private Sub titleControlBox_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DoubleClick
         If IsDoubleClickToggleEnabled = True Then
-            If WindowST = 0 Then
-                AnCurrent.Size = ParentForm.Size
-                AnCurrent.Location = ParentForm.Location
+            If WindowMode = 0 Then
+                NormalBounds.Size = ParentForm.Size
+                NormalBounds.Location = ParentForm.Location
                 Button16.Visible = True
                 ParentForm.Location = New Point(0, 0)
                 ParentForm.Size = New Size(My.Computer.Screen.WorkingArea.Width, My.Computer.Screen.WorkingArea.Height)
                 ParentForm.BackColor = Color.FromArgb(224, 224, 224)
-                WindowST = 1
-            ElseIf WindowST = 1 Then
+                WindowMode = 1
+            ElseIf WindowMode = 1 Then
                 Button16.Visible = False
                 ParentForm.BackColor = Color.FromArgb(225, 225, 225)
-                ParentForm.Location = AnCurrent.Location
-                ParentForm.Size = AnCurrent.Size
-                WindowST = 0
+                ParentForm.Location = NormalBounds.Location
+                ParentForm.Size = NormalBounds.Size
+                WindowMode = 0
             End If
         End If
        
@@ -140,20 +140,20 @@ Public Class titleControlBox
         title.Left = Me.Width / 2 - (title.Width / 2) - 30
     End Sub
     Private Sub titleControlBox_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
-        menup = False
+        dragging = False
     End Sub
 
     ''' <summary>
     ''' Drags the parent form while the left button is held: the first move keeps the pointer's
-    ''' offset from the form in cup, and MouseUp ends the drag by clearing menup.
+    ''' offset from the form in dragOffset, and MouseUp ends the drag by clearing dragging.
     ''' </summary>
     Private Sub titleControlBox_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            If menup = False Then
-                menup = True
-                cup = New Point(MousePosition.X - ParentForm.Left, MousePosition.Y - ParentForm.Top)
+            If dragging = False Then
+                dragging = True
+                dragOffset = New Point(MousePosition.X - ParentForm.Left, MousePosition.Y - ParentForm.Top)
             End If
-            ParentForm.Location = New Point(MousePosition.X - cup.X, MousePosition.Y - cup.Y)
+            ParentForm.Location = New Point(MousePosition.X - dragOffset.X, MousePosition.Y - dragOffset.Y)
         End If
     End Sub
 
@@ -165,26 +165,26 @@ Public Class titleControlBox
 
     Private Sub title_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles title.DoubleClick
         If IsDoubleClickToggleEnabled = True Then
-            If WindowST = 0 Then
-                AnCurrent.Size = ParentForm.Size
-                AnCurrent.Location = ParentForm.Location
+            If WindowMode = 0 Then
+                NormalBounds.Size = ParentForm.Size
+                NormalBounds.Location = ParentForm.Location
                 Button16.Visible = True
                 ParentForm.Location = New Point(0, 0)
                 ParentForm.Size = New Size(My.Computer.Screen.WorkingArea.Width, My.Computer.Screen.WorkingArea.Height)
                 ParentForm.BackColor = Color.FromArgb(224, 224, 224)
-                WindowST = 1
-            ElseIf WindowST = 1 Then
+                WindowMode = 1
+            ElseIf WindowMode = 1 Then
                 Button16.Visible = False
                 ParentForm.BackColor = Color.FromArgb(225, 225, 225)
-                ParentForm.Location = AnCurrent.Location
-                ParentForm.Size = AnCurrent.Size
-                WindowST = 0
+                ParentForm.Location = NormalBounds.Location
+                ParentForm.Size = NormalBounds.Size
+                WindowMode = 0
             End If
         End If
     End Sub
 
     Private Sub title_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles title.MouseUp
-        menup = False
+        dragging = False
     End Sub
 
     Private Sub title_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles title.Click
