@@ -157,8 +157,8 @@ Partial Public Class Form1
                         If Not FileIO.FileSystem.FileExists(folderDialog.SelectedPath + "\" + itm.Text + itm.SubItems(1).Text) Then
                             FileCopy(itm.Tag, folderDialog.SelectedPath + "\" + itm.Text + itm.SubItems(1).Text)
                         Else
-                            ' 6 is the Yes answer, and FileCopy then overwrites the existing file.
-                            If MsgBox("Another file with the name ' " + itm.Text + itm.SubItems(1).Text + " ' already exists." + vbCrLf + " Do you want to replace it with this one ?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Flash Manager") = 6 Then
+                            ' On Yes, FileCopy overwrites the existing file.
+                            If MsgBox("Another file with the name ' " + itm.Text + itm.SubItems(1).Text + " ' already exists." + vbCrLf + " Do you want to replace it with this one ?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Flash Manager") = MsgBoxResult.Yes Then
                                 FileCopy(itm.Tag, folderDialog.SelectedPath + "\" + itm.Text + itm.SubItems(1).Text)
                             End If
                         End If
