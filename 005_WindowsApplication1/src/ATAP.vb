@@ -14,26 +14,26 @@ Public NotInheritable Class ATAP
             Return cp
         End Get
     End Property
-    Private Jaz As Boolean = False
+    Private wasMinimized As Boolean = False
     Private menup As Boolean = False
     Private Const colH As Integer = 22
     Private k2 As New Pen(Color.FromArgb(150, 50, 50))
     Private RI As New ListBox
     Private RI2 As New ListBox
     Private r As Integer = 0
-    Private asd As Brush
+    Private backBrush As Brush
 
     Private Sub ATAP_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Remembers a minimize so the title box's window mode can be restored when the form
         ' returns to Normal.
-        If Me.WindowState = FormWindowState.Minimized Then Jaz = True
-        If Jaz = True And Me.WindowState = FormWindowState.Normal Then
-            Jaz = False
+        If Me.WindowState = FormWindowState.Minimized Then wasMinimized = True
+        If wasMinimized = True And Me.WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             Me.TitleControlBox1.WindowMode = Me.TitleControlBox1.PreviousWindowMode
         End If
     End Sub
     Private Sub ATAP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        asd = New SolidBrush(Me.ListBox1.BackColor)
+        backBrush = New SolidBrush(Me.ListBox1.BackColor)
         Me.TitleControlBox1.Button14.Enabled = False
         Me.TitleControlBox1.Button15.Enabled = False
         Me.TitleControlBox1.IsDoubleClickToggleEnabled = False
@@ -59,7 +59,7 @@ Public NotInheritable Class ATAP
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
-                e.Graphics.FillRectangle(Me.asd, e.Bounds)
+                e.Graphics.FillRectangle(Me.backBrush, e.Bounds)
                 e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.DarkRed, e.Bounds)
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect + DrawItemState.Focus
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
@@ -74,7 +74,7 @@ Public NotInheritable Class ATAP
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case DrawItemState.None + DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(Me.asd, e.Bounds)
+                e.Graphics.FillRectangle(Me.backBrush, e.Bounds)
                 e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, System.Drawing.Brushes.DarkRed, e.Bounds)
         End Select
     End Sub

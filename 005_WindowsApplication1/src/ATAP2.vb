@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Drawing.Drawing2D
 Public NotInheritable Class ATAP2
 
-    Dim asd As Brush
+    Dim backBrush As Brush
     Private Const CS_DROPSHADOW As Integer = &H20000
     Private Sub Cancel_ClickZ(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) _
@@ -12,11 +12,11 @@ Public NotInheritable Class ATAP2
 
 
     End Sub
-    Dim Jaz As Boolean = False
+    Dim wasMinimized As Boolean = False
     Private Sub ATAP2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This brush matches the list background, so unselected rows paint over any earlier
         ' highlight.
-        asd = New SolidBrush(ListBox1.BackColor)
+        backBrush = New SolidBrush(ListBox1.BackColor)
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False
         TitleControlBox1.IsDoubleClickToggleEnabled = False
@@ -59,7 +59,7 @@ Public NotInheritable Class ATAP2
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, e.Bounds)
             Case DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
@@ -74,7 +74,7 @@ Public NotInheritable Class ATAP2
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, e.Bounds)
 
         End Select
@@ -91,11 +91,11 @@ Public NotInheritable Class ATAP2
     End Property
     Private Sub ATAP2_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
-        ' Jaz records a minimize, so the title control's previous window mode is restored only
-        ' once on return to Normal.
-        If Me.WindowState = FormWindowState.Minimized Then Jaz = True
-        If Jaz And Me.WindowState = FormWindowState.Normal Then
-            Jaz = False
+        ' wasMinimized records a minimize, so the title control's previous window mode is restored
+        ' only once on return to Normal.
+        If Me.WindowState = FormWindowState.Minimized Then wasMinimized = True
+        If wasMinimized And Me.WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
 

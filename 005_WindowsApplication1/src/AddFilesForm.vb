@@ -1,7 +1,7 @@
 Public NotInheritable Class AddFilesForm
     Dim p As Integer = 0
     Private Const CS_DROPSHADOW As Integer = &H20000
-    Private Jaz As Boolean = False
+    Private wasMinimized As Boolean = False
     Private menup As Boolean = False
 
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
@@ -19,11 +19,11 @@ Public NotInheritable Class AddFilesForm
         ' Remembers a minimize, so the title box's previous window mode can be restored when the
         ' form returns to Normal.
         If Me.WindowState = FormWindowState.Minimized Then
-            Jaz = True
+            wasMinimized = True
         End If
-        If Jaz = True Then
+        If wasMinimized = True Then
             If Me.WindowState = Windows.Forms.FormWindowState.Normal Then
-                Jaz = False
+                wasMinimized = False
                 TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
             End If
         End If

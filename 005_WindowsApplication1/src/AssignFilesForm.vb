@@ -107,14 +107,14 @@ Public NotInheritable Class AssignFilesForm
             Return ret
         End Get
     End Property
-    Dim Jaz As Boolean = False
+    Dim wasMinimized As Boolean = False
     Private Sub AssignFilesForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If WindowState = FormWindowState.Minimized Then
-            Jaz = True
+            wasMinimized = True
         End If
         ' After a restore from minimized, the title bar is put back into its previous window mode.
-        If Jaz = True And WindowState = FormWindowState.Normal Then
-            Jaz = False
+        If wasMinimized = True And WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub

@@ -1,7 +1,7 @@
 Public NotInheritable Class AssignFilesForm2
     Dim p As Integer = 0 ' useless..for debug only.
     Const CS_DROPSHADOW = &H20000
-    Dim Jaz As Boolean = False
+    Dim wasMinimized As Boolean = False
     Dim menup As Boolean = False
     Private Sub Fbutton2_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton2.ClickZ
         If MsgBox("Do you want to remove the selected item(s) from the list ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Flash Manager") = MsgBoxResult.Yes Then 'make sure you want to remove ?
@@ -81,9 +81,9 @@ Public NotInheritable Class AssignFilesForm2
         End Get
     End Property
     Private Sub AssignFilesForm2_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
-        ' Jaz remembers a minimize, so that on restore the title box returns to the window mode it
-        ' had before.
-        If Me.WindowState = FormWindowState.Minimized Then : Jaz = True : End If : If Jaz = True And Me.WindowState = FormWindowState.Normal Then : Jaz = False : TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
+        ' wasMinimized remembers a minimize, so that on restore the title box returns to the window
+        ' mode it had before.
+        If Me.WindowState = FormWindowState.Minimized Then : wasMinimized = True : End If : If wasMinimized = True And Me.WindowState = FormWindowState.Normal Then : wasMinimized = False : TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
     Dim k2 As New Pen(Color.FromArgb(150, 50, 50))

@@ -3,11 +3,11 @@ Imports System.IO
 Imports Microsoft.VisualBasic.FileIO.FileSystem
 Public NotInheritable Class CopyItemsForm
     Const CS_DROPSHADOW As Integer = &H20000
-    Dim Jaz As Boolean = False
+    Dim wasMinimized As Boolean = False
     Dim menup As Boolean = False
     Const colH As Integer = 22
     Dim k2 As New Pen(Color.FromArgb(150, 50, 50))
-    Dim asd As Brush
+    Dim backBrush As Brush
     Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
         Me.Close()
     End Sub
@@ -21,11 +21,11 @@ Public NotInheritable Class CopyItemsForm
     End Property
     Private Sub CopyItemsForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
-            Jaz = True
+            wasMinimized = True
         End If
         ' Restores the title box's window mode after returning from minimized.
-        If Jaz = True And Me.WindowState = FormWindowState.Normal Then
-            Jaz = False
+        If wasMinimized = True And Me.WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode 'SET WINDOW STATE PREV STATE
         End If
     End Sub
@@ -37,7 +37,7 @@ Public NotInheritable Class CopyItemsForm
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, e.Bounds)
             Case DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
@@ -52,13 +52,13 @@ Public NotInheritable Class CopyItemsForm
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
     Private Sub CopyItemsForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Created before any row is drawn, since unselected rows fill with it.
-        asd = New SolidBrush(ListBox1.BackColor)
+        backBrush = New SolidBrush(ListBox1.BackColor)
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False
         TitleControlBox1.IsDoubleClickToggleEnabled = False

@@ -5,7 +5,7 @@ Public Class DriveSearchForm
     Private f As New Process
     Private r As Integer = 0
     Private rt As System.IO.StreamReader
-    Private Jaz As Boolean = False
+    Private wasMinimized As Boolean = False
     Private menup As Boolean = False
     Private cup As Point
     Private sup As Point
@@ -14,9 +14,9 @@ Public Class DriveSearchForm
         InitializeComponent()
         ' The top, left and bottom-left resize handlers are attached here rather than with
         ' Handles.
-        AddHandler TopResizeBar.MouseMove, AddressOf b1_MouseMove
-        AddHandler LeftResizeBar.MouseMove, AddressOf b4_MouseMove
-        AddHandler BottomLeftGrip.MouseMove, AddressOf s2_MouseMove
+        AddHandler TopResizeBar.MouseMove, AddressOf TopResizeBar_MouseMove
+        AddHandler LeftResizeBar.MouseMove, AddressOf LeftResizeBar_MouseMove
+        AddHandler BottomLeftGrip.MouseMove, AddressOf BottomLeftGrip_MouseMove
     End Sub
 
     Private Sub DriveSearchForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -327,16 +327,16 @@ Public Class DriveSearchForm
     End Sub
 
     ''' <summary>
-    ''' Jaz records that the form was minimized. On the next return to Normal, the title box's
-    ''' PreviousWindowMode is written back to its WindowMode.
+    ''' wasMinimized records that the form was minimized. On the next return to Normal, the title
+    ''' box's PreviousWindowMode is written back to its WindowMode.
     ''' </summary>
     Private Sub DriveSearchForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Me.WindowState = FormWindowState.Minimized Then
-            Jaz = True
+            wasMinimized = True
         End If
 
-        If Jaz = True And Me.WindowState = FormWindowState.Normal Then
-            Jaz = False
+        If wasMinimized = True And Me.WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
@@ -364,7 +364,7 @@ Public Class DriveSearchForm
         End If
     End Sub
 
-    Private Sub b1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TopResizeBar_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If (e.Button = Windows.Forms.MouseButtons.Left) Then
             ' The top edge follows the mouse while the bottom edge stays where it is.
             Me.SetBounds(Me.Left, MousePosition.Y, Me.Width, (Me.Bottom - MousePosition.Y))
@@ -372,7 +372,7 @@ Public Class DriveSearchForm
         End If
     End Sub
 
-    Private Sub b4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LeftResizeBar_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If (e.Button = Windows.Forms.MouseButtons.Left) Then
             ' The left edge follows the mouse while the right edge stays where it is.
             Me.SetBounds(MousePosition.X, Me.Top, (Me.Right - MousePosition.X), Me.Height)
@@ -380,7 +380,7 @@ Public Class DriveSearchForm
         End If
     End Sub
 
-    Private Sub s2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub BottomLeftGrip_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If (e.Button = Windows.Forms.MouseButtons.Left) Then
             ' The bottom-left corner follows the mouse while the top-right corner stays.
             Me.SetBounds(MousePosition.X, Me.Top, (Me.Right - MousePosition.X), (MousePosition.Y - Me.Top))

@@ -7,11 +7,11 @@ Public NotInheritable Class ExportPlaylistsForm
     Dim p As Integer = 0
     Const CS_DROPSHADOW = &H20000
 
-    Private Jaz As Boolean = False
+    Private wasMinimized As Boolean = False
     Private menup As Boolean = False
     Const colH As Integer = 22
     Private k2 As Pen = New System.Drawing.Pen(System.Drawing.Color.FromArgb(150, 50, 50))
-    Private asd As System.Drawing.Brush
+    Private backBrush As System.Drawing.Brush
 
     Private Sub Cancel_ClickZ(ByVal sender As Object, ByVal e As EventArgs) Handles Cancel.ClickZ
         Me.Close()
@@ -66,12 +66,12 @@ Public NotInheritable Class ExportPlaylistsForm
     End Property
     Private Sub ExportPlaylistsForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
-            Jaz = True
+            wasMinimized = True
         End If
-        ' Jaz records a minimize, so that on the next return to Normal the title box gets back its
-        ' previous window mode.
-        If Jaz = True And Me.WindowState = FormWindowState.Normal Then
-            Jaz = False
+        ' wasMinimized records a minimize, so that on the next return to Normal the title box gets
+        ' back its previous window mode.
+        If wasMinimized = True And Me.WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
@@ -84,7 +84,7 @@ Public NotInheritable Class ExportPlaylistsForm
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case (DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect)
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, Brushes.DarkRed, e.Bounds)
             Case (DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect)
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
@@ -99,14 +99,14 @@ Public NotInheritable Class ExportPlaylistsForm
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, System.Drawing.Brushes.White, e.Bounds)
             Case (DrawItemState.NoAccelerator)
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(CType(ListBox1.Items.Item(e.Index), String), Me.Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
     Private Sub ExportPlaylistsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' DrawItem fills unselected rows with this brush, so it has to exist before the list first
         ' paints.
-        asd = New SolidBrush(ListBox1.BackColor)
+        backBrush = New SolidBrush(ListBox1.BackColor)
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False
         TitleControlBox1.IsDoubleClickToggleEnabled = False

@@ -42,9 +42,9 @@ Public Class FlashGalleryMakerForm
 
     Public Sub New()
         InitializeComponent()
-        AddHandler TopBorder.MouseMove, AddressOf b1_MouseMove
-        AddHandler LeftBorder.MouseMove, AddressOf b4_MouseMove
-        AddHandler BottomLeftGrip.MouseMove, AddressOf s2_MouseMove
+        AddHandler TopBorder.MouseMove, AddressOf TopBorder_MouseMove
+        AddHandler LeftBorder.MouseMove, AddressOf LeftBorder_MouseMove
+        AddHandler BottomLeftGrip.MouseMove, AddressOf BottomLeftGrip_MouseMove
     End Sub
 
     Private Sub FlashGalleryMakerForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -137,11 +137,11 @@ Public Class FlashGalleryMakerForm
         End If
     End Sub
     Private Sub FlashGalleryMakerForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        ' Jaz remembers that the window was minimized, so restoring it gives the title box its
-        ' previous mode back.
-        If (Me.WindowState = FormWindowState.Minimized) Then Jaz = True
-        If (Jaz And (Me.WindowState = FormWindowState.Normal)) Then
-            Jaz = False
+        ' wasMinimized remembers that the window was minimized, so restoring it gives the title box
+        ' its previous mode back.
+        If (Me.WindowState = FormWindowState.Minimized) Then wasMinimized = True
+        If (wasMinimized And (Me.WindowState = FormWindowState.Normal)) Then
+            wasMinimized = False
             TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
@@ -153,7 +153,7 @@ Public Class FlashGalleryMakerForm
         BottomRightGrip.Visible = V
         BottomLeftGrip.Visible = V
     End Sub
-    Dim Jaz As Boolean = False
+    Dim wasMinimized As Boolean = False
     Private Sub RightBorder_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightBorder.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Me.Width = MousePosition.X - Me.Left
@@ -166,21 +166,21 @@ Public Class FlashGalleryMakerForm
             Me.Refresh()
         End If
     End Sub
-    Private Sub b1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TopBorder_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' The top edge follows the mouse while the bottom edge stays where it is.
             Me.SetBounds(Me.Left, MousePosition.Y, Me.Width, Me.Bottom - MousePosition.Y)
             Me.Refresh()
         End If
     End Sub
-    Private Sub b4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LeftBorder_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' The left edge follows the mouse while the right edge stays where it is.
             Me.SetBounds(MousePosition.X, Me.Top, Me.Right - MousePosition.X, Me.Height)
             Me.Refresh()
         End If
     End Sub
-    Private Sub s2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub BottomLeftGrip_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' The bottom-left corner follows the mouse while the top-right corner stays.
             Me.SetBounds(MousePosition.X, Me.Top, Me.Right - MousePosition.X, MousePosition.Y - Me.Top)

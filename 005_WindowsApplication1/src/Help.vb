@@ -1,6 +1,6 @@
 Public Class HELP
     Private Const CS_DROPSHADOW As Integer = &H20000
-    Dim Jaz As Boolean = False
+    Dim wasMinimized As Boolean = False
     Dim menup As Boolean = False
     Dim cup, sup As Point
     Const colH As Integer = 22
@@ -8,9 +8,9 @@ Public Class HELP
 
     Public Sub New()
         InitializeComponent()
-        AddHandler BorderTop.MouseMove, AddressOf b1_MouseMove
-        AddHandler BorderLeft.MouseMove, AddressOf b4_MouseMove
-        AddHandler ResizeHandleSouthWest.MouseMove, AddressOf s2_MouseMove
+        AddHandler BorderTop.MouseMove, AddressOf BorderTop_MouseMove
+        AddHandler BorderLeft.MouseMove, AddressOf BorderLeft_MouseMove
+        AddHandler ResizeHandleSouthWest.MouseMove, AddressOf ResizeHandleSouthWest_MouseMove
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
@@ -225,16 +225,16 @@ Public Class HELP
     End Sub
 
     ''' <summary>
-    ''' Jaz records that the form was minimized. On the next restore to Normal, the title control
-    ''' gets back its previous window mode.
+    ''' wasMinimized records that the form was minimized. On the next restore to Normal, the title
+    ''' control gets back its previous window mode.
     ''' </summary>
     Private Sub HELP_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Me.WindowState = FormWindowState.Minimized Then
-            Jaz = True
+            wasMinimized = True
 
         End If
-        If Jaz And Me.WindowState = FormWindowState.Normal Then
-            Jaz = False
+        If wasMinimized And Me.WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
 
@@ -269,7 +269,7 @@ Public Class HELP
         End If
     End Sub
 
-    Private Sub b1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub BorderTop_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             With Me
                 ' Only the top edge follows the cursor; the bottom stays fixed.
@@ -279,7 +279,7 @@ Public Class HELP
         End If
     End Sub
 
-    Private Sub b4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub BorderLeft_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             With Me
                 ' Only the left edge follows the cursor; the right stays fixed.
@@ -289,7 +289,7 @@ Public Class HELP
         End If
     End Sub
 
-    Private Sub s2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ResizeHandleSouthWest_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             With Me
                 ' The bottom-left corner follows the cursor; the top-right corner stays fixed.

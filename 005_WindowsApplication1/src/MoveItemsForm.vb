@@ -2,7 +2,7 @@ Imports System.IO
 
 Public NotInheritable Class MoveItemsForm
     Const CS_DROPSHADOW As Integer = &H20000
-    Private Jaz As Boolean = False, menup As Boolean = False
+    Private wasMinimized As Boolean = False, menup As Boolean = False
     Const colH As Integer = 22
     Dim k2 As New Pen(Color.FromArgb(150, 50, 50))
     Private Sub Cancel_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.ClickZ
@@ -18,17 +18,17 @@ Public NotInheritable Class MoveItemsForm
 
     Private Sub MoveItemsForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
-            Jaz = True
+            wasMinimized = True
 
         End If
         ' When the form returns from minimized, the title box's previous window mode is restored.
-        If Jaz = True And Me.WindowState = FormWindowState.Normal Then
-            Jaz = False
+        If wasMinimized = True And Me.WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             Me.TitleControlBox1.WindowMode = Me.TitleControlBox1.PreviousWindowMode
 
         End If
     End Sub
-    Dim asd As Brush
+    Dim backBrush As Brush
 
     ''' <summary>
     ''' Every row is drawn in its bounds. Selected or focused states get the x2 image with white
@@ -41,7 +41,7 @@ Public NotInheritable Class MoveItemsForm
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case (DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect)
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, e.Bounds)
             Case (DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect Or DrawItemState.Focus)
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
@@ -57,7 +57,7 @@ Public NotInheritable Class MoveItemsForm
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, e.Bounds)
 
         End Select
@@ -66,7 +66,7 @@ Public NotInheritable Class MoveItemsForm
 
     Private Sub MoveItemsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The brush must exist before the first row is drawn.
-        asd = New SolidBrush(ListBox1.BackColor)
+        backBrush = New SolidBrush(ListBox1.BackColor)
         Me.TitleControlBox1.Button14.Enabled = False
         Me.TitleControlBox1.Button15.Enabled = False
         Me.TitleControlBox1.IsDoubleClickToggleEnabled = False

@@ -12,15 +12,15 @@ Public NotInheritable Class OutputSettingsForm3
             Return cp
         End Get
     End Property
-    Dim Jaz As Boolean = 0
+    Dim wasMinimized As Boolean = 0
     Private Sub OutputSettingsForm3_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
-            Jaz = True
+            wasMinimized = True
         End If
         ' After a restore from minimized, the title control gets back the mode it had before.
-        If Jaz = True And Me.WindowState = FormWindowState.Normal Then
+        If wasMinimized = True And Me.WindowState = FormWindowState.Normal Then
 
-            Jaz = False
+            wasMinimized = False
             Me.TitleControlBox1.WindowMode = Me.TitleControlBox1.PreviousWindowMode
         End If
     End Sub

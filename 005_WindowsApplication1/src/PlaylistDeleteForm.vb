@@ -51,14 +51,14 @@ Public NotInheritable Class PlaylistDeleteForm
             Return cp
         End Get
     End Property
-    Dim Jaz As Boolean = False
+    Dim wasMinimized As Boolean = False
     Private Sub PlaylistDeleteForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If WindowState = FormWindowState.Minimized Then
-            Jaz = True
+            wasMinimized = True
         End If
         ' Restoring from minimized puts the title control back into its previous window mode.
-        If Jaz = True And WindowState = FormWindowState.Normal Then
-            Jaz = False
+        If wasMinimized = True And WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub
@@ -75,7 +75,7 @@ Public NotInheritable Class PlaylistDeleteForm
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, e.Bounds)
             Case DrawItemState.Focus Or DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
@@ -90,15 +90,15 @@ Public NotInheritable Class PlaylistDeleteForm
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Me.Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
-    Dim asd As Brush
+    Dim backBrush As Brush
     Private Sub PlaylistDeleteForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This brush paints the unselected rows in DrawItem, so it must exist before the list
         ' draws its first row.
-        asd = New SolidBrush(ListBox1.BackColor)
+        backBrush = New SolidBrush(ListBox1.BackColor)
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False
         TitleControlBox1.IsDoubleClickToggleEnabled = False

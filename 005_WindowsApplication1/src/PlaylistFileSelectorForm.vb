@@ -44,7 +44,7 @@ Public NotInheritable Class PlaylistFileSelectorForm
         ' Only the headers are custom drawn; rows use the default drawing.
         e.DrawDefault = True
     End Sub
-    Dim asd As Brush
+    Dim backBrush As Brush
     ''' <summary>
     ''' Each Case matches one combination of Selected and Focus. Rows are drawn in their bounds.
     ''' </summary>
@@ -55,7 +55,7 @@ Public NotInheritable Class PlaylistFileSelectorForm
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
             Case DrawItemState.NoAccelerator Or DrawItemState.NoFocusRect
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, e.Bounds)
             Case DrawItemState.Focus Or DrawItemState.NoFocusRect Or DrawItemState.NoAccelerator
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
@@ -71,14 +71,14 @@ Public NotInheritable Class PlaylistFileSelectorForm
                 e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
 
             Case DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
     Private Sub PlaylistFileSelectorForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.Focus()
         ' The brush must exist before items are drawn. Items are only added after this line.
-        asd = New SolidBrush(ListBox1.BackColor)
+        backBrush = New SolidBrush(ListBox1.BackColor)
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False
         TitleControlBox1.IsDoubleClickToggleEnabled = False

@@ -11,7 +11,7 @@ Public Class SFE
     ''' </summary>
     Dim Isok As Boolean = False
     Private Const CS_DROPSHADOW As Integer = &H20000
-    Private Jaz As Boolean = False
+    Private wasMinimized As Boolean = False
     Private menup As Boolean = False
     Private cup As Point
     Private sup As Point
@@ -181,10 +181,10 @@ Public Class SFE
 
         ' Remembers a minimize so that, when restored to Normal, the title box gets back its
         ' previous window mode.
-        If Me.WindowState = FormWindowState.Minimized Then Jaz = True
+        If Me.WindowState = FormWindowState.Minimized Then wasMinimized = True
 
-        If Jaz = True And Me.WindowState = FormWindowState.Normal Then
-            Jaz = False
+        If wasMinimized = True And Me.WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             Me.TitleControlBox1.WindowMode = Me.TitleControlBox1.PreviousWindowMode
         End If
 

@@ -11,13 +11,13 @@ Public NotInheritable Class SaverSettingsForm
             Return cp
         End Get
     End Property
-    Private Jaz As Boolean = False
+    Private wasMinimized As Boolean = False
     Private Sub SaverSettingsForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
-            Jaz = True
+            wasMinimized = True
         End If
-        If Jaz = True And Me.WindowState = FormWindowState.Normal Then
-            Jaz = False
+        If wasMinimized = True And Me.WindowState = FormWindowState.Normal Then
+            wasMinimized = False
             TitleControlBox1.WindowMode = TitleControlBox1.PreviousWindowMode
         End If
     End Sub

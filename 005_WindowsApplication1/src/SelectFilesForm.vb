@@ -57,7 +57,7 @@ Public NotInheritable Class SelectFilesForm
 				e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
 				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.White, e.Bounds)
 			Case Is = DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
-				e.Graphics.FillRectangle(asd, e.Bounds)
+				e.Graphics.FillRectangle(backBrush, e.Bounds)
 				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, e.Bounds)
 
 			Case Is = DrawItemState.Focus + DrawItemState.NoAccelerator + DrawItemState.NoFocusRect
@@ -78,15 +78,15 @@ Public NotInheritable Class SelectFilesForm
 
 
 			Case Is = DrawItemState.NoAccelerator
-				e.Graphics.FillRectangle(asd, e.Bounds)
+				e.Graphics.FillRectangle(backBrush, e.Bounds)
 				e.Graphics.DrawString(CStr(ListBox1.Items(e.Index)), Me.Font, Brushes.DarkRed, e.Bounds)
 		End Select
 	End Sub
-	Dim asd As Brush
+	Dim backBrush As Brush
 
 	Private Sub SelectFilesForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Me.Focus()
-		asd = New SolidBrush(ListBox1.BackColor)
+		backBrush = New SolidBrush(ListBox1.BackColor)
 		TitleControlBox1.Button14.Enabled = False
 		TitleControlBox1.Button15.Enabled = False
 		TitleControlBox1.IsDoubleClickToggleEnabled = False

@@ -59,7 +59,7 @@ Public NotInheritable Class SelectFilesForm2
 #End Region
 
 #Region "ListBox1 Item Draw"
-    Dim asd As Brush
+    Dim backBrush As Brush
     ''' <summary>
     ''' Rows are drawn in their bounds. e.State is matched by its Selected and Focus flags.
     ''' </summary>
@@ -74,7 +74,7 @@ Public NotInheritable Class SelectFilesForm2
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case = DrawItemState.NoFocusRect + DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, e.Bounds)
             Case = DrawItemState.Focus + DrawItemState.NoFocusRect + DrawItemState.NoAccelerator
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
@@ -89,7 +89,7 @@ Public NotInheritable Class SelectFilesForm2
                 e.Graphics.DrawImage(My.Resources.x2, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.White, e.Bounds)
             Case = DrawItemState.NoAccelerator
-                e.Graphics.FillRectangle(asd, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, e.Bounds)
                 e.Graphics.DrawString(ListBox1.Items(e.Index), Font, Brushes.DarkRed, e.Bounds)
         End Select
     End Sub
@@ -99,7 +99,7 @@ Public NotInheritable Class SelectFilesForm2
     Private Sub SelectFilesForm2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Focus()
         ' The brush for unselected rows must exist before items are added below and painted.
-        asd = New SolidBrush(ListBox1.BackColor)
+        backBrush = New SolidBrush(ListBox1.BackColor)
         TitleControlBox1.Button14.Enabled = False
         TitleControlBox1.Button15.Enabled = False
         TitleControlBox1.IsDoubleClickToggleEnabled = False
@@ -118,24 +118,24 @@ Public NotInheritable Class SelectFilesForm2
                     ' Playlist format: the first line holds the entry count, then one "name \ path"
                     ' line per entry. Val of a non-numeric first line is 0, so no rows are read.
                     For i = 0 To Val(reader.ReadLine) - 1
-                        Dim asd As New RichTextBox
-                        asd.Text = reader.ReadLine
+                        Dim backBrush As New RichTextBox
+                        backBrush.Text = reader.ReadLine
                         Dim fjk As Integer = 0
                         ' The text before " \ " becomes the displayed name, and the text after it,
                         ' skipping the three separator characters, is the full path kept in Tag for
                         ' the Add button.
-                        asd.Find(" \ ")
-                        fjk = asd.SelectionStart
-                        asd.SelectionStart = 0
-                        asd.SelectionLength = fjk
+                        backBrush.Find(" \ ")
+                        fjk = backBrush.SelectionStart
+                        backBrush.SelectionStart = 0
+                        backBrush.SelectionLength = fjk
                         Dim sdf As New ListViewItem
-                        sdf.Text = asd.SelectedText
-                        asd.SelectionStart = fjk + 3
-                        asd.SelectionLength = asd.TextLength
-                        sdf.Tag = asd.SelectedText
-                        sdf.SubItems.Add(FileIO.FileSystem.GetFileInfo(asd.SelectedText).Extension)
+                        sdf.Text = backBrush.SelectedText
+                        backBrush.SelectionStart = fjk + 3
+                        backBrush.SelectionLength = backBrush.TextLength
+                        sdf.Tag = backBrush.SelectedText
+                        sdf.SubItems.Add(FileIO.FileSystem.GetFileInfo(backBrush.SelectedText).Extension)
                         Me.ListView1.Items.Add(sdf)
-                        asd.Dispose()
+                        backBrush.Dispose()
                     Next
                 End Using
             End If
@@ -213,21 +213,21 @@ Public NotInheritable Class SelectFilesForm2
             If FileIO.FileSystem.FileExists(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD") Then
                 Using reader As New StreamReader(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists\" & ListBox1.SelectedItem.ToString & ".PLXD")
                     For i = 0 To Val(reader.ReadLine) - 1
-                        Dim asd As New RichTextBox
-                        asd.Text = reader.ReadLine
+                        Dim backBrush As New RichTextBox
+                        backBrush.Text = reader.ReadLine
                         Dim fjk As Integer = 0
-                        asd.Find(" \ ")
-                        fjk = asd.SelectionStart
-                        asd.SelectionStart = 0
-                        asd.SelectionLength = fjk
+                        backBrush.Find(" \ ")
+                        fjk = backBrush.SelectionStart
+                        backBrush.SelectionStart = 0
+                        backBrush.SelectionLength = fjk
                         Dim sdf As New ListViewItem
-                        sdf.Text = asd.SelectedText
-                        asd.SelectionStart = fjk + 3
-                        asd.SelectionLength = asd.TextLength
-                        sdf.Tag = asd.SelectedText
-                        sdf.SubItems.Add(FileIO.FileSystem.GetFileInfo(asd.SelectedText).Extension)
+                        sdf.Text = backBrush.SelectedText
+                        backBrush.SelectionStart = fjk + 3
+                        backBrush.SelectionLength = backBrush.TextLength
+                        sdf.Tag = backBrush.SelectedText
+                        sdf.SubItems.Add(FileIO.FileSystem.GetFileInfo(backBrush.SelectedText).Extension)
                         Me.ListView1.Items.Add(sdf)
-                        asd.Dispose()
+                        backBrush.Dispose()
                     Next
                 End Using
             End If
