@@ -18,9 +18,9 @@ Public NotInheritable Class ATAP
     Private menup As Boolean = False
     Private Const colH As Integer = 22
     Private k2 As New Pen(Color.FromArgb(150, 50, 50))
-    Private RI As New ListBox
-    Private RI2 As New ListBox
-    Private r As Integer = 0
+    Private names As New ListBox
+    Private paths As New ListBox
+    Private addedCount As Integer = 0
     Private backBrush As Brush
 
     Private Sub ATAP_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
@@ -83,26 +83,26 @@ Public NotInheritable Class ATAP
     End Sub
     Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
         If ListBox1.SelectedItem Is Nothing Then Exit Sub
-        ' SourceMode 1 reads from DriveSearchForm and 2 from TIFS. Any other value adds no new items, and r
-        ' stays 0.
+        ' SourceMode 1 reads from DriveSearchForm and 2 from TIFS. Any other value adds no new
+        ' items, and addedCount stays 0.
         If SourceMode = 1 Then
             Dim xx As ListViewItem
             ' New items are added before the existing entries are read, so they end up at the top
             ' of the rewritten playlist.
             For Each xx In DriveSearchForm.ListView1.SelectedItems
-                r += 1
-                ' RI (names) and RI2 (paths) are parallel lists, so index v in one must match
-                ' index v in the other.
-                RI2.Items.Add(xx.SubItems(4).Text)
-                RI.Items.Add(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Name.Replace(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Extension, ""))
+                addedCount += 1
+                ' names and paths are parallel lists, so index v in one must match index v in the
+                ' other.
+                paths.Items.Add(xx.SubItems(4).Text)
+                names.Items.Add(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Name.Replace(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Extension, ""))
             Next
         End If
         If SourceMode = 2 Then
             Dim xx As ListViewItem
             For Each xx In TIFS.ListView1.SelectedItems
-                r += 1
-                RI2.Items.Add(xx.SubItems(4).Text)
-                RI.Items.Add(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Name.Replace(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Extension, ""))
+                addedCount += 1
+                paths.Items.Add(xx.SubItems(4).Text)
+                names.Items.Add(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Name.Replace(FileIO.FileSystem.GetFileInfo(xx.SubItems(4).Text).Extension, ""))
             Next
         End If
 
@@ -126,10 +126,10 @@ Public NotInheritable Class ATAP
                 Dim hck As Integer = RC.SelectionStart
                 RC.SelectionStart = 0
                 RC.SelectionLength = hck
-                RI.Items.Add(RC.SelectedText)
+                names.Items.Add(RC.SelectedText)
                 RC.SelectionStart = hck + 3
                 RC.SelectionLength = RC.TextLength
-                RI2.Items.Add(RC.SelectedText)
+                paths.Items.Add(RC.SelectedText)
                 RC.Dispose()
             Next
         End If
@@ -143,22 +143,22 @@ Public NotInheritable Class ATAP
         Dim veri As String = ""
         ' The header count is old plus new entries, and it must match the number of lines written
         ' below it.
-        veri = RI.Items.Count.ToString
-        For v As Integer = 0 To RI.Items.Count - 1
-            veri += vbCrLf + CStr(RI.Items(v)) + " \ " + CStr(RI2.Items(v))
+        veri = names.Items.Count.ToString
+        For v As Integer = 0 To names.Items.Count - 1
+            veri += vbCrLf + CStr(names.Items(v)) + " \ " + CStr(paths.Items(v))
         Next
         Dim file As String = (FileIO.FileSystem.GetParentPath(s) + "\Playlists\") + Me.ListBox1.SelectedItem + ".PLXD"
         ' The file is written as UTF-16.
         System.IO.File.WriteAllText(file, veri, System.Text.Encoding.Unicode)
         Form1.LoadPlaylistByName(CStr(ListBox1.SelectedItem))
-        RI.Items.Clear()
-        RI2.Items.Clear()
-        ' r counts only newly added items, so no message is shown when it is 0.
-        If r = 1 Then
-            MsgBox(r.ToString + " Item is added.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
+        names.Items.Clear()
+        paths.Items.Clear()
+        ' addedCount counts only newly added items, so no message is shown when it is 0.
+        If addedCount = 1 Then
+            MsgBox(addedCount.ToString + " Item is added.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
         End If
-        If r > 1 Then
-            MsgBox(r.ToString + " Items are added.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
+        If addedCount > 1 Then
+            MsgBox(addedCount.ToString + " Items are added.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
         End If
         Me.Close()
     End Sub

@@ -85,9 +85,9 @@ Public NotInheritable Class CopyItemsForm
         ' Selected items are queued before the playlist's existing entries, so in the
         ' rewritten file they come first.
         For Each item In My.Forms.Form1.ListView1.SelectedIndices
-            r += 1
-            RI2.Items.Add(My.Forms.Form1.ListView1.Items().Item(item).tag)
-            RI.Items.Add(My.Forms.Form1.ListView1.Items.Item(item).text)
+            copiedCount += 1
+            paths.Items.Add(My.Forms.Form1.ListView1.Items().Item(item).tag)
+            names.Items.Add(My.Forms.Form1.ListView1.Items.Item(item).text)
         Next
         oldPlay = FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) + "\Playlists\" + ListBox1.SelectedItem + ".PLXD"
 
@@ -103,12 +103,12 @@ Public NotInheritable Class CopyItemsForm
             po = cur.SelectionStart
             cur.SelectionStart = 0
             cur.SelectionLength = po
-            RI.Items.Add(cur.SelectedText)
+            names.Items.Add(cur.SelectedText)
             ' Skips the three-character " \ " separator. For "Song \ C:\a.mp3", Find gives 4,
             ' so the name is "Song" and the tag starts at index 7.
             cur.SelectionStart = po + 3
             cur.SelectionLength = cur.TextLength
-            RI2.Items.Add(cur.SelectedText)
+            paths.Items.Add(cur.SelectedText)
             cur.Dispose()
         Next
 l:
@@ -122,21 +122,21 @@ l:
         End Try
         row = ""
         ' The count header is written first so the file can be read back in the same format.
-        row = RI.Items.Count.ToString
-        For i = 0 To RI.Items.Count() - 1
+        row = names.Items.Count.ToString
+        For i = 0 To names.Items.Count() - 1
 
-            row = row + (vbNewLine + RI.Items(i) + " \ " + RI2.Items(i))
+            row = row + (vbNewLine + names.Items(i) + " \ " + paths.Items(i))
         Next
         ' The file is written as UTF-16; StreamReader detects the byte order mark when it is
         ' read again.
         File.WriteAllText(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) + "\Playlists\" + ListBox1.SelectedItem + ".PLXD", row, System.Text.Encoding.Unicode)
-        ' r counts only the selected items. With none selected no message is shown, but the
-        ' file is still rewritten.
-        If r = 1 Then
-            MsgBox(r.ToString() & " Item is copied.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
+        ' copiedCount counts only the selected items. With none selected no message is shown, but
+        ' the file is still rewritten.
+        If copiedCount = 1 Then
+            MsgBox(copiedCount.ToString() & " Item is copied.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
         End If
-        If r > 1 Then
-            MsgBox(r.ToString() & " Items are copied.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
+        If copiedCount > 1 Then
+            MsgBox(copiedCount.ToString() & " Items are copied.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Flash Manager")
         End If
         Close()
     End Sub
@@ -144,10 +144,10 @@ l:
 
     End Sub
     ''' <summary>
-    ''' RI and RI2 are parallel lists: index i in both belongs to the same playlist entry, name
-    ''' in RI and tag in RI2.
+    ''' names and paths are parallel lists: index i in both belongs to the same playlist entry, name
+    ''' in names and tag in paths.
     ''' </summary>
-    Private RI As New ListBox
-    Private RI2 As New ListBox
-    Dim r As Integer = 0
+    Private names As New ListBox
+    Private paths As New ListBox
+    Dim copiedCount As Integer = 0
 End Class

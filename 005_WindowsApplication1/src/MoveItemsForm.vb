@@ -83,21 +83,21 @@ Public NotInheritable Class MoveItemsForm
             ListBox1.SelectedIndex = 0
         End If
     End Sub
-    Dim RI As New System.Windows.Forms.ListBox
-    Dim RI2 As New System.Windows.Forms.ListBox
-    Dim r As Integer = 0
+    Dim names As New System.Windows.Forms.ListBox
+    Dim paths As New System.Windows.Forms.ListBox
+    Dim movedCount As Integer = 0
     ''' <summary>
-    ''' Moved items are queued into RI and RI2 before the target file is read, so the rewritten file
-    ''' lists them ahead of the playlist's existing entries.
+    ''' Moved items are queued into names and paths before the target file is read, so the rewritten
+    ''' file lists them ahead of the playlist's existing entries.
     ''' </summary>
     Private Sub Fbutton3_ClickZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fbutton3.ClickZ
         If Me.ListBox1.SelectedItem Is Nothing Then
             Exit Sub
         End If
         For Each Item In Form1.ListView1.SelectedIndices
-            r = r + 1
-            RI2.Items.Add(Form1.ListView1.Items.Item(Item).tag)
-            RI.Items.Add(Form1.ListView1.Items.Item(Item).text)
+            movedCount = movedCount + 1
+            paths.Items.Add(Form1.ListView1.Items.Item(Item).tag)
+            names.Items.Add(Form1.ListView1.Items.Item(Item).text)
         Next
         Dim pathname As String
         Dim countFiles As Integer
@@ -114,19 +114,19 @@ Public NotInheritable Class MoveItemsForm
             ' the text is "Song" and the tag starts at index 7, past the three-character
             ' separator.
             For i = 1 To countFiles
-                ' This local RichTextBox hides the field RI inside the loop, so the field must be
-                ' reached through Me.RI.
-                Dim RI As New RichTextBox
-                RI.Text = inputFile.ReadLine
-                RI.Find(" \")
-                Dim si As Integer = RI.SelectionStart
-                RI.SelectionStart = 0
-                RI.SelectionLength = si
-                Me.RI.Items.Add(RI.SelectedText)
-                RI.SelectionStart = si + 3
-                RI.SelectionLength = RI.TextLength
-                Me.RI2.Items.Add(RI.SelectedText)
-                RI.Dispose()
+                ' This local RichTextBox hides the field names inside the loop, so the field must be
+                ' reached through Me.names.
+                Dim names As New RichTextBox
+                names.Text = inputFile.ReadLine
+                names.Find(" \")
+                Dim si As Integer = names.SelectionStart
+                names.SelectionStart = 0
+                names.SelectionLength = si
+                Me.names.Items.Add(names.SelectedText)
+                names.SelectionStart = si + 3
+                names.SelectionLength = names.TextLength
+                Me.paths.Items.Add(names.SelectedText)
+                names.Dispose()
 
             Next
         End If
@@ -147,20 +147,20 @@ Public NotInheritable Class MoveItemsForm
         ' The first line holds the entry count, followed by one "text \ tag" line per entry,
         ' written as Unicode.
         Dim isam As String = ""
-        isam = RI.Items.Count.ToString
+        isam = names.Items.Count.ToString
 
-        For i As Integer = 0 To RI.Items.Count - 1
-            isam = isam + (vbCrLf + RI.Items(i) + " \ " + RI2.Items(i))
+        For i As Integer = 0 To names.Items.Count - 1
+            isam = isam + (vbCrLf + names.Items(i) + " \ " + paths.Items(i))
         Next
         File.WriteAllText((FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\" & "Playlists" & "\") + Me.ListBox1.SelectedItem + ".PLXD", isam, System.Text.Encoding.Unicode)
         Form1.RemoveMovedItems()
 
-        ' No message is shown when r is 0.
-        If r = 1 Then
-            MsgBox(r.ToString & " Item is moved.", vbInformation + MsgBoxStyle.OkOnly, "Flash Manager")
+        ' No message is shown when movedCount is 0.
+        If movedCount = 1 Then
+            MsgBox(movedCount.ToString & " Item is moved.", vbInformation + MsgBoxStyle.OkOnly, "Flash Manager")
         End If
-        If r > 1 Then
-            MsgBox(r.ToString & " Items are moved.", vbInformation + MsgBoxStyle.OkOnly, "Flash Manager")
+        If movedCount > 1 Then
+            MsgBox(movedCount.ToString & " Items are moved.", vbInformation + MsgBoxStyle.OkOnly, "Flash Manager")
         End If
         Me.Close()
 
