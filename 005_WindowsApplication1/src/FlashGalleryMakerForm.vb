@@ -7,15 +7,15 @@ Public Class FlashGalleryMakerForm
     ''' Suffix for the hidden per-row ListBox names, such as "list1" and "list2". It only grows, so
     ''' a name stays unique after rows are removed.
     ''' </summary>
-    Public Znams As Integer = 1
-    Dim Ld As String = ""
+    Public ListNumber As Integer = 1
+    Dim outputFolder As String = ""
     Dim l As Integer = 0
     ''' <summary>
     ''' The builder process. It starts as a Process that was never run, so HasExited and Kill throw
     ''' until Make starts one, and the empty Catch blocks absorb that.
     ''' </summary>
     Dim F As New Process()
-    Dim Isok As Boolean = False
+    Dim isIdle As Boolean = False
     Private Const CS_DROPSHADOW As Integer = &H20000
     ''' <summary>
     ''' What Make builds with: the folder of the player templates, the builder program, the file
@@ -102,7 +102,7 @@ Public Class FlashGalleryMakerForm
         Try
             If F.HasExited() = True Then
                 Timer2.Enabled = False
-                Isok = True
+                isIdle = True
                 ' Row l - 1 is marked, so l counts rows from 1. Failures are swallowed and the
                 ' timer keeps polling.
                 ListView1.Items(l - 1).SubItems(3).Text = "Done !"
@@ -378,12 +378,12 @@ Public Class FlashGalleryMakerForm
                 ' Each row gets a hidden ListBox that holds its additional files. The row's Tag
                 ' stores the box's name so Make and Remove can find it.
                 F2 = New ListBox
-                F2.Name = "list" & Znams.ToString
+                F2.Name = "list" & ListNumber.ToString
                 LI.Tag = F2.Name
                 F2.Visible = False
                 Me.Controls.Add(F2)
                 ListView1.Items.Add(LI)
-                Znams += 1
+                ListNumber += 1
             Next
         End If
     End Sub

@@ -178,14 +178,14 @@ Public NotInheritable Class PlaylistFileSelectorForm
 
                     Dim nlist As New ListBox
                     ' Each added file gets its own hidden ListBox on the main form, linked by name
-                    ' through the row's Tag. Znams is read before it is incremented, so each name
-                    ' gets a new number.
-                    nlist.Name = "list" & FlashGalleryMakerForm.Znams.ToString
+                    ' through the row's Tag. ListNumber is read before it is incremented, so each
+                    ' name gets a new number.
+                    nlist.Name = "list" & FlashGalleryMakerForm.ListNumber.ToString
                     lvi2.Tag = nlist.Name
                     nlist.Visible = False
                     FlashGalleryMakerForm.Controls.Add(nlist)
                     FlashGalleryMakerForm.ListView1.Items.Add(lvi2)
-                    FlashGalleryMakerForm.Znams += 1
+                    FlashGalleryMakerForm.ListNumber += 1
                 Next
             Else
                 MsgBox("No file(s) selected in the playlist.", MsgBoxStyle.Information)

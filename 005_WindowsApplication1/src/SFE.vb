@@ -2,14 +2,14 @@ Public Class SFE
     ''' <summary>
     ''' Counter behind the hidden ListBox names. It starts at 1 and is never reused.
     ''' </summary>
-    Public Znams As Integer = 1
-    Dim Ld As String = ""
+    Public ListNumber As Integer = 1
+    Dim outputFolder As String = ""
     Dim l As Integer = 0
     Private F As New Process
     ''' <summary>
     ''' True when no helper is running and the next item may start.
     ''' </summary>
-    Dim Isok As Boolean = False
+    Dim isIdle As Boolean = False
     Private Const CS_DROPSHADOW As Integer = &H20000
     Private wasMinimized As Boolean = False
     Private menup As Boolean = False
@@ -32,20 +32,20 @@ Public Class SFE
         Me.Icon = Form1.Icon
     End Sub
     ''' <summary>
-    ''' Runs the queue one file at a time. Isok is true only when no helper is running, and it is
+    ''' Runs the queue one file at a time. isIdle is true only when no helper is running, and it is
     ''' cleared first so later ticks do nothing until Timer2 sees the helper exit or an item is
     ''' skipped. l is the index of the next item to start.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Try
-            If Isok = True Then
-                Isok = False
+            If isIdle = True Then
+                isIdle = False
                 If l <= ListView1.Items.Count - 1 Then
 
                     ' Looks in the target folder for the source name with its extension removed
                     ' plus ".exe". For example, "C:\out" and "D:\clips\intro.swf" give
                     ' "C:\out\intro.exe".
-                    If My.Computer.FileSystem.FileExists(Ld & "\" & My.Computer.FileSystem.GetName(ListView1.Items.Item(l).SubItems.Item(4).Text).Replace(My.Computer.FileSystem.GetFileInfo(ListView1.Items.Item(l).SubItems.Item(4).Text).Extension, "") & ".exe") = False Then
+                    If My.Computer.FileSystem.FileExists(outputFolder & "\" & My.Computer.FileSystem.GetName(ListView1.Items.Item(l).SubItems.Item(4).Text).Replace(My.Computer.FileSystem.GetFileInfo(ListView1.Items.Item(l).SubItems.Item(4).Text).Extension, "") & ".exe") = False Then
                         ListView1.Items.Item(l).SubItems.Item(3).Text = "Packaging..."
                         F = New Process
                         F.StartInfo.CreateNoWindow = True
@@ -68,7 +68,7 @@ Public Class SFE
                         For Each ss1 In Me.Controls.Item(ListView1.Items.Item(l).Tag).items
                             F.StartInfo.Arguments += ss1 + "|"
                         Next
-                        F.StartInfo.Arguments &= Ld & Chr(34)
+                        F.StartInfo.Arguments &= outputFolder & Chr(34)
                         F.Start()
                         ' Advanced here so the next start uses the next item; from here on the
                         ' running item is l - 1.
@@ -88,14 +88,14 @@ Public Class SFE
                         For Each ss1 In Me.Controls.Item(ListView1.Items.Item(l).Tag).items
                             F.StartInfo.Arguments += ss1 + "|"
                         Next
-                        F.StartInfo.Arguments &= Ld & Chr(34)
+                        F.StartInfo.Arguments &= outputFolder & Chr(34)
                         F.Start()
                         l += 1
                         Timer2.Enabled = True
                     Else
                         l += 1
                         ListView1.Items.Item(l - 1).SubItems.Item(3).Text = "Done !"
-                        Isok = True
+                        isIdle = True
                     End If
 
                 Else
@@ -135,20 +135,20 @@ Public Class SFE
             MsgBox(ex.Message)
             ' The item that failed to start is skipped, and the next tick goes on with the rest.
             l += 1
-            Isok = True
+            isIdle = True
         End Try
 
     End Sub
     ''' <summary>
     ''' Polls the helper started by Timer1. l was already advanced after Start, so the running item
-    ''' is l - 1. Setting Isok lets the next Timer1 tick start the next item. Errors are ignored and
-    ''' the timer keeps polling.
+    ''' is l - 1. Setting isIdle lets the next Timer1 tick start the next item. Errors are ignored
+    ''' and the timer keeps polling.
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Try
             If F.HasExited = True Then
                 Timer2.Enabled = False
-                Isok = True
+                isIdle = True
                 ListView1.Items.Item(l - 1).SubItems.Item(3).Text = "Done !"
             End If
         Catch ex As Exception
@@ -334,18 +334,18 @@ Public Class SFE
                 LVI.Text = My.Computer.FileSystem.GetName(str)
                 Dim w() As String = New String() {My.Computer.FileSystem.GetFileInfo(str).Extension, str1, "Ready", str}
                 LVI.SubItems.AddRange(w)
-                ' Each file gets a hidden ListBox named "list" plus Znams, and Controls finds it
-                ' later by that key. Znams only grows, so names stay unique after removals.
+                ' Each file gets a hidden ListBox named "list" plus ListNumber, and Controls finds it
+                ' later by that key. ListNumber only grows, so names stay unique after removals.
                 Dim lb As New ListBox
 
-                lb.Name = "list" & Znams.ToString
+                lb.Name = "list" & ListNumber.ToString
                 lb.Height = 50
-                lb.Left = 50 * Znams * 2
+                lb.Left = 50 * ListNumber * 2
                 LVI.Tag = lb.Name
                 lb.Visible = False
                 Me.Controls.Add(lb)
                 ListView1.Items.Add(LVI)
-                Znams += 1
+                ListNumber += 1
             Next
         End If
     End Sub
@@ -416,7 +416,7 @@ Public Class SFE
             Dim FD As New FolderBrowserDialog
             FD.ShowNewFolderButton = True
             If FD.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Ld = FD.SelectedPath
+                outputFolder = FD.SelectedPath
                 Label9.Visible = True
                 ' Repainted now because the copies below block the UI thread until they finish.
                 Label9.Refresh()
@@ -429,7 +429,7 @@ Public Class SFE
                 FileCopy(My.Application.Info.DirectoryPath & "\FPEP\FPEE2.PHXD", My.Application.Info.DirectoryPath & "\FPEP\FPEE2.exe")
                 FileCopy(My.Application.Info.DirectoryPath & "\FPEP\FPEP2.PHXD", My.Application.Info.DirectoryPath & "\FPEP\FPEP2.exe")
                 ' Timer1 starts the first item on its next tick.
-                Isok = True
+                isIdle = True
                 Timer1.Enabled = True
             Else
                 Fbutton1.Enabled = True

@@ -178,14 +178,14 @@ Public NotInheritable Class SelectFilesForm
 					YepA = {My.Computer.FileSystem.GetFileInfo(FLocation).Extension, sizeKb, "Ready", FLocation}
 					YepFin.SubItems.AddRange(YepA)
 					' Each added row gets its own hidden ListBox on SFE. The row's Tag holds that
-					' ListBox's name, and SFE.Znams is raised afterwards so the next name differs.
+					' ListBox's name, and SFE.ListNumber is raised afterwards so the next name differs.
 					Dim YepASD As New ListBox
-					YepASD.Name = "list" & SFE.Znams.ToString
+					YepASD.Name = "list" & SFE.ListNumber.ToString
 					YepFin.Tag = YepASD.Name
 					YepASD.Visible = False
 					SFE.Controls.Add(YepASD)
 					SFE.ListView1.Items.Add(YepFin)
-					SFE.Znams += 1
+					SFE.ListNumber += 1
 				Next
 				' Return skips the "no file selected" message below.
 				Return

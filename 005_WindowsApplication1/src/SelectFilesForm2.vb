@@ -191,12 +191,12 @@ Public NotInheritable Class SelectFilesForm2
                     ' itself, each row gets a hidden ListBox for its additional files, named in
                     ' its Tag.
                     Dim files As New ListBox
-                    files.Name = "list" & SSM.Znams.ToString
+                    files.Name = "list" & SSM.ListNumber.ToString
                     files.Visible = False
                     SSM.Controls.Add(files)
                     SSM.ListView1.Items.Add(My.Computer.FileSystem.GetName(Filename)).SubItems.AddRange(row)
                     SSM.ListView1.Items(SSM.ListView1.Items.Count - 1).Tag = files.Name
-                    SSM.Znams += 1
+                    SSM.ListNumber += 1
                 Next
             End If
         Catch ex As Exception
