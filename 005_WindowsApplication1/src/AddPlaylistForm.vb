@@ -39,8 +39,8 @@ Public NotInheritable Class AddPlaylistForm
             Dim D As String
             For Each D In Directory.GetFiles(FileIO.FileSystem.GetParentPath(My.Application.Info.DirectoryPath) & "\Playlists")
                 If FileIO.FileSystem.GetFileInfo(D).Extension = ".PLXD" Then
-                    ' The name goes into sam before cloning so the copy carries it. Only an exact,
-                    ' case-sensitive ".PLXD" extension is listed.
+                    ' The name goes into PlaylistMenuItem before cloning so the copy carries it.
+                    ' Only an exact, case-sensitive ".PLXD" extension is listed.
                     Form1.PlaylistMenuItem.Text = FileIO.FileSystem.GetName(D).Replace(FileIO.FileSystem.GetFileInfo(D).Extension, "")
                     Dim LL As New MenuItem
                     LL = Form1.PlaylistMenuItem.CloneMenu
